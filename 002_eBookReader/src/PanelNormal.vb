@@ -1,0 +1,136 @@
+Imports System.Windows.Forms
+Imports L_Resources
+Imports L_Functions
+''' <summary>
+''' Collapsed panel with toolbar and buttons. Logo clicks and toolbar drop-downs are passed outward
+''' through ToolDropdownOpening.
+''' </summary>
+Public Class PanelNormal
+
+    Friend Delegate Sub RenameRequestedHandler(ByVal newValue As String, ByVal sPrevTag As String)
+    Friend Delegate Sub ItemClickedHandler(ByVal sender As Object, ByVal e As EventArgs)
+    Friend Delegate Sub ToolDropdownHandler(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs)
+
+    Friend Event RenameRequested As RenameRequestedHandler
+    Friend Event ItemClicked As ItemClickedHandler
+    Friend Event ToolDropdownOpening As ToolDropdownHandler
+
+
+    Private mblnIsMaxed As Boolean = False
+    Private mblnIsMinimized As Boolean = False
+    Private mbMenuClicked As Boolean = False
+
+
+    Private Sub lbMenu_Click(ByVal sender As Object, ByVal e As EventArgs)
+
+        RaiseEvent ItemClicked(StatusLabel, e)
+
+    End Sub
+    Private Sub CloseAppButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.Click
+        Dim startwait As New frmWait
+        ' Application.Exit closes every form of the application, not only the one holding this
+        ' panel.
+        Application.Exit()
+    End Sub
+
+    Private Sub MinAppButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton.Click
+
+    End Sub
+
+    Private Sub pbLogo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Thumbnail.Click
+        ' The event carries no sender and drop-down arguments built for no tool. Handlers must not
+        ' rely on either.
+        RaiseEvent ToolDropdownOpening(Nothing, New Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs(Nothing))
+
+    End Sub
+
+
+    Private Sub lbMenu_MouseHover(ByVal sender As Object, ByVal e As EventArgs)
+        If Not mbMenuClicked Then
+            ChangeFont(StatusLabel, gcolourCurrentPanel)
+        Else
+            ChangeFont(StatusLabel, gcolourCurrentPanel)
+        End If
+    End Sub
+
+    Private Sub lbMenu_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+        ChangeFont(StatusLabel, gcolourCurrentPanel)
+    End Sub
+
+    Private Sub pbLogo_MouseHover(ByVal sender As Object, ByVal e As Infragistics.Win.UIElementEventArgs)
+        Thumbnail.Enabled = True
+        Me.Cursor = Cursors.Hand
+    End Sub
+
+    Private Sub pbLogo_MouseLeave(ByVal sender As Object, ByVal e As Infragistics.Win.UIElementEventArgs)
+        Thumbnail.Enabled = True
+    End Sub
+
+
+    Private Sub CloseAppButton_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.MouseHover
+        OpenButton.Cursor = Cursors.Hand
+    End Sub
+
+    Private Sub MinAppButton_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton.MouseHover
+        PrintButton.Cursor = Cursors.Hand
+    End Sub
+
+    Private Sub MaxAppButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+
+    End Sub
+
+    Private Sub MaxAppButton_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.MouseHover
+        SaveButton.Cursor = Cursors.Hand
+    End Sub
+
+    Private Sub ToolBar_Dropdown(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs)
+        ' The incoming arguments are discarded and replaced with empty ones, so listeners get the
+        ' same values as from a logo click.
+        RaiseEvent ToolDropdownOpening(Nothing, New Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs(Nothing))
+    End Sub
+
+    Friend WriteOnly Property AllowEditing() As Boolean
+        Set(ByVal value As Boolean)
+            mblnIsMinimized = value
+        End Set
+    End Property
+
+    Private Sub PanelNormal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The toolbar is sized on load and again on every size change.
+        FixToolbar()
+
+        Me.BackColor = eMenuToolbarBackGroundColour
+    End Sub
+
+    ''' <summary>
+    ''' Each tool on toolbar "tlbMain" is sized from tool "lbLine". Both values are read from its
+    ''' SharedProps.Width. For example, 24 sets each tool's width and appearance height to 24.
+    ''' </summary>
+    Private Sub FixToolbar()
+        Dim width As Integer = ToolbarsManager.Toolbars("tlbMain").ToolbarsManager.Tools("lbLine").SharedProps.Width
+        Dim height As Integer = ToolbarsManager.Toolbars("tlbMain").ToolbarsManager.Tools("lbLine").SharedProps.Width
+
+        ' Every tool on tlbMain must derive from ButtonToolBase, or the loop throws
+        ' InvalidCastException.
+        For Each li As Infragistics.Win.UltraWinToolbars.ButtonToolBase In ToolbarsManager.Toolbars("tlbMain").Tools
+            li.SharedProps.Width = width
+            CType(li, Infragistics.Win.UltraWinToolbars.ButtonToolBase).Appearance.Height = height
+        Next
+    End Sub
+
+
+    Private Sub DragEnter_Event(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+        ' Only file drops get the Copy effect. For any other data the effect is left as it was.
+        If (e.Data.GetDataPresent(DataFormats.FileDrop)) Then
+            e.Effect = DragDropEffects.Copy
+        End If
+    End Sub
+
+
+    Private Sub PanelNormal_ResizeMove(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
+        ' Tool sizes are reapplied after every size change of the panel.
+        FixToolbar()
+
+    End Sub
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Swatches, buttons, labels and the colour dialog are declared in the designer partial.
+''' </summary>
+Public Class frmHighlightColour
+
+End Class

@@ -1,0 +1,76 @@
+Partial Class frmSearch
+    Inherits System.Windows.Forms.Form
+
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents ResultsLabel As System.Windows.Forms.Label
+    Friend WithEvents PathColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TitleColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AuthorColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents SizeColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DateColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents HintToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents ListPanel As System.Windows.Forms.Panel
+    Friend WithEvents ZoomTrackBar As Infragistics.Win.UltraWinEditors.UltraTrackBar
+    Friend WithEvents ClearButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PrevButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents NextButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents CloseButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents OptionsGroup As Infragistics.Win.Misc.UltraExpandableGroupBox
+    Friend WithEvents OptionsGroupPanel As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel
+    Friend WithEvents ToolbarPanel As System.Windows.Forms.Panel
+    Friend WithEvents CountLabel As System.Windows.Forms.Label
+    Friend WithEvents ResultGrid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents IconList As System.Windows.Forms.ImageList
+    Friend WithEvents MainSplitter As System.Windows.Forms.SplitContainer
+    Friend WithEvents LeftPanel As System.Windows.Forms.Panel
+    Friend WithEvents FieldCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents FieldLabel As System.Windows.Forms.Label
+    Friend WithEvents OperatorCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents ValueCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents CriteriaGroup As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents AddCriteriaButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PreviewPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents ThumbnailPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents DetailsGroup As Infragistics.Win.Misc.UltraExpandableGroupBox
+    Friend WithEvents DetailsGroupPanel As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel
+    Friend WithEvents PaneSplitter As System.Windows.Forms.Splitter
+    Friend WithEvents SnippetBox As System.Windows.Forms.RichTextBox
+    Friend WithEvents SnippetGroup As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents CopyButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents BottomPanel As System.Windows.Forms.Panel
+    Friend WithEvents SearchPanel As System.Windows.Forms.Panel
+    Friend WithEvents GoButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents FilterPanel As System.Windows.Forms.Panel
+    Friend WithEvents TreePanel As System.Windows.Forms.Panel
+    Friend WithEvents FolderTree As Infragistics.Win.UltraWinTree.UltraTree
+    Friend WithEvents ScopeGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents ScopeBodyPanel As System.Windows.Forms.Panel
+    Friend WithEvents TextPanel As System.Windows.Forms.Panel
+    Friend WithEvents QueryEditor As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents QueryLabel As System.Windows.Forms.Label
+    Friend WithEvents BookList As Infragistics.Win.UltraWinListView.UltraListView
+    Friend WithEvents FormatGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents RangeGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents PhraseBox As System.Windows.Forms.TextBox
+    Friend WithEvents BrowseButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents RadioFlow As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents AllFormatsRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents PdfRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents EpubRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents TxtRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents HtmlRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents CaseCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents WholeWordCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents RegexCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents HighlightCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents RecursiveCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents HintLabel As System.Windows.Forms.Label
+    Friend WithEvents ResetButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ButtonsPanel As System.Windows.Forms.Panel
+    Friend WithEvents StatusPanel As System.Windows.Forms.Panel
+    Friend WithEvents ProgressPanel As System.Windows.Forms.Panel
+    Friend WithEvents ContentPanel As System.Windows.Forms.Panel
+    Friend WithEvents FooterPanel As System.Windows.Forms.Panel
+    Friend WithEvents NoteEditor As Infragistics.Win.UltraWinEditors.UltraTextEditor
+End Class

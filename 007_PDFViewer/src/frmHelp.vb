@@ -1,0 +1,6 @@
+''' <summary>
+''' Empty here. Its controls and Dispose are declared in frmHelp.Designer.vb.
+''' </summary>
+Public Class frmHelp
+
+End Class

@@ -1,0 +1,196 @@
+Option Strict Off
+Option Explicit On
+Imports MIRARIA
+Namespace Global.SmsLabels
+Partial Public Class frmInfo2
+	Inherits System.Windows.Forms.Form
+
+	'Business Layer
+	Public dVal As Double
+	Public objBL As clsSMS_Pro
+
+	'Variable to store garbage collector group
+	Public sGarbColl As String
+	Dim _isLoaded As Boolean
+	Dim _attemptCount As Integer
+
+	Dim _fileName As String
+	Dim _pageIndex As Integer
+	Dim _isAlternate As Boolean
+
+	Private Function ValidateAndConfirm(ByVal value As String) As Boolean
+		'For error messages
+		Dim message As String
+		_attemptCount += ConstantDecoder.GetIntValue(2)
+		If _attemptCount > ConstantDecoder.GetIntValue(4) Then
+			MessageBoxHelper.Show(StringDecoder.Decrypt("", 63685), StringDecoder.Decrypt("", 60592), CType(ConstantDecoder.GetIntValue(0), MessageBoxButtons), CType(ConstantDecoder.GetIntValue(37), MessageBoxIcon))
+			FormCloser.CloseForm(Me)
+			ValidateAndConfirm = ConstantDecoder.GetIntValue(0) <> 0
+			Exit Function
+		End If
+		message = ""
+		If Not InstanceHolder078.ValidateForm(Me, _fileName, value, sGarbColl, message) Then
+			MessageDisplay.ShowMessage(message, CType(ConstantDecoder.GetIntValue(8), MsgBoxStyle), StringDecoder.Decrypt("", 58037))
+			ValidateAndConfirm = ConstantDecoder.GetIntValue(0) <> 0
+			Exit Function
+		End If
+		message = ""
+		If _pageIndex > ConstantDecoder.GetIntValue(0) Then
+			If InstanceHolder079.CheckAccess(objBL, _pageIndex, value, message) Then
+				MessageDisplay.ShowMessage(StringDecoder.Decrypt("", 58508), CType(ConstantDecoder.GetIntValue(39), MsgBoxStyle), StringDecoder.Decrypt("", 62071))
+				dVal = ConstantDecoder.GetDoubleValue(6)
+				FormCloser.CloseForm(Me)
+				ValidateAndConfirm = ConstantDecoder.GetIntValue(2) <> 0
+				Exit Function
+			End If
+			MessageDisplay.ShowMessage(message, CType(ConstantDecoder.GetIntValue(37), MsgBoxStyle), StringDecoder.Decrypt("", 58777))
+			dVal = ConstantDecoder.GetDoubleValue(5)
+			ValidateAndConfirm = ConstantDecoder.GetIntValue(0) <> 0
+			Exit Function
+		End If
+		If InstanceHolder080.CheckDefaultAccess(objBL, value, message) Then
+			MessageDisplay.ShowMessage(StringDecoder.Decrypt("", 58508), CType(ConstantDecoder.GetIntValue(39), MsgBoxStyle), StringDecoder.Decrypt("", 62071))
+			dVal = ConstantDecoder.GetDoubleValue(6)
+			FormCloser.CloseForm(Me)
+			ValidateAndConfirm = ConstantDecoder.GetIntValue(2) <> 0
+			Exit Function
+		End If
+		MessageDisplay.ShowMessage(message, CType(ConstantDecoder.GetIntValue(37), MsgBoxStyle), StringDecoder.Decrypt("", 58777))
+		dVal = ConstantDecoder.GetDoubleValue(5)
+		ValidateAndConfirm = ConstantDecoder.GetIntValue(0) <> 0
+	End Function
+
+	'------------------------------------------------------------------------------------------------------------------
+	Private Function CheckProviderAccess(ByVal value As String, ByVal pageIndex As Integer, ByRef provider As clsSMS_Pro, ByRef message As String) As Boolean
+		message = ""
+		If Not InstanceHolder078.ValidateForm(Me, _fileName, value, sGarbColl, message) Then
+			Return ConstantDecoder.GetIntValue(0) <> 0
+		End If
+		message = ""
+		If pageIndex > ConstantDecoder.GetIntValue(0) Then
+			CheckProviderAccess = InstanceHolder079.CheckAccess(provider, pageIndex, value, message)
+		Else
+			message = StringDecoder.Decrypt("", 57386)
+			CheckProviderAccess = ConstantDecoder.GetIntValue(0) <> 0
+		End If
+	End Function
+
+	Private Sub ShowHelpTopic(ByVal sender As Object, ByVal e As System.EventArgs)
+		If _isAlternate Then
+			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 61393)))
+		Else
+			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 59915)))
+		End If
+	End Sub
+
+	Private Sub ShowSupportPage(ByVal sender As Object, ByVal e As System.EventArgs)
+		If _isAlternate Then
+			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 61411)))
+		Else
+			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 63560)))
+		End If
+	End Sub
+
+	Private Sub ShowContactPage(ByVal sender As Object, ByVal e As System.EventArgs)
+		If _isAlternate Then
+			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 60734)))
+		Else
+			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 57703)))
+		End If
+	End Sub
+
+	Private Sub ShowLicensePage(ByVal sender As Object, ByVal e As System.EventArgs)
+		If _isAlternate Then
+			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 59584)))
+		Else
+			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 63008)))
+		End If
+	End Sub
+
+	Private Sub RefreshControlStates(ByVal sender As Object, ByVal e As System.EventArgs)
+		Dim selection As String
+		InstanceHolder081.Execute(Me)
+		selection = InstanceHolder083.AsString(InstanceHolder082.GetSelection(ControlHost.GetHost(Me)))
+		Select Case selection
+			Case StringDecoder.Decrypt("", 62362)
+				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(0) <> 0)
+			Case StringDecoder.Decrypt("", 63239)
+				If _isLoaded Then
+					_isLoaded = ConstantDecoder.GetIntValue(0) <> 0
+					ControlEnabler.SetEnabled(ControlLocator.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+				Else
+					ControlEnabler.SetEnabled(ControlLocator.GetControl(Me), ConstantDecoder.GetIntValue(0) <> 0)
+				End If
+				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			Case StringDecoder.Decrypt("", 61789)
+				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			Case StringDecoder.Decrypt("", 58133)
+				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			Case StringDecoder.Decrypt("", 58462)
+				If _isLoaded Then
+					_isLoaded = ConstantDecoder.GetIntValue(0) <> 0
+					ControlEnabler.SetEnabled(GroupResolver.GetGroup(Me), ConstantDecoder.GetIntValue(2) <> 0)
+				Else
+					ControlEnabler.SetEnabled(GroupResolver.GetGroup(Me), ConstantDecoder.GetIntValue(0) <> 0)
+				End If
+				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			Case StringDecoder.Decrypt("", 59208)
+				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			Case StringDecoder.Decrypt("", 63446)
+				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			Case Else
+				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(0) <> 0)
+		End Select
+	End Sub
+
+	Private Sub OpenWebsiteLink(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+		_isLoaded = ConstantDecoder.GetIntValue(2) <> 0
+		InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 61178)))
+	End Sub
+
+	Private Sub OpenForumLink(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+		_isLoaded = ConstantDecoder.GetIntValue(2) <> 0
+		InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 57969)))
+	End Sub
+
+	Private Sub OpenDocsLink(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+		InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 62639)))
+	End Sub
+
+	Private Sub OpenReleaseNotesLink(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+		InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 61956)))
+	End Sub
+
+	Private Sub HandleFirstButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
+		If InstanceHolder085.GetText(ControlResolver.GetControl(Me)) = StringDecoder.Decrypt("", 60997) Then
+			ControlEnabler.SetEnabled(ViewResolver.GetView(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			ControlEnabler.SetEnabled(PanelResolver.GetPanel(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			ControlEnabler.SetEnabled(TabResolver.GetTab(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			ControlEnabler.SetEnabled(ButtonResolver.GetButton(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			TextWriter.SetText(ControlResolver.GetControl(Me), StringDecoder.Decrypt("", 62791))
+		Else
+			InstanceHolder081.Execute(Me)
+		End If
+	End Sub
+
+	Private Sub HandleSecondButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
+		If InstanceHolder085.GetText(ParentHost.GetControl(Me)) = StringDecoder.Decrypt("", 63734) Then
+			ControlEnabler.SetEnabled(SectionResolver.GetSection(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			ControlEnabler.SetEnabled(LinkResolver.GetLink(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			ControlEnabler.SetEnabled(PageResolver.GetPage(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			ControlEnabler.SetEnabled(ButtonResolver.GetButton(Me), ConstantDecoder.GetIntValue(2) <> 0)
+			TextWriter.SetText(ParentHost.GetControl(Me), StringDecoder.Decrypt("", 62957))
+		Else
+			InstanceHolder081.Execute(Me)
+		End If
+	End Sub
+
+	Private Sub OnCancelClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+		InstanceHolder081.Execute(Me)
+	End Sub
+
+	Private Sub OnCloseClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+		InstanceHolder081.Execute(Me)
+	End Sub
+End Class
+End Namespace

@@ -1,0 +1,313 @@
+Partial Public Class frmInfo
+    Inherits System.Windows.Forms.Form
+
+    Private Sub ProcessEntries()
+
+        Dim inLoginName As String = txtLoginName.Text
+
+        Dim inPassword As String = txtPassword.Text
+
+        Dim inMessageText As String = ""
+
+        Dim inToNumber As String = ""
+
+        Dim Trigger As Boolean = False
+
+        Dim f As System.Windows.Forms.Form = InstanceHolder181.elt()
+
+        Dim Sendresult As String = ""
+
+        Dim Failresult As String = ""
+
+        Dim ResultsMsg As String
+
+        Dim result As String
+
+        Dim printResult As String
+
+        Dim EndArray As Integer
+
+        Dim errorCount As Integer
+
+        Try
+
+            WaitFormController.edb(f, False)
+            ImageSetter.ctd(Label8, IconProvider.ctb())
+            StatusIconSetter.ctl(Label8, StateImageProvider.dkr())
+            ControlRefresher.cvx(Label8)
+
+            If InstanceHolder178.eln(Me, inLoginName, inMessageText) Then
+                txtLoginName.Text = inLoginName
+            Else
+                MessageBox.Show(f, inMessageText, StringDecoder.byc("", 59857), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                Return
+            End If
+
+            If inPassword = "" Then
+                MessageBox.Show(f, StringDecoder.byc("", 61661), StringDecoder.byc("", 60231), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                Return
+            End If
+
+            _attemptCount += 1
+
+            If _attemptCount > ConstantDecoder.bxo(140) Then
+                MessageBox.Show(f, StringDecoder.byc("", 62462), StringDecoder.byc("", 62143), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(37), MessageBoxIcon))
+                FormCloser.cvl(Me)
+                Return
+            End If
+
+            ProgressVisibilitySetter.dlh(Me, InstanceHolder151.ejl())
+            ControlEnabler.don(cmdCancel, True)
+            StatusIconSetter.ctl(txtResultMsg, InstanceHolder183.elx())
+            txtResultMsg.Text = StringDecoder.byc("", 60849)
+            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+
+            If InstanceHolder185.emb(Me, StringDecoder.byc("", 62280), inMessageText) Then
+                txtResultMsg.Text &= StringDecoder.byc("", 57472)
+            Else
+                txtResultMsg.Text &= StringDecoder.byc("", 62318) & inMessageText & StringDecoder.byc("", 63123)
+                StatusIconSetter.ctl(txtResultMsg, InstanceHolder186.emd())
+            End If
+
+            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+            txtResultMsg.Text &= StringDecoder.byc("", 60101)
+            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+
+            EndArray = _boxIndexes.GetUpperBound(0)
+            errorCount = 0
+
+            For counter As Integer = 0 To EndArray
+
+                If _boxIndexes(counter) > 0 Then
+
+                    txtResultMsg.Text &= StringDecoder.byc("", 59976) & _boxIndexes(counter) & StringDecoder.byc("", 59389)
+
+                    _currentNumber = _boxIndexes(counter)
+
+                    inToNumber = NumberTextFormatter.cft(_proBoxes(counter))
+
+                    result = ""
+                    result = InstanceHolder187.emf(Me, _serviceKey, inLoginName, inToNumber, inPassword, False)
+
+                    If StringEqualityChecker.cnf(result, StringDecoder.byc("", 59354)) Then
+
+                        Trigger = True
+
+                        If StringStartsChecker.cpz(result, StringDecoder.byc("", 61320)) Then
+
+                            txtResultMsg.Text &= StringDecoder.byc("", 58549) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
+                            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+                            MessageBox.Show(f, StringDecoder.byc("", 57522) & _boxIndexes(counter) & StringDecoder.byc("", 62865), StringDecoder.byc("", 58128), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                            StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+                            txtResultMsg.Text &= StringDecoder.byc("", 62125) & _boxIndexes(counter) & StringDecoder.byc("", 58942) & result & StringDecoder.byc("", 63502)
+
+                            If Failresult = "" Then
+                                Failresult = StringDecoder.byc("", 59942)
+                            End If
+
+                            For remaining As Integer = counter To EndArray
+                                Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 62819)
+                            Next remaining
+
+                            Exit For
+
+                        End If
+
+                        If StringStartsChecker.cpz(result, StringDecoder.byc("", 63279)) Then
+
+                            txtResultMsg.Text &= StringDecoder.byc("", 58549) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
+                            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+                            MessageBox.Show(f, StringDecoder.byc("", 58118) & result & StringDecoder.byc("", 57519) & _boxIndexes(counter) & StringDecoder.byc("", 62865), StringDecoder.byc("", 58128), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                            StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+                            txtResultMsg.Text &= StringDecoder.byc("", 62125) & _boxIndexes(counter) & StringDecoder.byc("", 58942) & result & StringDecoder.byc("", 63502)
+
+                            If Failresult = "" Then
+                                Failresult = StringDecoder.byc("", 59942)
+                            End If
+
+                            For remaining As Integer = counter To EndArray
+                                Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 58267)
+                            Next remaining
+
+                            Exit For
+
+                        End If
+
+                        If StringStartsChecker.cpz(result, StringDecoder.byc("", 63405)) Then
+
+                            txtResultMsg.Text &= StringDecoder.byc("", 60343) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
+                            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+                            MessageBox.Show(f, StringDecoder.byc("", 58443) & result & StringDecoder.byc("", 57519) & _boxIndexes(counter) & StringDecoder.byc("", 58347), StringDecoder.byc("", 63295), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                            StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+                            txtResultMsg.Text &= StringDecoder.byc("", 62125) & _boxIndexes(counter) & StringDecoder.byc("", 58942) & result & StringDecoder.byc("", 63502)
+
+                            If Failresult = "" Then
+                                Failresult = StringDecoder.byc("", 59942)
+                            End If
+
+                            For remaining As Integer = counter To EndArray
+                                Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 57757)
+                            Next remaining
+
+                            Exit For
+
+                        End If
+
+                        txtResultMsg.Text &= StringDecoder.byc("", 62084) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
+                        InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+                        errorCount += 1
+                        txtResultMsg.Text &= StringDecoder.byc("", 63156) & _boxIndexes(counter) & StringDecoder.byc("", 62339) & result & StringDecoder.byc("", 57954)
+
+                        If Failresult = "" Then
+                            Failresult = StringDecoder.byc("", 59942)
+                        End If
+
+                        Failresult = Failresult & StringDecoder.byc("", 59690) & _boxIndexes(counter) & StringDecoder.byc("", 61325) & result & StringDecoder.byc("", 63123)
+
+                    Else
+
+                        If StringEqualityChecker.cnf(result, StringDecoder.byc("", 63331)) Then
+
+                            txtResultMsg.Text &= StringDecoder.byc("", 62387) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
+                            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+                            txtLabelFile.Text = StringPadder.cmv(result, ConstantDecoder.bxo(75))
+
+                            printResult = ""
+
+                            If LabelPrinter.emj(Me, PathBuilder.cjn(StringConverter.cjl(txtLabelFile.Text)), _boxIndexes(counter), _proBoxes(counter), printResult) Then
+
+                                txtResultMsg.Text &= StringDecoder.byc("", 60618) & _boxIndexes(counter) & StringDecoder.byc("", 63502)
+
+                                If Sendresult = "" Then
+                                    Sendresult = StringDecoder.byc("", 61233)
+                                End If
+
+                                Sendresult &= StringDecoder.byc("", 59690) & _boxIndexes(counter) & StringDecoder.byc("", 62294)
+                                _boxIndexes(counter) = -1
+
+                            Else
+
+                                errorCount += 1
+                                Trigger = True
+                                txtResultMsg.Text &= StringDecoder.byc("", 59177) & _boxIndexes(counter) & StringDecoder.byc("", 62339) & printResult & StringDecoder.byc("", 63502)
+
+                                If Failresult = "" Then
+                                    Failresult = StringDecoder.byc("", 59942)
+                                End If
+
+                                Failresult = Failresult & StringDecoder.byc("", 59690) & _boxIndexes(counter) & StringDecoder.byc("", 61325) & printResult & StringDecoder.byc("", 63123)
+
+                            End If
+
+                        Else
+
+                            txtResultMsg.Text &= StringDecoder.byc("", 59143) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
+                            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+                            MessageBox.Show(f, StringDecoder.byc("", 58572) & _boxIndexes(counter) & StringDecoder.byc("", 62865), StringDecoder.byc("", 60997), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                            StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+                            Trigger = True
+                            txtResultMsg.Text &= StringDecoder.byc("", 62125) & _boxIndexes(counter) & StringDecoder.byc("", 61027) & result & StringDecoder.byc("", 61121)
+
+                            If Failresult = "" Then
+                                Failresult = StringDecoder.byc("", 59942)
+                            End If
+
+                            For remaining As Integer = counter To EndArray
+                                Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 58432)
+                            Next remaining
+
+                            Exit For
+
+                        End If
+
+                    End If
+
+                    If errorCount = 0 Then
+                        StatusIconSetter.ctl(txtResultMsg, InstanceHolder183.elx())
+                    ElseIf errorCount < counter + 1 Then
+                        StatusIconSetter.ctl(txtResultMsg, InstanceHolder186.emd())
+                    Else
+                        StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+                    End If
+
+                    InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+                    ControlScrollSetter.cvr(txtResultMsg, Len(txtResultMsg.Text))
+                    ControlSelectionSetter.cvt(txtResultMsg, 0)
+                    ControlRedrawer.cvv(txtResultMsg)
+                    ControlRefresher.cvx(txtResultMsg)
+                    InstanceHolder184.elz(Me, ConstantDecoder.bxq(0))
+
+                End If
+
+            Next counter
+
+            ProgressVisibilitySetter.dlh(Me, ProgressSource.cmf())
+            ControlEnabler.don(cmdCancel, False)
+
+            If Trigger Then
+                txtResultMsg.Text &= StringDecoder.byc("", 60829)
+                Failresult = Failresult & StringDecoder.byc("", 62589)
+            Else
+                txtResultMsg.Text &= StringDecoder.byc("", 58635)
+                Sendresult = Sendresult & StringDecoder.byc("", 59087)
+
+                If Failresult = "" Then
+                    Failresult = StringDecoder.byc("", 61525)
+                End If
+            End If
+
+            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+            ControlScrollSetter.cvr(txtResultMsg, Len(txtResultMsg.Text))
+            ControlSelectionSetter.cvt(txtResultMsg, 0)
+            ControlRedrawer.cvv(txtResultMsg)
+            ControlRefresher.cvx(txtResultMsg)
+            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+
+        Catch ex As Exception
+
+            ProgressVisibilitySetter.dlh(Me, ProgressSource.cmf())
+            ControlEnabler.don(cmdCancel, False)
+            StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+            Trigger = True
+            txtResultMsg.Text &= StringDecoder.byc("", 62640) & ex.Message & StringDecoder.byc("", 60889)
+            MessageBox.Show(f, ex.Message & StringDecoder.byc("", 62717), StringDecoder.byc("", 62738), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+
+        End Try
+
+        ResultsMsg = ""
+        _codePrefix = ""
+
+        For counter As Integer = 0 To _boxIndexes.GetUpperBound(0)
+
+            If _boxIndexes(counter) > 0 Then
+                _codePrefix &= IntegerFormatter.cpv(_boxIndexes(counter)) & StringDecoder.byc("", 62248)
+            End If
+
+        Next counter
+
+        If _codePrefix = "" Then
+            ResultsMsg = StringDecoder.byc("", 63420)
+            ImageSetter.ctd(Label8, InstanceHolder190.eml())
+            StatusIconSetter.ctl(Label8, ErrorIconSource.ctv())
+        Else
+            ResultsMsg = SubstringProvider.cxb(_codePrefix, Len(_codePrefix) - 2, 2)
+            ImageSetter.ctd(Label8, InstanceHolder191.emn())
+            StatusIconSetter.ctl(Label8, InstanceHolder192.emp())
+        End If
+
+        Label8.Text = StringDecoder.byc("", 63296) & ResultsMsg
+
+        Dim resultsForm As frmDisplayResults = ResultsFormFactory.edl()
+        ResultsTextSetter.edn(resultsForm, Sendresult)
+        ResultsTitleSetter.edp(resultsForm, Failresult)
+        ResultsOwnerSetter.edr(resultsForm, Me)
+
+        f = Nothing
+
+        If _codePrefix = "" Then
+            FormCloser.cvl(Me)
+        End If
+
+    End Sub
+
+End Class
