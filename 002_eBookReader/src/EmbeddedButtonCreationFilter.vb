@@ -8,6 +8,17 @@ Partial Public Class EmbeddedButtonCreationFilter
     ''' </summary>
     Public Event EmbeddedButtonClicked As Infragistics.Win.UIElementEventHandler
 
+    ''' <summary>
+    ''' False lets the control create the child elements itself.
+    ''' </summary>
+    Public Function BeforeCreateChildElements(ByVal parent As Infragistics.Win.UIElement) As Boolean Implements Infragistics.Win.IUIElementCreationFilter.BeforeCreateChildElements
+        Return False
+    End Function
+
+    Public Sub AfterCreateChildElements(ByVal parent As Infragistics.Win.UIElement) Implements Infragistics.Win.IUIElementCreationFilter.AfterCreateChildElements
+
+    End Sub
+
     Partial Friend Class EmbeddedToolTipItem
         Implements Infragistics.Win.IToolTipItem
 

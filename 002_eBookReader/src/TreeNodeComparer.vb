@@ -30,4 +30,15 @@ Partial Friend Class TreeNodeComparer
         End Set
     End Property
 
+    ''' <summary>
+    ''' Orders two tree nodes by their text, ignoring case; Descending reverses the order.
+    ''' </summary>
+    Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
+        Dim intResult As Integer = String.Compare(CStr(x.Text), CStr(y.Text), StringComparison.CurrentCultureIgnoreCase)
+        If menmSortOrder = SortDirection.Descending Then
+            Return -intResult
+        End If
+        Return intResult
+    End Function
+
 End Class

@@ -104,9 +104,9 @@ Partial Class frmMain
     Friend WithEvents LayoutToolTipHint As System.Windows.Forms.ToolTip
     Friend WithEvents ColorToolTipHint As System.Windows.Forms.ToolTip
     Friend WithEvents ThemeToolTipHint As System.Windows.Forms.ToolTip
-    Friend WithEvents FitWidthCheckBox As ctlCustomCheckButton
-    Friend WithEvents FitPageCheckBox As ctlCustomCheckButton
-    Friend WithEvents TwoPageCheckBox As ctlCustomCheckButton
+    Friend WithEvents FitWidthCheckBox As Global.ctlCustomCheckButton.ctlCustomCheckButton
+    Friend WithEvents FitPageCheckBox As Global.ctlCustomCheckButton.ctlCustomCheckButton
+    Friend WithEvents TwoPageCheckBox As Global.ctlCustomCheckButton.ctlCustomCheckButton
     Friend WithEvents MainFlowLayoutManager As Infragistics.Win.Misc.UltraFlowLayoutManager
     Friend WithEvents SideFlowLayoutManager As Infragistics.Win.Misc.UltraFlowLayoutManager
     Friend WithEvents PageNumberLabelText As System.Windows.Forms.Label

@@ -78,6 +78,10 @@ Namespace SmsVersionWebService
 
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>
+    Public Delegate Sub TestCompletedEventHandler(ByVal sender As Object, ByVal e As TestCompletedEventArgs)
+
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>
     Public Delegate Sub TestGetByCustomerIDCompletedEventHandler(ByVal sender As Object, ByVal e As TestGetByCustomerIDCompletedEventArgs)
 
     '''<remarks/>

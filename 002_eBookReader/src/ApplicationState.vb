@@ -1,0 +1,2 @@
+Public Class ApplicationState
+End Class

@@ -1,0 +1,4 @@
+Namespace Global.L_Classes
+    Public Class ProductTypeEnum
+    End Class
+End Namespace

@@ -1,0 +1,2 @@
+Public Class ReaderItem
+End Class

@@ -1,0 +1,2 @@
+Public Class clsAnnotation
+End Class

@@ -1,0 +1,2 @@
+Public Class clsDownloadCheckpoint
+End Class

@@ -1,0 +1,4 @@
+Namespace Global.eBookTreeClass
+    Public Class clsEbookTree
+    End Class
+End Namespace

@@ -1,0 +1,3 @@
+Public Class frmSplashScreen
+    Inherits System.Windows.Forms.Form
+End Class
