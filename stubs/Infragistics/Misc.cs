@@ -40,4 +40,20 @@ namespace Infragistics.Win.Misc
 			TextAlign = appearance.TextAlignment;
 		}
 	}
+
+	public class UltraDropDownButton : Button { }
+
+	public class UltraPanel : Panel { }
+
+	public class UltraGroupBox : GroupBox { }
+
+	public class UltraExpandableGroupBox : GroupBox { }
+
+	public class UltraExpandableGroupBoxPanel : Panel { }
+
+	public class UltraPopupControlContainer : System.ComponentModel.Component { }
+
+	public class UltraFlowLayoutManager : System.ComponentModel.Component { }
+
+	public class UltraDesktopAlert : System.ComponentModel.Component { }
 }
