@@ -1,4 +1,13 @@
 Module StringDecoder
+    ' The strings are fetched by index from a hidden table: they stay hidden.
+    Friend Function Decrypt(ByVal unused As String, ByVal index As Integer) As String
+        Throw New InvalidOperationException("The string " & index & " is hidden.")
+    End Function
+
+    Friend Function byc(ByVal unused As String, ByVal index As Integer) As String
+        Return Decrypt(unused, index)
+    End Function
+
     Friend Function DecodeText(ByVal mode As String, ByVal key As String, ByVal text As String) As String
         Dim result As String = ""
         Dim offset As Integer

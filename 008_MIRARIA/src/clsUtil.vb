@@ -123,7 +123,7 @@ L17:
 L18:
         GoTo L1
 L19:
-        state = StateSelector.ComputeSwitchKey(29)
+        state = StringDecoder.ComputeSwitchKey(29)
         GoTo L21
 L20:
         Select Case gateI
