@@ -48,3 +48,10 @@ Friend NotInheritable Class ReaderFactory
         Throw New InvalidOperationException("The table image is hidden.")
     End Function
 End Class
+
+' Steps of the licence check and of the sending that these sources do not hold.
+Friend NotInheritable Class MissingCode
+    Friend Shared Function Fail(ByVal name As String) As Exception
+        Return New InvalidOperationException(name & " is not in these sources.")
+    End Function
+End Class

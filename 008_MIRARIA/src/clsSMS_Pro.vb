@@ -15,6 +15,7 @@ Partial Public Class clsSMS_Pro
     Private ErrorText As String
     Private _reserveCodeFive As String
     Private BackupFile As String = ""
+    Private StatusText As String
     Private _reserveCodeSixStartValue As String = ""
     Private _trialMaxDays As Integer
     Private CombinedPath As String
@@ -192,7 +193,7 @@ Partial Public Class clsSMS_Pro
 
     Private Declare Function GetVolumeInformationA Lib "kernel32" Alias "GetVolumeInformationA" (ByVal lpRootPathName As String, ByVal lpVolumeNameBuffer As StringBuilder, ByVal nVolumeNameSize As Integer, ByRef lpVolumeSerialNumber As Integer, ByRef lpMaximumComponentLength As Integer, ByRef lpFileSystemFlags As Integer, ByVal lpFileSystemNameBuffer As StringBuilder, ByVal nFileSystemNameSize As Integer) As Integer
 
-    Private Function EnsureLocalMachineKey(ByVal Key As String) As Boolean
+    Friend Function EnsureLocalMachineKey(ByVal Key As String) As Boolean
         Try
             Dim regKey As Microsoft.Win32.RegistryKey
 
@@ -236,7 +237,7 @@ Partial Public Class clsSMS_Pro
 
 #Region " Current User "
 
-    Private Function EnsureCurrentUserKey(ByVal Key As String) As Boolean
+    Friend Function EnsureCurrentUserKey(ByVal Key As String) As Boolean
         Try
             Dim regKey As Microsoft.Win32.RegistryKey
 
@@ -280,7 +281,7 @@ Partial Public Class clsSMS_Pro
 
 #Region " Create Sub Key "
 
-    Private Function ResetLocalMachineKey(ByVal Key As String, ByVal ciWriteAccess As Boolean) As Boolean
+    Friend Function ResetLocalMachineKey(ByVal Key As String, ByVal ciWriteAccess As Boolean) As Boolean
         Try
             Dim b As Boolean = Registry.LocalMachine.OpenSubKey(Key, ciWriteAccess) Is Nothing And ciWriteAccess
 

@@ -1,6 +1,8 @@
 Partial Public Class frmInfo
     Inherits System.Windows.Forms.Form
 
+    Private _attemptCount As Integer
+
     Private Sub ProcessEntries()
 
         Dim inLoginName As String = txtLoginName.Text

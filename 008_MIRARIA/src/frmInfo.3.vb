@@ -90,7 +90,7 @@ Partial Public Class frmInfo
         End If
     End Sub
 
-    Private Sub InitializeLabels()
+    Friend Sub InitializeLabels()
         InstanceHolder087.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(93))
         InstanceHolder088.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(94))
         InstanceHolder089.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(149))
@@ -102,7 +102,7 @@ Partial Public Class frmInfo
         InstanceHolder091.SetValue(InstanceHolder148.GetControl(Me), False)
     End Sub
 
-    Private Sub ResetControls()
+    Friend Sub ResetControls()
         InstanceHolder087.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(93))
         InstanceHolder088.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(227))
         InstanceHolder089.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(40))
@@ -122,7 +122,7 @@ Partial Public Class frmInfo
         InstanceHolder197.Run(Me)
     End Sub
 
-    Private Sub OpenDetails()
+    Friend Sub OpenDetails()
         Dim objForm As frmInfo2
         Try
             objForm = InstanceHolder198.Create()

@@ -8,8 +8,8 @@ Partial Public Class frmInfo
         Dim myF As System.Drawing.Font = Nothing
         Dim nowRatio As Single
         Try
-            nowRatio = GetDpiRatio(Me)
-            ScaleFactor = GetScaleFactor(Me, DataTables.GetIntValue(0) <> 0)
+            nowRatio = GetControlScale(Me)
+            ScaleFactor = MeasureControlFactor(Me, DataTables.GetIntValue(0) <> 0)
 
             If ScaleFactor >= DataTables.GetFloatValue(6) Then
                 Me.Size = New Size(CInt(DataTables.GetFloatValue(15) * ScaleFactor), CInt(DataTables.GetFloatValue(16) * ScaleFactor))
@@ -64,6 +64,18 @@ Partial Public Class frmInfo
         End Try
     End Sub
 
+    Private Function MyFont(ByVal familyName As String, ByVal emSize As Single, ByVal style As FontStyle, ByVal unit As GraphicsUnit) As Font
+        Return New Font(familyName, emSize, style, unit)
+    End Function
+
+    Private Function ucSaveFile(ByVal text As String) As String
+        Throw MissingCode.Fail("ucSaveFile")
+    End Function
+
+    Private Sub ReBuildSMSFiles(ByVal owner As Form)
+        Throw MissingCode.Fail("ReBuildSMSFiles")
+    End Sub
+
     Private Sub OnUnusedEvent(sender As Object, e As EventArgs)
     End Sub
 
@@ -78,6 +90,6 @@ Partial Public Class frmInfo
     End Sub
 
     Private Sub HandleCloseClick2(sender As Object, e As EventArgs)
-        CloseF(Me)
+        FormCloser.CloseForm(Me)
     End Sub
 End Class

@@ -19,5 +19,11 @@ Partial Class frmInfo
     Friend WithEvents CloseButton As System.Windows.Forms.Button
     Friend WithEvents LogoPicture As System.Windows.Forms.PictureBox
     Friend WithEvents DetailLabel As System.Windows.Forms.Label
+    Friend WithEvents Label8, lblHeading, lblCaption1, lblCaption2, lblCaption3, lblCaption4, lblCaption5, lblCaption6, lblCaption7, lblCaption8 As System.Windows.Forms.Label
+    Friend WithEvents lblValue1, lblValue2, lblValue3, ModeLabel, PrefixLabel, LocationLabel As System.Windows.Forms.Label
+    Friend WithEvents txtLoginName, txtPassword, txtResultMsg, txtLabelFile, txtEntry, txtValue1, txtValue2, txtValue3, FieldBox, SourceBox As System.Windows.Forms.TextBox
+    Friend WithEvents cmdCancel, OpenButton, SendButton As System.Windows.Forms.Button
+    Friend WithEvents SelectorCheck, OptionCheck, ChoiceCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlInfo As System.Windows.Forms.Panel
 
 End Class

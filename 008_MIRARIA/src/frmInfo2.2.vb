@@ -4,6 +4,8 @@ Option Explicit On
 Partial Public Class frmInfo2
 	Inherits System.Windows.Forms.Form
 	
+	Friend _fileName, _filePath, _labelTemplate, _searchText, _senderName As String
+	
 	Private Sub bdr(ByVal a As Object, ByVal b As System.EventArgs)
 		
 		If _selectedIds IsNot Nothing Then

@@ -1,8 +1,8 @@
 Partial Public Class frmInfo2
     Inherits Form
 
-    Private _sourceText As String
-    Private _pageIndex As Integer
+    Friend _sourceText As String
+    Friend _pageIndex As Integer
 
     Private Sub ScaleChildControls(ByRef ctlParent As Control, ByVal sScale As Single)
         Try

@@ -3,7 +3,7 @@ Imports System.Net.NetworkInformation
 Partial Public Class frmInfo2
     Inherits Form
 
-    Private _isAlternate As Boolean
+    Friend _isAlternate As Boolean
 
     Private Sub OnSaveClicked(ByVal sender As Object, ByVal e As EventArgs)
         If txtblgno.Text = "" Then
@@ -39,11 +39,15 @@ Partial Public Class frmInfo2
         End If
     End Sub
 
+    Private Sub SaveEntry(ByVal code As String)
+        Throw MissingCode.Fail("SaveEntry")
+    End Sub
+
     Private Function IsCurrentIndex(ByVal ctrId As Integer) As Boolean
         Return (ctrId = _pageIndex)
     End Function
 
-    Private Sub WaitSeconds(ByVal Second As Single)
+    Friend Shared Sub WaitSeconds(ByVal Second As Single)
         Dim elapsed As Single
         Dim currentTime As DateTime
         Dim difTime As TimeSpan
@@ -56,7 +60,7 @@ Partial Public Class frmInfo2
         End While
     End Sub
 
-    Private Function TryPing(ByVal nameOrAddress As String, ByRef errormsg As String) As Boolean
+    Friend Shared Function TryPing(ByVal nameOrAddress As String, ByRef errormsg As String) As Boolean
         Dim pingable As Boolean
         Try
             errormsg = ""

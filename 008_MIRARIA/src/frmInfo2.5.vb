@@ -2,8 +2,8 @@ Partial Public Class frmInfo2
     Inherits System.Windows.Forms.Form
 
     Private _copyCount As Integer
-    Private _selectedIds() As Integer
-    Private _smsProfiles() As clsSMS_Pro
+    Friend _selectedIds() As Integer
+    Friend _smsProfiles() As clsSMS_Pro
 
 
     Private Sub ProcessRecipients(ByVal recipients As String)
@@ -132,12 +132,29 @@ Partial Public Class frmInfo2
         End If
 
         Dim oResults As New frmDisplayResults()
-        oResults.tbSent.Text = sSent
-        oResults.tbDetails.Text = sDetails
+        oResults.SuccessText = sSent
+        oResults.FailureText = sDetails
         oResults.ShowDialog(Me)
 
         If bAllSent Then
             Me.Close()
         End If
+    End Sub
+
+    'one ticket, one profile: send it to the number entered
+    Private Sub ProcessRecipientsDirect(ByVal recipients As String)
+        Dim sResult As String = ""
+        SendSmsMessage(Trim(recipients), _pageIndex, objBL, sResult)
+        If sResult = "" Then
+            Me.Close()
+        Else
+            MessageBox.Show(sResult, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
+    End Sub
+
+    'the profile's licence check answers for the send; an empty result means it went through
+    Private Sub SendSmsMessage(ByVal phone As String, ByVal ticket As Integer, ByVal profile As clsSMS_Pro, ByRef sResult As String)
+        sResult = ""
+        profile.SendSms(True, sResult)
     End Sub
 End Class

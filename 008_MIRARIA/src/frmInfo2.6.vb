@@ -3,7 +3,7 @@ Option Explicit On
 Partial Public Class frmInfo2
     Inherits System.Windows.Forms.Form
 
-    Private Sub ApplyControlStates()
+    Friend Sub ApplyControlStates()
         If InstanceHolder015.IsActive(Me) Then
             ControlEnabler.SetEnabled(SectionResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
             ControlEnabler.SetEnabled(LinkResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
@@ -30,7 +30,7 @@ Partial Public Class frmInfo2
         End If
     End Sub
 
-    Private Sub ConfigureLabelFields()
+    Friend Sub ConfigureLabelFields()
         InstanceHolder087.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(93))
         InstanceHolder088.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(94))
         InstanceHolder089.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(149))
@@ -42,7 +42,7 @@ Partial Public Class frmInfo2
         InstanceHolder091.Apply(OptionResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
     End Sub
 
-    Private Sub ConfigureLabelLayout()
+    Friend Sub ConfigureLabelLayout()
         InstanceHolder087.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(93))
         InstanceHolder088.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(227))
         InstanceHolder089.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(40))

@@ -37,4 +37,14 @@ Partial Class frmInfo2
     Friend WithEvents DetailLabel10 As System.Windows.Forms.Label
     Friend WithEvents DetailTextBox As System.Windows.Forms.TextBox
     Friend WithEvents FooterLabel As System.Windows.Forms.Label
+    Friend WithEvents ViewLabel, SenderLabel, FileCaption, LocationLabel, FileLabel, FaxLabel, LocationField, FileCopyLabel As System.Windows.Forms.Label
+    Friend WithEvents AltFileCaption, AltLocation, SecondLocation, AltFileLabel, AltFileCopyLabel, AltFaxLabel As System.Windows.Forms.Label
+    Friend WithEvents txtblgno, FieldBox, StatusText, ProfileList, FileNameBox, FirstMessage, FileNameField, SecondMessage, SearchBox As System.Windows.Forms.TextBox
+    Friend WithEvents AltStatusText, SecondTemplateBox, SecondFileNameBox, TemplateBox, AltFileNameBox, AltSearchBox As System.Windows.Forms.TextBox
+    Friend WithEvents ActionButton, ViewButton, SectionButton, FaxButtons, AltFaxButtons As System.Windows.Forms.Button
+    Friend WithEvents SelectorCheck, OptionCheck, ChoiceCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents ViewTab, SectionTab As System.Windows.Forms.TabPage
+    Friend WithEvents SectionGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents SectionLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents ProfileCombo As System.Windows.Forms.ComboBox
 End Class

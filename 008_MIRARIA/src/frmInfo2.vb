@@ -59,7 +59,7 @@ Partial Public Class frmInfo2
     ''' Nullable so that "no sort chosen" stays distinct from sort 0. In Visual Basic, comparing
     ''' Nothing with an Integer yields Nothing, not False, so test HasValue before using the value.
     ''' </summary>
-    Private m_intCurrentSort As Integer?
+    Friend m_intCurrentSort As Integer?
     ''' <summary>
     ''' Single keeps only about seven significant digits, so a value such as 33.3333 is stored
     ''' approximately. Compare it with a tolerance, not with equality.

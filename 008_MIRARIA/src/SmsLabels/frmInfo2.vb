@@ -18,6 +18,15 @@ Partial Public Class frmInfo2
 	Dim _pageIndex As Integer
 	Dim _isAlternate As Boolean
 
+	Friend WithEvents ViewLabel As System.Windows.Forms.Label
+	Friend WithEvents ActionButton, ViewButton, SectionButton, LocatorButton As System.Windows.Forms.Button
+	Friend WithEvents SelectorCheck As System.Windows.Forms.CheckBox
+	Friend WithEvents tabInfoMain As System.Windows.Forms.TabControl
+	Friend WithEvents ViewTab, SectionTab As System.Windows.Forms.TabPage
+	Friend WithEvents SectionGroup, OptionsGroupBox As System.Windows.Forms.GroupBox
+	Friend WithEvents SectionLink As System.Windows.Forms.LinkLabel
+	Friend WithEvents Panel1 As System.Windows.Forms.Panel
+
 	Private Function ValidateAndConfirm(ByVal value As String) As Boolean
 		'For error messages
 		Dim message As String

@@ -1,0 +1,280 @@
+' The single calls behind the forms' and the licence class's own steps.
+Friend NotInheritable Class InstanceHolder174
+    Friend Shared Sub Apply(ByVal f As frmInfo)
+        f.ApplyLayout()
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder175
+    Friend Shared Sub Apply(ByVal f As frmInfo)
+        f.ResetControls()
+    End Sub
+    Friend Shared Sub Run(ByVal f As frmInfo)
+        Apply(f)
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder196
+    Friend Shared Sub Run(ByVal f As frmInfo)
+        f.InitializeLabels()
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder195
+    Friend Shared Sub Run(ByVal f As Form)
+        f.Close()
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder081
+    Friend Shared Sub Execute(ByVal f As Form)
+        f.Close()
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder197
+    Friend Shared Sub Run(ByVal f As frmInfo)
+        f.OpenDetails()
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder210
+    Friend Shared Sub Run(ByVal f As Form)
+        f.Hide()
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder211
+    Friend Shared Function GetValue(ByVal f As Form) As Form
+        Return f.Owner
+    End Function
+End Class
+
+Friend NotInheritable Class InstanceHolder086
+    Friend Shared Sub Execute(ByVal f As frmInfo2)
+        f.ConfigureLabelFields()
+    End Sub
+End Class
+
+Friend NotInheritable Class ActionRunner
+    Friend Shared Sub Execute(ByVal f As frmInfo2)
+        f.ConfigureLabelLayout()
+    End Sub
+End Class
+
+Friend NotInheritable Class FormPreparer
+    Friend Shared Sub Run(ByVal f As frmInfo2)
+        f.ApplyControlStates()
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder184
+    Friend Shared Sub elz(ByVal f As Form, ByVal seconds As Single)
+        frmInfo2.WaitSeconds(seconds)
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder185
+    Friend Shared Function emb(ByVal f As Form, ByVal nameOrAddress As String, ByRef errormsg As String) As Boolean
+        Return frmInfo2.TryPing(nameOrAddress, errormsg)
+    End Function
+End Class
+
+Friend NotInheritable Class InstanceHolder178
+    Friend Shared Function eln(ByVal f As Form, ByRef loginName As String, ByRef message As String) As Boolean
+        loginName = Trim(loginName)
+        Return loginName <> ""
+    End Function
+End Class
+
+' frmInfo hands its state over to the details form it opens.
+Friend NotInheritable Class InstanceHolder198
+    Friend Shared Function Create() As frmInfo2
+        Return New frmInfo2()
+    End Function
+End Class
+
+Friend NotInheritable Class InstanceHolder199
+    Friend Shared Sub Apply(ByVal f As frmInfo2, ByVal value As String)
+        f._sourceText = value
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder200
+    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As String)
+        f._searchText = value
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder201
+    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As Integer?)
+        f.m_intCurrentSort = value
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder202
+    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As Boolean)
+        f._isAlternate = value
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder203
+    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As String)
+        f._senderName = value
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder204
+    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As Integer())
+        f._selectedIds = value
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder205
+    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As clsSMS_Pro())
+        f._smsProfiles = value
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder206
+    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As Integer)
+        f._pageIndex = value
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder207
+    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As String)
+        f._labelTemplate = value
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder208
+    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As String)
+        f._fileName = value
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder209
+    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As String)
+        f._filePath = value
+    End Sub
+End Class
+
+' The results dialog: made, filled and shown over its owner.
+Friend NotInheritable Class ResultsFormFactory
+    Friend Shared Function edl() As frmDisplayResults
+        Return New frmDisplayResults()
+    End Function
+End Class
+
+Friend NotInheritable Class ResultsTextSetter
+    Friend Shared Sub edn(ByVal f As frmDisplayResults, ByVal value As String)
+        f.SuccessText = value
+    End Sub
+End Class
+
+Friend NotInheritable Class ResultsTitleSetter
+    Friend Shared Sub edp(ByVal f As frmDisplayResults, ByVal value As String)
+        f.FailureText = value
+    End Sub
+End Class
+
+Friend NotInheritable Class ResultsOwnerSetter
+    Friend Shared Sub SetOwner(ByVal f As Form, ByVal owner As IWin32Window)
+        f.ShowDialog(owner)
+    End Sub
+    Friend Shared Sub edr(ByVal f As Form, ByVal owner As IWin32Window)
+        SetOwner(f, owner)
+    End Sub
+End Class
+
+' The registry keys of a licence: which hives may be read and written, and moving a key between them.
+Friend NotInheritable Class SmsGateway
+    Friend Shared Function Check(ByVal p As clsSMS_Pro, ByVal key As String, ByVal writeAccess As Boolean) As Boolean
+        Return p.ResetLocalMachineKey(key, writeAccess)
+    End Function
+End Class
+
+Friend NotInheritable Class CommandSender
+    Friend Shared Sub Send(ByVal p As clsSMS_Pro, ByVal key As String)
+        p.EnsureCurrentUserKey(key)
+    End Sub
+End Class
+
+Friend NotInheritable Class NotificationSender
+    Friend Shared Sub Notify(ByVal p As clsSMS_Pro, ByVal key As String)
+        p.EnsureLocalMachineKey(key)
+    End Sub
+End Class
+
+Friend NotInheritable Class SmsSender
+    Friend Shared Function Check(ByVal p As clsSMS_Pro, ByVal key As String, ByVal writeAccess As Boolean) As Boolean
+        Throw MissingCode.Fail("SmsSender.Check")
+    End Function
+End Class
+
+Friend NotInheritable Class ErrorReporter2
+    Friend Shared Function Verify(ByVal p As clsSMS_Pro, ByVal key As String, ByRef message As String) As Boolean
+        Throw MissingCode.Fail("ErrorReporter2.Verify")
+    End Function
+End Class
+
+Friend NotInheritable Class ResponsePrompter
+    Friend Shared Function Prompt(ByVal p As clsSMS_Pro, ByVal key As String, ByRef message As String) As Long
+        Throw MissingCode.Fail("ResponsePrompter.Prompt")
+    End Function
+End Class
+
+Friend NotInheritable Class ReplySender
+    Friend Shared Function Send(ByVal p As clsSMS_Pro, ByVal key As String, ByRef message As String) As Long
+        Throw MissingCode.Fail("ReplySender.Send")
+    End Function
+End Class
+
+Friend NotInheritable Class SessionReset
+    Friend Shared Sub Reset(ByVal p As clsSMS_Pro)
+        Throw MissingCode.Fail("SessionReset.Reset")
+    End Sub
+End Class
+
+Friend NotInheritable Class InstanceHolder194
+    Friend Shared Function CheckFileNames(ByVal f As Form, ByVal key As String, ByVal value As String, ByVal group As String, ByRef message As String) As Boolean
+        Throw MissingCode.Fail("InstanceHolder194.CheckFileNames")
+    End Function
+End Class
+
+Friend NotInheritable Class InstanceHolder078
+    Friend Shared Function ValidateForm(ByVal f As Form, ByVal key As String, ByVal value As String, ByVal group As String, ByRef message As String) As Boolean
+        Throw MissingCode.Fail("InstanceHolder078.ValidateForm")
+    End Function
+End Class
+
+Friend NotInheritable Class InstanceHolder079
+    Friend Shared Function LoadRecord(ByVal p As clsSMS_Pro, ByVal index As Integer, ByVal value As String, ByRef message As String) As Boolean
+        Throw MissingCode.Fail("InstanceHolder079.LoadRecord")
+    End Function
+    Friend Shared Function CheckAccess(ByVal p As clsSMS_Pro, ByVal index As Integer, ByVal value As String, ByRef message As String) As Boolean
+        Return LoadRecord(p, index, value, message)
+    End Function
+End Class
+
+Friend NotInheritable Class InstanceHolder080
+    Friend Shared Function LoadAll(ByVal p As clsSMS_Pro, ByVal value As String, ByRef message As String) As Boolean
+        Throw MissingCode.Fail("InstanceHolder080.LoadAll")
+    End Function
+    Friend Shared Function CheckDefaultAccess(ByVal p As clsSMS_Pro, ByVal value As String, ByRef message As String) As Boolean
+        Return LoadAll(p, value, message)
+    End Function
+End Class
+
+Friend NotInheritable Class InstanceHolder187
+    Friend Shared Function emf(ByVal f As Form, ByVal key As String, ByVal loginName As String, ByVal toNumber As String, ByVal password As String, ByVal isTest As Boolean) As String
+        Throw MissingCode.Fail("InstanceHolder187.emf")
+    End Function
+End Class
+
+Friend NotInheritable Class LabelPrinter
+    Friend Shared Function emj(ByVal f As Form, ByVal fileName As String, ByVal index As Integer, ByVal p As clsSMS_Pro, ByRef result As String) As Boolean
+        Throw MissingCode.Fail("LabelPrinter.emj")
+    End Function
+End Class
