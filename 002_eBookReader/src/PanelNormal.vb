@@ -21,7 +21,7 @@ Public Class PanelNormal
     Private mbMenuClicked As Boolean = False
 
 
-    Private Sub lbMenu_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub lbMenu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles StatusLabel.Click
 
         RaiseEvent ItemClicked(StatusLabel, e)
 
@@ -45,7 +45,7 @@ Public Class PanelNormal
     End Sub
 
 
-    Private Sub lbMenu_MouseHover(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub lbMenu_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles StatusLabel.MouseHover
         If Not mbMenuClicked Then
             ChangeFont(StatusLabel, gcolourCurrentPanel)
         Else
@@ -53,7 +53,7 @@ Public Class PanelNormal
         End If
     End Sub
 
-    Private Sub lbMenu_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub lbMenu_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles StatusLabel.MouseLeave
         ChangeFont(StatusLabel, gcolourCurrentPanel)
     End Sub
 
@@ -83,7 +83,7 @@ Public Class PanelNormal
         SaveButton.Cursor = Cursors.Hand
     End Sub
 
-    Private Sub ToolBar_Dropdown(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs)
+    Private Sub ToolBar_Dropdown(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs) Handles ToolbarsManager.BeforeToolDropdown
         ' The incoming arguments are discarded and replaced with empty ones, so listeners get the
         ' same values as from a logo click.
         RaiseEvent ToolDropdownOpening(Nothing, New Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs(Nothing))
@@ -119,7 +119,7 @@ Public Class PanelNormal
     End Sub
 
 
-    Private Sub DragEnter_Event(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub DragEnter_Event(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragEnter
         ' Only file drops get the Copy effect. For any other data the effect is left as it was.
         If (e.Data.GetDataPresent(DataFormats.FileDrop)) Then
             e.Effect = DragDropEffects.Copy

@@ -1,5 +1,5 @@
 // Stand-in for the Infragistics control suite (Infragistics.Win.UltraWinToolbars): not the suite, only the
-// members this project calls: a manager that holds toolbars and tools by key.
+// members this project calls: a manager that holds toolbars and tools by key and tells when a drop-down opens.
 using System.Collections.ObjectModel;
 using System.ComponentModel;
 using System.Windows.Forms;
@@ -17,6 +17,14 @@ namespace Infragistics.Win.UltraWinToolbars
 		public ToolbarsCollection Toolbars { get; }
 
 		public ToolsCollection Tools { get; } = new ToolsCollection();
+
+		public event BeforeToolDropdownEventHandler BeforeToolDropdown;
+
+		/// <summary>Raised as a tool's drop-down is about to open, as a menu item's DropDownOpening is.</summary>
+		protected virtual void OnBeforeToolDropdown(BeforeToolDropdownEventArgs e)
+		{
+			if (BeforeToolDropdown != null) BeforeToolDropdown(this, e);
+		}
 	}
 
 	/// <summary>A manager's toolbars by key; a toolbar added here knows its manager.</summary>
@@ -36,11 +44,21 @@ namespace Infragistics.Win.UltraWinToolbars
 			item.ToolbarsManager = manager;
 			base.InsertItem(index, item);
 		}
+
+		public void AddRange(UltraToolbar[] toolbars)
+		{
+			foreach (UltraToolbar toolbar in toolbars) Add(toolbar);
+		}
 	}
 
 	public class ToolsCollection : KeyedCollection<string, ToolBase>
 	{
 		protected override string GetKeyForItem(ToolBase item) { return item.Key; }
+
+		public void AddRange(ToolBase[] tools)
+		{
+			foreach (ToolBase tool in tools) Add(tool);
+		}
 	}
 
 	public class UltraToolbar
@@ -81,6 +99,16 @@ namespace Infragistics.Win.UltraWinToolbars
 		public Appearance Appearance { get; } = new Appearance();
 	}
 
+	public class ButtonTool : ButtonToolBase
+	{
+		public ButtonTool(string key) : base(key) { }
+	}
+
+	public class LabelTool : ToolBase
+	{
+		public LabelTool(string key) : base(key) { }
+	}
+
 	public class UltraToolbarsDockArea : Panel { }
 
 	public class BeforeToolDropdownEventArgs : CancelEventArgs
@@ -92,4 +120,6 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public ToolBase Tool { get; }
 	}
+
+	public delegate void BeforeToolDropdownEventHandler(object sender, BeforeToolDropdownEventArgs e);
 }
