@@ -167,13 +167,22 @@ Public Class ViewTests
 
     <Fact>
     Public Sub OpenButtonEndsTheApplication()
-        Dim panel = Shown(New PanelNormal())
-        Using other As New Form()
-            other.Show()
-            panel.OpenButton.PerformClick()
+        ' The panel's form runs its own message loop on a thread of its own, so that the wait form the
+        ' click makes (its timer running, never shown) goes with that thread's messages.
+        Dim ended As Boolean
+        Dim program As New Threading.Thread(Sub()
+                                                Using form As New Form()
+                                                    Dim panel As New PanelNormal()
+                                                    form.Controls.Add(panel)
+                                                    AddHandler form.Shown, Sub(s, e) panel.OpenButton.PerformClick()
+                                                    Application.Run(form)
+                                                    ended = True
+                                                End Using
+                                            End Sub)
+        program.IsBackground = True
+        program.Start()
 
-            Assert.Empty(Application.OpenForms)
-        End Using
+        Assert.True(program.Join(10000) AndAlso ended, "the application's message loop kept running")
     End Sub
 
     <Fact>
@@ -183,6 +192,8 @@ Public Class ViewTests
         Assert.True(check.CheckEditor.Checked)
         Raise(check.CheckEditor, "OnClick", EventArgs.Empty)
         Assert.False(check.IsChecked)
+        Raise(check.CheckEditor, "OnClick", EventArgs.Empty)
+        Assert.True(check.IsChecked)
 
         check.TextColour = Color.Red
         Assert.Equal(Color.Red, check.ButtonControl.ForeColor)
