@@ -20,7 +20,7 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public event BeforeToolDropdownEventHandler BeforeToolDropdown;
 
-		/// <summary>Raised as a tool's drop-down is about to open, as a menu item's DropDownOpening is.</summary>
+		/// <summary>Raises BeforeToolDropdown as a tool's drop-down is about to open, as a menu item raises DropDownOpening.</summary>
 		protected virtual void OnBeforeToolDropdown(BeforeToolDropdownEventArgs e)
 		{
 			if (BeforeToolDropdown != null) BeforeToolDropdown(this, e);
