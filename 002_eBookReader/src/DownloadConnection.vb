@@ -35,9 +35,8 @@ Friend Class DownloadConnection
             Return mresponse
         End Get
         Set(ByVal value As WebResponse)
-            ' Setting the response does not assign the output stream, so IsComplete does not
-            ' change.
             mresponse = Value
+            mstrmOutput = Value.GetResponseStream()
         End Set
     End Property
 

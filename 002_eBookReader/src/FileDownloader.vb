@@ -73,7 +73,7 @@ Public Class FileDownloader
     ''' <summary>
     ''' A container for lastTime (used in resuming operations.)
     ''' </summary>
-    Private mstartDate As Date
+    Private mstartDate As Date = Date.Now
 
     ''' <summary>
     ''' Event raised when progress is being made as a percentage of completion.
@@ -162,8 +162,8 @@ Public Class FileDownloader
     Public ReadOnly Property Speed() As Integer
         Get
             ' This is the average since mstartDate, not the current rate. For example, 2,048,000
-            ' bytes after 10 seconds gives 2048000 / 1024 / 10 = 200 KB/s. If mstartDate was never
-            ' set, the elapsed time is huge and the result is 0.
+            ' bytes after 10 seconds gives 2048000 / 1024 / 10 = 200 KB/s, counted from when
+            ' the downloader was made.
             Dim dblSeconds As Double = Date.Now.Subtract(mstartDate).TotalSeconds
             ' This avoids dividing by zero when no time has passed. It also avoids a negative
             ' speed when mstartDate is later than now.

@@ -13,6 +13,41 @@ Partial Class MainForm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ContentPanel = New Infragistics.Win.Misc.UltraPanel()
+        Me.TopPanel = New System.Windows.Forms.Panel()
+        Me.BookGrid = New Infragistics.Win.UltraWinGrid.UltraGrid()
+        Me.ContentPanel.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ContentPanel
+        '
+        Me.ContentPanel.Controls.Add(Me.BookGrid)
+        Me.ContentPanel.Controls.Add(Me.TopPanel)
+        Me.ContentPanel.Name = "ContentPanel"
+        '
+        'TopPanel
+        '
+        Me.TopPanel.Name = "TopPanel"
+        '
+        'BookGrid
+        '
+        Me.BookGrid.Name = "BookGrid"
+        '
+        'MainForm
+        '
+        Me.Controls.Add(Me.ContentPanel)
+        Me.Name = "MainForm"
+        Me.ContentPanel.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+
     Friend WithEvents LogoBox As System.Windows.Forms.PictureBox
     Friend WithEvents CloseButton As Infragistics.Win.Misc.UltraButton
     Friend WithEvents TitleLabel As System.Windows.Forms.Label

@@ -14,6 +14,27 @@ Partial Class frmBrowseFolders
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.PathTextBox = New System.Windows.Forms.TextBox()
+        Me.SuspendLayout()
+        '
+        'PathTextBox
+        '
+        Me.PathTextBox.Name = "PathTextBox"
+        '
+        'frmBrowseFolders
+        '
+        Me.Controls.Add(Me.PathTextBox)
+        Me.Name = "frmBrowseFolders"
+        Me.ResumeLayout(False)
+
+    End Sub
+
+
     Friend WithEvents OkButton As Infragistics.Win.Misc.UltraButton
     Friend WithEvents CancelButton As Infragistics.Win.Misc.UltraButton
     Friend WithEvents PathTextBox As System.Windows.Forms.TextBox
