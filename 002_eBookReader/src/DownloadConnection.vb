@@ -36,7 +36,7 @@ Friend Class DownloadConnection
         End Get
         Set(ByVal value As WebResponse)
             mresponse = Value
-            mstrmOutput = Value.GetResponseStream()
+            mstrmOutput = If(Value Is Nothing, Nothing, Value.GetResponseStream())
         End Set
     End Property
 

@@ -33,10 +33,16 @@ namespace Infragistics.Win.Misc
 
 		public DefaultableBoolean UseOsThemes { get; set; }
 
+		// The colours last taken from the appearance: an appearance colour set back to Empty
+		// resets only those, and leaves a colour set on the button itself.
+		private Color appliedForeColor, appliedBackColor;
+
 		private void OnAppearanceChanged(object sender, System.EventArgs e)
 		{
-			if (!appearance.ForeColor.IsEmpty) ForeColor = appearance.ForeColor;
-			if (!appearance.BackColor.IsEmpty) BackColor = appearance.BackColor;
+			if (!appearance.ForeColor.IsEmpty) ForeColor = appliedForeColor = appearance.ForeColor;
+			else if (!appliedForeColor.IsEmpty) { if (ForeColor == appliedForeColor) ResetForeColor(); appliedForeColor = Color.Empty; }
+			if (!appearance.BackColor.IsEmpty) BackColor = appliedBackColor = appearance.BackColor;
+			else if (!appliedBackColor.IsEmpty) { if (BackColor == appliedBackColor) ResetBackColor(); appliedBackColor = Color.Empty; }
 			TextAlign = appearance.TextAlignment;
 		}
 	}

@@ -84,6 +84,19 @@ Public Class CheckButtonTests
         Assert.False(Box.Visible)
         Assert.Equal(Color.White, picture.BackColor)
         Assert.Equal(Color.White, Part("cmdButton").BackColor)
+
+        ' With no normal colour set, unchecking gives the button its default colour back,
+        ' and leaves a colour set on the button itself.
+        Using plain As New Global.ctlCustomCheckButton.ctlCustomCheckButton()
+            plain.PressedButtonColour = Color.MediumOrchid
+            plain.TextColour = Color.Empty
+            plain.Controls("cmdButton").ForeColor = Color.Red
+            plain.IsChecked = True
+            Assert.Equal(Color.MediumOrchid, plain.Controls("cmdButton").BackColor)
+            plain.IsChecked = False
+            Assert.Equal(New Button().BackColor, plain.Controls("cmdButton").BackColor)
+            Assert.Equal(Color.Red, plain.Controls("cmdButton").ForeColor)
+        End Using
     End Sub
 
     <Fact>

@@ -136,6 +136,9 @@ Public Class BehaviourTests
             connection.Response = response
             Assert.True(connection.IsComplete)
         End Using
+        connection.Response = Nothing
+        Assert.Null(connection.Response)
+        Assert.False(connection.IsComplete)
         IO.File.Delete(file)
     End Sub
 
