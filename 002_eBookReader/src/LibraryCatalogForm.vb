@@ -13,12 +13,12 @@ Friend Class LibraryCatalogForm
     Private m_IsLoaded As Boolean
     Private m_Caption As String
 
-    <DllImport("kernel32.dll", EntryPoint:="ZeroMemory")> _
+    <DllImport("kernel32.dll", EntryPoint:="RtlZeroMemory")> _
     Public Shared Sub ZeroMemory(ByVal addr As IntPtr, ByVal size As IntPtr)
     End Sub
 
     <DllImport("user32.dll", EntryPoint:="DefWindowProc")> _
-    Public Shared Function DefWindowProc(ByVal hWnd As IntPtr, ByVal uMsg As System.Windows.Forms.Message, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+    Public Shared Function DefWindowProc(ByVal hWnd As IntPtr, ByVal uMsg As UInteger, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
     End Function
 
     ''' <summary>

@@ -31,7 +31,7 @@ Public Class clsPrintDialog
 
     Friend WriteOnly Property StartPage() As Integer
         Set(ByVal Value As Integer)
-            mintEndPage = Value
+            mintStartPage = Value
         End Set
     End Property
 

@@ -21,7 +21,7 @@ Public Class frmIMOCertificate
     Private _isDone As Boolean
 
     <DllImport("user32.dll", EntryPoint:="DefWindowProc")>
-    Public Shared Function DefWindowProc(hWnd As IntPtr, uMsg As System.Windows.Forms.Message, wParam As IntPtr, lParam As IntPtr) As IntPtr
+    Public Shared Function DefWindowProc(hWnd As IntPtr, uMsg As UInteger, wParam As IntPtr, lParam As IntPtr) As IntPtr
     End Function
 
     Private Declare Auto Function CloseGestureInfoHandle Lib "user32.dll" (ByVal p0 As IntPtr) As Boolean

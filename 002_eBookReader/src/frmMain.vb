@@ -31,12 +31,12 @@ Partial Public Class frmMain
     Private Declare Auto Function GetSystemMetrics Lib "user32.dll" _
         (ByVal nIndex As Integer) As Integer
 
-    <DllImport("kernel32.dll", EntryPoint:="ZeroMemory")>
+    <DllImport("kernel32.dll", EntryPoint:="RtlZeroMemory")>
     Public Shared Sub ZeroMemory(ByVal addr As IntPtr, ByVal size As IntPtr)
     End Sub
 
     <DllImport("user32.dll", EntryPoint:="DefWindowProc")>
-    Public Shared Function DefWindowProc(ByVal hWnd As IntPtr, ByVal uMsg As System.Windows.Forms.Message, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+    Public Shared Function DefWindowProc(ByVal hWnd As IntPtr, ByVal uMsg As UInteger, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
     End Function
 
     ''' <summary>

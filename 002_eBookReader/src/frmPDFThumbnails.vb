@@ -11,14 +11,14 @@ Public Class frmPDFThumbnails
     ''' </summary>
     Public Declare Function CreateStreamOnHGlobal Lib "ole32" _
       (ByVal hGlobal As IntPtr, ByVal fDeleteOnRelease As Boolean, _
-      ByRef ppstm As Runtime.InteropServices.ComTypes.IStream) As Long
+      ByRef ppstm As Runtime.InteropServices.ComTypes.IStream) As Integer
 
-    <DllImport("kernel32.dll", EntryPoint:="ZeroMemory")> _
+    <DllImport("kernel32.dll", EntryPoint:="RtlZeroMemory")> _
     Public Shared Sub ZeroMemory(ByVal addr As IntPtr, ByVal size As IntPtr)
     End Sub
 
     <DllImport("user32.dll", EntryPoint:="DefWindowProc")> _
-    Public Shared Function DefWindowProc(ByVal hWnd As IntPtr, ByVal uMsg As System.Windows.Forms.Message, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+    Public Shared Function DefWindowProc(ByVal hWnd As IntPtr, ByVal uMsg As UInteger, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
     End Function
 
     ''' <summary>

@@ -14,7 +14,7 @@ Public Class frmViewer
     ''' If hGlobal is IntPtr.Zero, OLE allocates the memory itself. With fDeleteOnRelease True,
     ''' releasing the last reference to the stream also frees that memory.
     ''' </summary>
-    Public Declare Function CreateStreamOnHGlobal Lib "ole32" (ByVal hGlobal As IntPtr, ByVal fDeleteOnRelease As Boolean, ByRef ppstm As IStream) As Long
+    Public Declare Function CreateStreamOnHGlobal Lib "ole32" (ByVal hGlobal As IntPtr, ByVal fDeleteOnRelease As Boolean, ByRef ppstm As IStream) As Integer
     Private m_Stream As System.Runtime.InteropServices.ComTypes.IStream
     Private m_StreamBuffer As Byte()
     Private m_ClipboardData As DataObject
@@ -133,7 +133,7 @@ Public Class frmViewer
 
     Friend WriteOnly Property ShowToolbar As Boolean
         Set(ByVal value As Boolean)
-            m_IsDocumentLoaded = value
+            ToolbarPanel.Visible = value
         End Set
     End Property
 

@@ -45,7 +45,7 @@ namespace Infragistics
 
 		// feature constants
 		internal const string FeatureName_UltraGanttView_TaskWorkingHourMode = "UltraGanttView_TaskWorkingHourMode";
-		internal const string FeatureName_UltraFormManager = "UltraGridWordWriter";
+		internal const string FeatureName_UltraFormManager = "UltraFormManager";
 		internal const string FeatureName_RuntimeDialogRestyling = "RuntimeDialogRestyling";
 		internal const string FeatureName_TimeSpanEditor = "TimeSpanEditor";
 

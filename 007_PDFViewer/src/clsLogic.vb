@@ -54,7 +54,7 @@ Public Class clsLogic
     ''' With fDeleteOnRelease True, releasing the stream frees hGlobal, so the caller must not
     ''' free that memory as well.
     ''' </summary>
-    Public Declare Function CreateStreamOnHGlobal Lib "ole32" (ByVal hGlobal As IntPtr, ByVal fDeleteOnRelease As Boolean, ByRef ppstm As System.Runtime.InteropServices.UCOMIStream) As Long
+    Public Declare Function CreateStreamOnHGlobal Lib "ole32" (ByVal hGlobal As IntPtr, ByVal fDeleteOnRelease As Boolean, ByRef ppstm As System.Runtime.InteropServices.UCOMIStream) As Integer
 
     ''' <summary>
     ''' Carries a node key and an action name out to the host.

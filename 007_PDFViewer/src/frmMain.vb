@@ -48,12 +48,12 @@ Public Class frmMain
     Private Shared Function GetForegroundWindow() As IntPtr
     End Function
 
-    <DllImport("kernel32.dll", EntryPoint:="ZeroMemory")>
+    <DllImport("kernel32.dll", EntryPoint:="RtlZeroMemory")>
     Public Shared Sub ZeroMemory(ByVal addr As IntPtr, ByVal size As IntPtr)
     End Sub
 
     <DllImport("user32", EntryPoint:="DefWindowProc")>
-    Public Shared Function DefWindowProc(ByVal hWnd As IntPtr, ByVal uMsg As System.Windows.Forms.Message, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+    Public Shared Function DefWindowProc(ByVal hWnd As IntPtr, ByVal uMsg As UInteger, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
     End Function
 
     <DllImport("user32", EntryPoint:="CloseGestureInfoHandle", CharSet:=CharSet.Auto, SetLastError:=True)>

@@ -21,6 +21,10 @@ Friend Module DisplayInterop
         <MarshalAs(UnmanagedType.LPStr)> ByVal lpOutput As String, ByVal lpInitData As IntPtr) As IntPtr
     End Function
 
+    <DllImport("gdi32.dll", EntryPoint:="DeleteDC")>
+    Public Function DeleteDC(ByVal hDC As IntPtr) As Boolean
+    End Function
+
     <DllImport("user32.dll", EntryPoint:="GetDC")>
     Public Function GetDC(ByVal hWnd As IntPtr) As IntPtr
     End Function
@@ -51,6 +55,7 @@ Friend Module DisplayInterop
             Dim h As IntPtr = InstanceHolder242.CreateDC(dev, dev, Nothing, IntPtr.Zero)
             Dim DReshorzres As Long = InstanceHolder243.GetDeviceCaps(h, DataTables.GetIntValue(19))
             Dim DResvertres As Long = InstanceHolder243.GetDeviceCaps(h, DataTables.GetIntValue(28))
+            DeleteDC(h)
 
             ratio = InstanceHolder244.Combine(DReshorzres, DResvertres)
 

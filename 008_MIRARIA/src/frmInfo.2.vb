@@ -108,7 +108,7 @@ Partial Public Class frmInfo
                             End If
 
                             For remaining As Integer = counter To EndArray
-                                Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 62819)
+                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 62819)
                             Next remaining
 
                             Exit For
@@ -128,7 +128,7 @@ Partial Public Class frmInfo
                             End If
 
                             For remaining As Integer = counter To EndArray
-                                Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 58267)
+                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 58267)
                             Next remaining
 
                             Exit For
@@ -148,7 +148,7 @@ Partial Public Class frmInfo
                             End If
 
                             For remaining As Integer = counter To EndArray
-                                Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 57757)
+                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 57757)
                             Next remaining
 
                             Exit For
@@ -215,7 +215,7 @@ Partial Public Class frmInfo
                             End If
 
                             For remaining As Integer = counter To EndArray
-                                Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 58432)
+                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 58432)
                             Next remaining
 
                             Exit For

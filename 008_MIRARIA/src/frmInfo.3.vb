@@ -157,6 +157,7 @@ Partial Public Class frmInfo
             InstanceHolder210.Run(Me)
             ResultsOwnerSetter.SetOwner(objForm, InstanceHolder211.GetValue(Me))
         Catch ex As Exception
+            MessageBox.Show(Me, ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 

@@ -86,6 +86,7 @@ Partial Public Class frmInfo
             PreviousText = myNewFile
             ReBuildSMSFiles(Me)
         Catch ex As Exception
+            MessageBox.Show(Me, ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 

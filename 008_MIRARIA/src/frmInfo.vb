@@ -147,7 +147,7 @@ Partial Public Class frmInfo
             End Select
 
             osInfo = Nothing
-            Return False
+            Return name <> ""
 
         Catch ex As Exception
             Return False

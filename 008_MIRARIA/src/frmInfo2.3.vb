@@ -101,7 +101,7 @@ Partial Public Class frmInfo2
             End Select
 
             OSver = Nothing
-            Return False
+            Return OSinfo <> ""
         Catch ex As Exception
             Return False
         End Try

@@ -64,7 +64,9 @@ Partial Public Class frmInfo2
         Dim pingable As Boolean
         Try
             errormsg = ""
-            Dim mypingreply As PingReply = New Ping().Send(nameOrAddress, 1000)
+            Dim pinger As New Ping()
+            Dim mypingreply As PingReply = pinger.Send(nameOrAddress, 1000)
+            pinger.Dispose()
 
             If mypingreply.Status = IPStatus.Success Then
                 pingable = True

@@ -83,7 +83,7 @@ Partial Public Class frmInfo2
         For iLine = 0 To iLastLine
             asFields = asLines(iLine).Split(","c)
 
-            If IsNumeric(Trim(asFields(0))) Then
+            If IsNumeric(Trim(asFields(0))) AndAlso UBound(asFields) > 0 Then
                 _pageIndex = CInt(Trim(asFields(0)))
                 iIndex = Array.FindIndex(_selectedIds, New Predicate(Of Integer)(AddressOf IsCurrentIndex))
 

@@ -166,6 +166,20 @@ Public Class ViewTests
     End Sub
 
     <Fact>
+    Public Sub ShowToolbarShowsOrHidesTheToolbarAndLeavesTheDocumentUnloaded()
+        Using viewer As New frmViewer()
+            viewer.ToolbarPanel = New Panel()
+            viewer.Controls.Add(viewer.ToolbarPanel)
+            viewer.Show()
+            viewer.ShowToolbar = False
+            Assert.False(viewer.ToolbarPanel.Visible)
+            viewer.ShowToolbar = True
+            Assert.True(viewer.ToolbarPanel.Visible)
+            Assert.False(viewer.IsDocumentLoaded)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub OpenButtonEndsTheApplication()
         ' The panel's form runs its own message loop on a thread of its own, so that the wait form the
         ' click makes (its timer running, never shown) goes with that thread's messages.
