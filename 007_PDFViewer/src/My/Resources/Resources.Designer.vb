@@ -44,175 +44,175 @@ Namespace My.Resources
             End Set
         End Property
 
-        Friend ReadOnly Property ResourceImage01() As System.Drawing.Bitmap
+        Friend ReadOnly Property ePrint() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("ePrint", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage02() As System.Drawing.Bitmap
+        Friend ReadOnly Property IMG_Download25() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("IMG_Download25", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage03() As System.Drawing.Bitmap
+        Friend ReadOnly Property IMG_Foot20_BIN() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("IMG_Foot20_BIN", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage04() As System.Drawing.Bitmap
+        Friend ReadOnly Property IMG_Foot20_ZOOM() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("IMG_Foot20_ZOOM", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage05() As System.Drawing.Bitmap
+        Friend ReadOnly Property IMG_Foot25_BIN() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("IMG_Foot25_BIN", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage06() As System.Drawing.Bitmap
+        Friend ReadOnly Property IMG_Foot50_ZOOM() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("IMG_Foot50_ZOOM", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage07() As System.Drawing.Bitmap
+        Friend ReadOnly Property IMG_Heading50_ZOOM() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("IMG_Heading50_ZOOM", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage08() As System.Drawing.Bitmap
+        Friend ReadOnly Property IMG_TouchScreenModePNG_Inactive() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("IMG_TouchScreenModePNG_Inactive", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage09() As System.Drawing.Bitmap
+        Friend ReadOnly Property IMG_Zoom30() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("IMG_Zoom30", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage10() As System.Drawing.Bitmap
+        Friend ReadOnly Property Img_BackNext_pale20() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Img_BackNext_pale20", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage11() As System.Drawing.Bitmap
+        Friend ReadOnly Property Img_BackNext_pale25() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Img_BackNext_pale25", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage12() As System.Drawing.Bitmap
+        Friend ReadOnly Property img_bookmarks() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("img_bookmarks", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage13() As System.Drawing.Bitmap
+        Friend ReadOnly Property img_close() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("img_close", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage14() As System.Drawing.Bitmap
+        Friend ReadOnly Property img_contents() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("img_contents", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage15() As System.Drawing.Bitmap
+        Friend ReadOnly Property img_help() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("img_help", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage16() As System.Drawing.Bitmap
+        Friend ReadOnly Property img_next() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("img_next", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage17() As System.Drawing.Bitmap
+        Friend ReadOnly Property img_pin_icon() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("img_pin_icon", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage18() As System.Drawing.Bitmap
+        Friend ReadOnly Property img_print() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("img_print", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage19() As System.Drawing.Bitmap
+        Friend ReadOnly Property img_prior() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("img_prior", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage20() As System.Drawing.Bitmap
+        Friend ReadOnly Property img_searchtag() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("img_searchtag", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage21() As System.Drawing.Bitmap
+        Friend ReadOnly Property img_zoomin() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("img_zoomin", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage22() As System.Drawing.Bitmap
+        Friend ReadOnly Property img_zoomout() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("img_zoomout", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage23() As System.Drawing.Bitmap
+        Friend ReadOnly Property imgNotes() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("imgNotes", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage24() As System.Drawing.Bitmap
+        Friend ReadOnly Property Img_SearchIcon() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Img_SearchIcon", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property ResourceImage25() As System.Drawing.Bitmap
+        Friend ReadOnly Property imgn() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("imgn", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
