@@ -57,7 +57,7 @@ Public Class frmMain
     End Function
 
     <DllImport("user32", EntryPoint:="CloseGestureInfoHandle", CharSet:=CharSet.Auto, SetLastError:=True)>
-    Private Shared Function CloseGestureInfoHandle(ByVal p0 As IntPtr) As Boolean
+    Private Shared Function CloseGestureInfoHandle(ByVal hGestureInfo As IntPtr) As Boolean
     End Function
 
 #End Region
