@@ -19,7 +19,7 @@ Public Class clsPrintDialog
     Private iPlanNumberOfPagesPerLayout As Integer
     Private strPlanPrinterName As String
     Private PrintDialogResult As System.Windows.Forms.DialogResult
-    Private Shadows bIsCancel As Boolean
+    Private bIsCancel As Boolean
     Private bDialogAlreadyOpen As Boolean
     Private PDFPrinterName() As String
     Private PDFPrinterNo() As String
