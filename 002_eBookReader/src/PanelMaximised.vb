@@ -19,7 +19,7 @@ Public Class PanelMaximised
     Friend Event CloseRequested As CloseRequestedHandler
 
     Private sPrevSelectedTag As String
-    Private mbIsNormal As Boolean = False
+    Private mbIsMaximised As Boolean = False
     Private mbDrop_Enabled As Boolean = False
     Private mbPanelClicked As Boolean = False
 
@@ -29,14 +29,14 @@ Public Class PanelMaximised
     ''' </summary>
     Friend ReadOnly Property IsMaximised() As Boolean
         Get
-            Return mbIsNormal
+            Return mbIsMaximised
         End Get
 
     End Property
 
     Friend WriteOnly Property AllowRestore() As Boolean
         Set(ByVal value As Boolean)
-            mbIsNormal = value
+            mbIsMaximised = value
         End Set
     End Property
 
@@ -56,25 +56,25 @@ Public Class PanelMaximised
     ''' One handler serves the minimise button, the control itself and three inner panels. Clicking
     ''' any of them raises MaximiseRequested with Me as sender, not the clicked control.
     ''' </summary>
-    Private Sub MaximiseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinimiseButton.Click, MyBase.Click, OverlayPanel.Click, GridPanel.Click, LeftPanel.Click
+    Private Sub MinimiseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinimiseButton.Click, MyBase.Click, OverlayPanel.Click, GridPanel.Click, LeftPanel.Click
         mbPanelClicked = True
         RaiseEvent MaximiseRequested(Me, e)
 
 
     End Sub
-    Private Sub pbOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LogoImage.Click
+    Private Sub LogoImage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LogoImage.Click
         'top button
     End Sub
 
 
-    Private Sub pbAdd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CoverImage.Click
+    Private Sub CoverImage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CoverImage.Click
 
     End Sub
 
-    Private Sub pbOpen_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles LogoImage.MouseHover
+    Private Sub LogoImage_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles LogoImage.MouseHover
         LogoImage.Cursor = Cursors.Hand
     End Sub
-    Private Sub pbAdd_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles CoverImage.MouseHover
+    Private Sub CoverImage_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles CoverImage.MouseHover
         CoverImage.Cursor = Cursors.Hand
     End Sub
 
@@ -82,18 +82,18 @@ Public Class PanelMaximised
     ''' MaximiseRequested is raised first with ShareButton as sender, then CloseRequested with Me.
     ''' Listeners always see them in that order.
     ''' </summary>
-    Private Sub btnCheckForUpgrades_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShareButton.Click
+    Private Sub ShareButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShareButton.Click
         mbPanelClicked = True
         RaiseEvent MaximiseRequested(ShareButton, e)
 
         RaiseEvent CloseRequested(Me, e)
     End Sub
 
-    Private Sub tsmiDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click
+    Private Sub OpenMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click
 
     End Sub
 
-    Private Sub tsmiProperties_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMenuItem.Click
+    Private Sub DeleteMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMenuItem.Click
 
     End Sub
 
@@ -112,11 +112,11 @@ Public Class PanelMaximised
         RaiseEvent MaximiseRequested(MinimiseButton, e)
 
     End Sub
-    Private Sub lvMenu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FileList.Click
+    Private Sub FileList_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FileList.Click
 
     End Sub
 
-    Private Sub lvMenu_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles FileList.MouseDoubleClick
+    Private Sub FileList_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles FileList.MouseDoubleClick
 
     End Sub
 
@@ -134,7 +134,7 @@ Public Class PanelMaximised
 
     End Sub
 
-    Private Sub Command_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles FontButton.Click
+    Private Sub FontButton_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles FontButton.Click
 
 
     End Sub
@@ -143,7 +143,7 @@ Public Class PanelMaximised
 
     End Sub
 
-    Private Sub lvMenu_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles FileList.Resize
+    Private Sub FileList_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles FileList.Resize
         Try
         Catch ex As Exception
 
