@@ -2,8 +2,8 @@ Imports System.Windows.Forms
 Imports L_Resources
 Imports L_Functions
 ''' <summary>
-''' Collapsed panel with toolbar and buttons. Logo clicks and toolbar drop-downs are passed outward
-''' through ToolDropdownOpening.
+''' Collapsed panel with toolbar and buttons. Thumbnail clicks and toolbar drop-downs are passed
+''' outward through ToolDropdownOpening.
 ''' </summary>
 Public Class PanelNormal
 
@@ -17,27 +17,27 @@ Public Class PanelNormal
 
 
     Private mblnIsMaxed As Boolean = False
-    Private mblnIsMinimized As Boolean = False
+    Private mblnAllowEditing As Boolean = False
     Private mbMenuClicked As Boolean = False
 
 
-    Private Sub lbMenu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles StatusLabel.Click
+    Private Sub StatusLabel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles StatusLabel.Click
 
         RaiseEvent ItemClicked(StatusLabel, e)
 
     End Sub
-    Private Sub CloseAppButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.Click
+    Private Sub OpenButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.Click
         Dim startwait As New frmWait
         ' Application.Exit closes every form of the application, not only the one holding this
         ' panel.
         Application.Exit()
     End Sub
 
-    Private Sub MinAppButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton.Click
+    Private Sub PrintButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton.Click
 
     End Sub
 
-    Private Sub pbLogo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Thumbnail.Click
+    Private Sub Thumbnail_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Thumbnail.Click
         ' The event carries no sender and drop-down arguments built for no tool. Handlers must not
         ' rely on either.
         RaiseEvent ToolDropdownOpening(Nothing, New Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs(Nothing))
@@ -45,7 +45,7 @@ Public Class PanelNormal
     End Sub
 
 
-    Private Sub lbMenu_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles StatusLabel.MouseHover
+    Private Sub StatusLabel_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles StatusLabel.MouseHover
         If Not mbMenuClicked Then
             ChangeFont(StatusLabel, gcolourCurrentPanel)
         Else
@@ -53,45 +53,45 @@ Public Class PanelNormal
         End If
     End Sub
 
-    Private Sub lbMenu_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles StatusLabel.MouseLeave
+    Private Sub StatusLabel_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles StatusLabel.MouseLeave
         ChangeFont(StatusLabel, gcolourCurrentPanel)
     End Sub
 
-    Private Sub pbLogo_MouseHover(ByVal sender As Object, ByVal e As Infragistics.Win.UIElementEventArgs)
+    Private Sub Thumbnail_MouseHover(ByVal sender As Object, ByVal e As Infragistics.Win.UIElementEventArgs)
         Thumbnail.Enabled = True
         Me.Cursor = Cursors.Hand
     End Sub
 
-    Private Sub pbLogo_MouseLeave(ByVal sender As Object, ByVal e As Infragistics.Win.UIElementEventArgs)
+    Private Sub Thumbnail_MouseLeave(ByVal sender As Object, ByVal e As Infragistics.Win.UIElementEventArgs)
         Thumbnail.Enabled = True
     End Sub
 
 
-    Private Sub CloseAppButton_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.MouseHover
+    Private Sub OpenButton_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.MouseHover
         OpenButton.Cursor = Cursors.Hand
     End Sub
 
-    Private Sub MinAppButton_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton.MouseHover
+    Private Sub PrintButton_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton.MouseHover
         PrintButton.Cursor = Cursors.Hand
     End Sub
 
-    Private Sub MaxAppButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+    Private Sub SaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
 
     End Sub
 
-    Private Sub MaxAppButton_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.MouseHover
+    Private Sub SaveButton_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.MouseHover
         SaveButton.Cursor = Cursors.Hand
     End Sub
 
-    Private Sub ToolBar_Dropdown(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs) Handles ToolbarsManager.BeforeToolDropdown
+    Private Sub ToolbarsManager_BeforeToolDropdown(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs) Handles ToolbarsManager.BeforeToolDropdown
         ' The incoming arguments are discarded and replaced with empty ones, so listeners get the
-        ' same values as from a logo click.
+        ' same values as from a thumbnail click.
         RaiseEvent ToolDropdownOpening(Nothing, New Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs(Nothing))
     End Sub
 
     Friend WriteOnly Property AllowEditing() As Boolean
         Set(ByVal value As Boolean)
-            mblnIsMinimized = value
+            mblnAllowEditing = value
         End Set
     End Property
 
@@ -114,12 +114,12 @@ Public Class PanelNormal
         ' InvalidCastException.
         For Each li As Infragistics.Win.UltraWinToolbars.ButtonToolBase In ToolbarsManager.Toolbars("tlbMain").Tools
             li.SharedProps.Width = width
-            CType(li, Infragistics.Win.UltraWinToolbars.ButtonToolBase).Appearance.Height = height
+            li.Appearance.Height = height
         Next
     End Sub
 
 
-    Private Sub DragEnter_Event(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragEnter
+    Private Sub PanelNormal_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragEnter
         ' Only file drops get the Copy effect. For any other data the effect is left as it was.
         If (e.Data.GetDataPresent(DataFormats.FileDrop)) Then
             e.Effect = DragDropEffects.Copy
