@@ -2,15 +2,15 @@ Public Class frmWait
 
     Private lIncrement As Integer = 0
     Private lOuter As Integer = 0
-    Private sFile As String = ""
+    Private sStatusText As String = ""
 
     Private bCancel As Boolean = False
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+    Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         bCancel = True
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PollTimer.Tick
+    Private Sub PollTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PollTimer.Tick
 
         ' When the count reaches lOuter it wraps to zero, so the bar cycles instead of stopping.
         ' For example, lOuter 3 gives 1, 2, 3, 1, 2, 3.
@@ -46,10 +46,10 @@ Public Class frmWait
 
     Friend Property StatusText() As String
         Get
-            Return sFile
+            Return sStatusText
         End Get
         Set(ByVal value As String)
-            sFile = value
+            sStatusText = value
         End Set
     End Property
 End Class
