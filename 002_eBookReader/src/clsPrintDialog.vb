@@ -4,29 +4,29 @@
 ''' </summary>
 Public Class clsPrintDialog
     Private mfrmMain As frmMain
-    Private mclsLog As ReaderItem
-    Private mblnAuthenticationRequired As Boolean
+    Private mclsDocument As ReaderItem
+    Private mblnPrintToFile As Boolean
 
 
     Private mfrmPrintDialog As frmPrintDialog
-    Private mstrPassword  As String
+    Private mstrPrinterName  As String
     Private mintStartPage  As Integer
     Private mintEndPage  As Integer
     Private mintStep  As Integer
-    Private mstrPrinterFileName  As String
+    Private mstrTitle  As String
 
     Private mstrSelectedPrinter As String
-    Private mstrCurrentDefaultPrinter As String
-    Private mintCopies As Integer
-    Private mintOrientation As Integer
+    Private mstrDestination As String
+    Private mintToPage As Integer
+    Private mintScale As Integer
     Private mintScreen As Integer
-    Private mstrBookName As String
+    Private mstrStatusText As String
 
     Private mdlgresult As System.Windows.Forms.DialogResult
-    Private mblnResetDialog As Boolean
+    Private mblnIsPrintable As Boolean
     Private mstrSaveDefaultPrinter As String
     Private mstrPrinterList() As String
-    Private mblnCheck As Boolean
+    Private mblnCollateCopies As Boolean
 
 
     Friend WriteOnly Property StartPage() As Integer
@@ -46,7 +46,7 @@ Public Class clsPrintDialog
 
     Friend WriteOnly Property PrinterName() As String
         Set(ByVal Value As String)
-            mstrPassword = Value
+            mstrPrinterName = Value
         End Set
     End Property
 
@@ -64,27 +64,27 @@ Public Class clsPrintDialog
 
     Friend Property Document() As ReaderItem
         Get
-            Return mclsLog
+            Return mclsDocument
         End Get
         Set(ByVal value As ReaderItem)
-            mclsLog = value
+            mclsDocument = value
         End Set
     End Property
 
     Friend Property Title() As String
         Get
-            Return mstrPrinterFileName
+            Return mstrTitle
 
         End Get
         Set(ByVal value As String)
-            mstrPrinterFileName = value
+            mstrTitle = value
 
         End Set
     End Property
 
     Friend ReadOnly Property StatusText() As String
         Get
-            Return mstrBookName
+            Return mstrStatusText
         End Get
 
     End Property
@@ -113,28 +113,28 @@ Public Class clsPrintDialog
     ''' </summary>
     Friend Property ToPage() As Integer
         Get
-            Return mintCopies
+            Return mintToPage
         End Get
         Set(ByVal value As Integer)
-            mintCopies = value
+            mintToPage = value
         End Set
     End Property
 
     Friend Property Scale() As Integer
         Get
-            Return mintOrientation
+            Return mintScale
         End Get
         Set(ByVal value As Integer)
-            mintOrientation = value
+            mintScale = value
         End Set
     End Property
 
     Friend Property Destination() As String
         Get
-            Return mstrCurrentDefaultPrinter
+            Return mstrDestination
         End Get
         Set(ByVal value As String)
-            mstrCurrentDefaultPrinter = value
+            mstrDestination = value
         End Set
     End Property
 
@@ -149,22 +149,22 @@ Public Class clsPrintDialog
     ''' </summary>
     Friend ReadOnly Property IsPrintable() As Boolean
         Get
-            Return mblnResetDialog
+            Return mblnIsPrintable
         End Get
     End Property
 
     Friend WriteOnly Property PrintToFile() As Boolean
         Set(ByVal value As Boolean)
-            mblnAuthenticationRequired = value
+            mblnPrintToFile = value
         End Set
     End Property
 
     Friend Property CollateCopies() As Boolean
         Get
-            Return mblnCheck
+            Return mblnCollateCopies
         End Get
         Set(ByVal value As Boolean)
-            mblnCheck = value
+            mblnCollateCopies = value
         End Set
     End Property
 
