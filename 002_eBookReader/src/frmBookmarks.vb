@@ -1,9 +1,9 @@
 Partial Public Class frmBookmarks
 
 
-    Private mstrBookmarkID As String
-    Private mstrOldBookmarkName As String
-    Private mDataTableFillcbSelect As DataTable
+    Private mstrBookTitle As String
+    Private mstrBookPath As String
+    Private mBookmarkTable As DataTable
 
 
     ''' <summary>
@@ -11,24 +11,24 @@ Partial Public Class frmBookmarks
     ''' </summary>
     Friend WriteOnly Property BookmarkTable() As DataTable
         Set(ByVal value As DataTable)
-            mDataTableFillcbSelect = value
+            mBookmarkTable = value
         End Set
     End Property
 
     Friend Property BookTitle() As String
         Get
-            Return mstrBookmarkID
+            Return mstrBookTitle
         End Get
         Set(ByVal value As String)
-            mstrBookmarkID = value
+            mstrBookTitle = value
         End Set
     End Property
     Friend Property BookPath() As String
         Get
-            Return mstrOldBookmarkName
+            Return mstrBookPath
         End Get
         Set(ByVal value As String)
-            mstrOldBookmarkName = value
+            mstrBookPath = value
         End Set
     End Property
 

@@ -1,47 +1,47 @@
 Public Class frmEmailOptions
 
 #Region "Variables"
-    Private lpi_ModuleCode As Long
-    Private lpi_ModuleLevel As Integer
-    Private lpi_ModuleSub As Long
-    Private lpc_ModuleDescription As String
+    Private lpi_AttachmentSize As Long
+    Private lpi_AttachmentCount As Integer
+    Private lpi_TotalSize As Long
+    Private lpc_RecipientAddress As String
     Private lpb_IsQuiz As Boolean
-    Private lpa_Profiles() As String
+    Private lpa_Attachments() As String
 
     ''' <summary>
-    ''' Write-only; stored in lpi_ModuleCode, which no property returns.
+    ''' Write-only; stored in lpi_AttachmentSize, which no property returns.
     ''' </summary>
     Friend WriteOnly Property AttachmentSize() As Long
         Set(value As Long)
-            lpi_ModuleCode = value
+            lpi_AttachmentSize = value
         End Set
     End Property
 
     Friend Property RecipientAddress() As String
         Get
-            Return lpc_ModuleDescription
+            Return lpc_RecipientAddress
 
         End Get
         Set(value As String)
-            lpc_ModuleDescription = value
+            lpc_RecipientAddress = value
 
         End Set
 
     End Property
 
     ''' <summary>
-    ''' Returns lpi_ModuleLevel, 0 until assigned.
+    ''' Returns lpi_AttachmentCount, 0 until assigned.
     ''' </summary>
     Friend ReadOnly Property AttachmentCount() As Integer
         Get
-            Return lpi_ModuleLevel
+            Return lpi_AttachmentCount
 
         End Get
     End Property
 
     Friend ReadOnly Property TotalSize() As Long
         Get
-            Return lpi_ModuleSub
+            Return lpi_TotalSize
 
         End Get
     End Property
@@ -52,11 +52,11 @@ Public Class frmEmailOptions
     ''' </summary>
     Friend Property Attachments() As String()
         Get
-            Return lpa_Profiles
+            Return lpa_Attachments
 
         End Get
         Set(value As String())
-            lpa_Profiles = value
+            lpa_Attachments = value
 
         End Set
 

@@ -7,10 +7,10 @@ Partial Public Class frmListOfBooks
 #Region " Variable "
     Private lgFormWidth As Single
     Private gXmlPath As String
-    Private mybooklist As ReaderItem
-    Private dicPreviewbook As SortedList
-    Private gstrTitleText As String
-    Private gImagePath As String
+    Private mySelectedBook As ReaderItem
+    Private dicBookEntries As SortedList
+    Private gstrFilePath As String
+    Private gSortKey As String
     Private bShowLoadingIndicator As Boolean
     Private bShowSortOptions As Boolean
     Private bShowCover As Boolean
@@ -38,7 +38,7 @@ Partial Public Class frmListOfBooks
 
     Friend WriteOnly Property SelectedBook() As ReaderItem
         Set(ByVal value As ReaderItem)
-            mybooklist = value
+            mySelectedBook = value
         End Set
     End Property
     ''' <summary>
@@ -47,25 +47,25 @@ Partial Public Class frmListOfBooks
     ''' </summary>
     Friend WriteOnly Property BookEntries() As SortedList
         Set(ByVal value As SortedList)
-            dicPreviewbook = value
+            dicBookEntries = value
         End Set
     End Property
 
     ''' <summary>
-    ''' The path is kept in gstrTitleText.
+    ''' The path is kept in gstrFilePath.
     ''' </summary>
     Friend WriteOnly Property FilePath() As String
         Set(ByVal value As String)
-            gstrTitleText = value
+            gstrFilePath = value
         End Set
     End Property
 
     ''' <summary>
-    ''' The sort key is kept in gImagePath.
+    ''' The sort key is kept in gSortKey.
     ''' </summary>
     Friend WriteOnly Property SortKey() As String
         Set(ByVal value As String)
-            gImagePath = value
+            gSortKey = value
         End Set
     End Property
 
