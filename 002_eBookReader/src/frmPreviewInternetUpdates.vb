@@ -7,13 +7,13 @@ Partial Public Class frmPreviewInternetUpdates
     Dim All_Done As Boolean
     Dim LastCheckedForUpdates As Boolean
     Dim StartTime As Date
-    Dim canceledDownLoad As Boolean
+    Dim refreshing As Boolean
     ''' <summary>
-    ''' Write-only: the value is stored in canceledDownLoad and nothing else changes.
+    ''' Write-only: the value is stored in refreshing and nothing else changes.
     ''' </summary>
     Friend WriteOnly Property IsRefreshing() As Boolean
         Set(ByVal value As Boolean)
-            canceledDownLoad = value
+            refreshing = value
         End Set
     End Property
     ''' <summary>

@@ -4,8 +4,8 @@ Imports C1.C1Zip
 Public Class frmPreviewListOfBooks
 
     Private _useFolderInZipFile As Boolean
-    Private _inputEP As ReaderItem
-    Private _blnIsAdvanced As Boolean
+    Private _selectedBook As ReaderItem
+    Private _showPreview As Boolean
     Private _publicationListingPath As String
     Private _urlVersionNotValid As Boolean
     Private _hasChanges As Boolean
@@ -13,11 +13,11 @@ Public Class frmPreviewListOfBooks
     Private _zoomEventActive As Boolean
 
     ''' <summary>
-    ''' Write-only, so only this form reads the mode back, through _blnIsAdvanced.
+    ''' Write-only, so only this form reads the mode back, through _showPreview.
     ''' </summary>
     Friend WriteOnly Property ShowPreview As Boolean
         Set(value As Boolean)
-            _blnIsAdvanced = value
+            _showPreview = value
         End Set
     End Property
 
@@ -26,10 +26,10 @@ Public Class frmPreviewListOfBooks
     ''' </summary>
     Friend Property SelectedBook As ReaderItem
         Get
-            Return _inputEP
+            Return _selectedBook
         End Get
         Set(value As ReaderItem)
-            _inputEP = value
+            _selectedBook = value
         End Set
     End Property
 End Class

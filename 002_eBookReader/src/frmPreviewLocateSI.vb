@@ -2,8 +2,8 @@ Imports Infragistics.Win.UltraWinGrid
 
 Public Class frmPreviewLocateSI
 
-    Private _inputEP As ReaderItem
-    Private _blnIsAdvanced As Boolean
+    Private _selectedBook As ReaderItem
+    Private _isFiltered As Boolean
     Private _publicationListingPath As String
     Private _urlVersionNotValid As Boolean
     Private _hasChanges As Boolean
@@ -11,11 +11,11 @@ Public Class frmPreviewLocateSI
     Private _zoomEventActive As Boolean
 
     ''' <summary>
-    ''' Write-only; the flag is stored in _blnIsAdvanced and only this form reads it back.
+    ''' Write-only; the flag is stored in _isFiltered and only this form reads it back.
     ''' </summary>
     Friend WriteOnly Property IsFiltered As Boolean
         Set(value As Boolean)
-            _blnIsAdvanced = value
+            _isFiltered = value
         End Set
     End Property
 
@@ -24,10 +24,10 @@ Public Class frmPreviewLocateSI
     ''' </summary>
     Friend Property SelectedBook As ReaderItem
         Get
-            Return _inputEP
+            Return _selectedBook
         End Get
         Set(value As ReaderItem)
-            _inputEP = value
+            _selectedBook = value
         End Set
     End Property
 
