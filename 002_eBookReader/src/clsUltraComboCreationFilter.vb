@@ -39,7 +39,7 @@ Public Class clsUltraComboCreationFilter
         Dim editorTextWithButton As Infragistics.Win.EditorWithComboUIElement
         Dim ButtonAreaUIElement As Infragistics.Win.ButtonAreaUIElement
         Dim buttonInteriorElement As Infragistics.Win.ButtonInteriorUIElement
-        Dim NumberSignColumnHeaderUIElement As Infragistics.Win.UltraWinGrid.ColumnHeaderUIElement
+        Dim columnHeaderElement As Infragistics.Win.UltraWinGrid.ColumnHeaderUIElement
         Dim scrollBarUiElement As Infragistics.Win.UltraWinScrollBar.ScrollBarUIElement
 
         'Appearence Corrections in UltraCombo
@@ -49,7 +49,7 @@ Public Class clsUltraComboCreationFilter
             ' Only TextInfo sizing carries a font, so other sizing types are left alone; the font
             ' family is kept and only the size changes.
             If TypeOf ComboBoxUIElement.SizingInfo Is TextInfo Then
-                DirectCast(ComboBoxUIElement.SizingInfo, TextInfo).Font = New Drawing.Font(DirectCast(ComboBoxUIElement.SizingInfo, TextInfo).Font.Name, CType(Me.flFontSize, Single))
+                DirectCast(ComboBoxUIElement.SizingInfo, TextInfo).Font = New Drawing.Font(DirectCast(ComboBoxUIElement.SizingInfo, TextInfo).Font.Name, Me.flFontSize)
             End If
         ElseIf True = TypeOf parent Is Infragistics.Win.EditorWithComboUIElement Then
             editorTextWithButton = DirectCast(parent, Infragistics.Win.EditorWithComboUIElement)
@@ -65,35 +65,35 @@ Public Class clsUltraComboCreationFilter
                 If True = TypeOf parent.ContainingElement.ContainingElement Is RowUIElement Then
                     parentRowUIElement = DirectCast(parent.ContainingElement.ContainingElement, RowUIElement)
                     If TypeOf parentRowUIElement.SizingInfo Is TextInfo Then
-                        DirectCast(parentRowUIElement.SizingInfo, TextInfo).Font = New Drawing.Font(DirectCast(parentRowUIElement.SizingInfo, TextInfo).Font.Name, CType(Me.flFontSize, Single))
+                        DirectCast(parentRowUIElement.SizingInfo, TextInfo).Font = New Drawing.Font(DirectCast(parentRowUIElement.SizingInfo, TextInfo).Font.Name, Me.flFontSize)
                     End If
                 ElseIf True = TypeOf parent.ContainingElement.ContainingElement Is CellUIElement Then
                     'Replace Font Size of Cell 
                     parentCellUIElement = DirectCast(parent.ContainingElement.ContainingElement, CellUIElement)
                     If TypeOf parentCellUIElement.SizingInfo Is TextInfo Then
-                        DirectCast(parentCellUIElement.SizingInfo, TextInfo).Font = New Drawing.Font(DirectCast(parentCellUIElement.SizingInfo, TextInfo).Font.Name, CType(Me.flFontSize, Single))
+                        DirectCast(parentCellUIElement.SizingInfo, TextInfo).Font = New Drawing.Font(DirectCast(parentCellUIElement.SizingInfo, TextInfo).Font.Name, Me.flFontSize)
                     End If
                 ElseIf True = TypeOf parent.ContainingElement.ContainingElement.ContainingElement Is ColumnHeaderUIElement Then
-                    NumberSignColumnHeaderUIElement = DirectCast(parent.ContainingElement.ContainingElement.ContainingElement, ColumnHeaderUIElement)
-                    If TypeOf NumberSignColumnHeaderUIElement.SizingInfo Is TextInfo AndAlso TypeOf NumberSignColumnHeaderUIElement.Column Is UltraGridColumn Then
-                        Dim column As UltraGridColumn = CType(NumberSignColumnHeaderUIElement.Column, UltraGridColumn)
+                    columnHeaderElement = DirectCast(parent.ContainingElement.ContainingElement.ContainingElement, ColumnHeaderUIElement)
+                    If TypeOf columnHeaderElement.SizingInfo Is TextInfo AndAlso TypeOf columnHeaderElement.Column Is UltraGridColumn Then
+                        Dim column As UltraGridColumn = columnHeaderElement.Column
                         'Replace Font Size of Cell Header
                         If TypeOf column.Header Is Infragistics.Win.UltraWinGrid.UltraGridHeader Then
                             ' The appearance is changed and then written back to the column, so
                             ' the column's CellAppearance holds the new size.
                             Dim ultraGridAppearance As Infragistics.Win.Appearance = column.CellAppearance
-                            ultraGridAppearance.FontData.SizeInPoints = CType(Me.flFontSize, Single)
+                            ultraGridAppearance.FontData.SizeInPoints = Me.flFontSize
                             column.CellAppearance = ultraGridAppearance
                         End If
                     End If
                 ElseIf True = TypeOf parent.ContainingElement.ContainingElement.ContainingElement.ContainingElement Is ColumnHeaderUIElement Then
-                    NumberSignColumnHeaderUIElement = DirectCast(parent.ContainingElement.ContainingElement.ContainingElement.ContainingElement, ColumnHeaderUIElement)
-                    If TypeOf NumberSignColumnHeaderUIElement.SizingInfo Is TextInfo AndAlso TypeOf NumberSignColumnHeaderUIElement.Column Is UltraGridColumn Then
-                        Dim column As UltraGridColumn = CType(NumberSignColumnHeaderUIElement.Column, UltraGridColumn)
+                    columnHeaderElement = DirectCast(parent.ContainingElement.ContainingElement.ContainingElement.ContainingElement, ColumnHeaderUIElement)
+                    If TypeOf columnHeaderElement.SizingInfo Is TextInfo AndAlso TypeOf columnHeaderElement.Column Is UltraGridColumn Then
+                        Dim column As UltraGridColumn = columnHeaderElement.Column
                         'Replace Font Size of Cell Header
                         If TypeOf column.Header Is Infragistics.Win.UltraWinGrid.UltraGridHeader Then
                             Dim ultraGridAppearance As Infragistics.Win.Appearance = column.CellAppearance
-                            ultraGridAppearance.FontData.SizeInPoints = CType(Me.flFontSize, Single)
+                            ultraGridAppearance.FontData.SizeInPoints = Me.flFontSize
                             column.CellAppearance = ultraGridAppearance
                         End If
                     End If
