@@ -20,7 +20,6 @@ Public Class clsComboToolCreationFilter
     Function BeforeCreateChildElements(ByVal parent As Infragistics.Win.UIElement) As Boolean Implements Infragistics.Win.IUIElementCreationFilter.BeforeCreateChildElements
         Dim myLabelAppearence As New Infragistics.Win.Appearance
         Dim myComboElement As Infragistics.Win.EditorWithComboUIElement
-        Dim myTextBoxElement As Infragistics.Win.EditorWithTextUIElement
 
         If True = TypeOf parent Is Infragistics.Win.EditorWithComboUIElement Then
             myComboElement = DirectCast(parent, Infragistics.Win.EditorWithComboUIElement)
