@@ -24,5 +24,5 @@ Public Class frmIMOCertificate
     Public Shared Function DefWindowProc(hWnd As IntPtr, uMsg As UInteger, wParam As IntPtr, lParam As IntPtr) As IntPtr
     End Function
 
-    Private Declare Auto Function CloseGestureInfoHandle Lib "user32.dll" (ByVal p0 As IntPtr) As Boolean
+    Private Declare Auto Function CloseGestureInfoHandle Lib "user32.dll" (ByVal hGestureInfo As IntPtr) As Boolean
 End Class
