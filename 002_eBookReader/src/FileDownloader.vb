@@ -12,7 +12,7 @@ Public Class FileDownloader
     ''' The size of the download being processed. This should be increased or decreased
     ''' based on the speed that the connection is best suited to.
     ''' </summary>
-    Private Const mintBufferSize As Integer = 1024      '0x400
+    Private Const mintBufferSize As Integer = 1024
 
     ''' <summary>
     ''' Determines whether or not the download should be cancelled. Set this
