@@ -58,13 +58,13 @@ namespace XpdfViewer {
       // under the lock and only while m_ConnectionPoint is null, so it never discards a list that
       // still holds advised sinks.
       IConnectionPoint pCP;
-      // These sixteen bytes select the outgoing interface whose connection point is requested. Any
-      // other value makes FindConnectionPoint throw, and then no handler can attach.
-      Guid g = new Guid(new byte[] { 0xA0, 0x59, 0x77, 0x1C, 0x54, 0x22, 0xD7, 0x11, 0xBD, 0x2E, 0x08, 0x00, 0x46, 0x08, 0xC3, 0x18 });
+      // The IID of IXpdfViewerEvents selects the outgoing interface whose connection point is
+      // requested. Any other value makes FindConnectionPoint throw, and then no handler can attach.
+      Guid g = typeof(IXpdfViewerEvents).GUID;
       // A failure here surfaces as a COMException from the add method that triggered Init.
       // m_ConnectionPoint then stays null, so the next add tries the lookup again.
       m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-      m_ConnectionPoint = (IConnectionPoint) pCP;
+      m_ConnectionPoint = pCP;
       // A fresh list is created each time. Any earlier list was set to null in the same step that
       // released the connection point.
       m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -108,15 +108,15 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             // Delegate equality compares target and method, so a newly created handler for the
             // same method and object matches. The usage example in the class summary relies on
             // this.
             if (aIXpdfViewerEvents_SinkHelper.m_pageChangeDelegate != null && aIXpdfViewerEvents_SinkHelper.m_pageChangeDelegate.Equals(Delegate)) {
               // The helper leaves the list before Unadvise runs, so if Unadvise throws, the list
               // no longer holds it.
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               // aCnt is the count before RemoveAt, so 1 means the list is now empty. The
               // connection point is then released and both fields are cleared, which makes the
@@ -161,10 +161,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_midPageChangeDelegate != null && aIXpdfViewerEvents_SinkHelper.m_midPageChangeDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -202,10 +202,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_KeyDownDelegate != null && aIXpdfViewerEvents_SinkHelper.m_KeyDownDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -243,10 +243,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_KeyUpDelegate != null && aIXpdfViewerEvents_SinkHelper.m_KeyUpDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -284,10 +284,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_KeyPressDelegate != null && aIXpdfViewerEvents_SinkHelper.m_KeyPressDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -326,10 +326,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseDownDelegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseDownDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -367,10 +367,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseDown2Delegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseDown2Delegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -408,10 +408,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseDownWinDelegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseDownWinDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -450,10 +450,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseUpDelegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseUpDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -491,10 +491,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseUp2Delegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseUp2Delegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -532,10 +532,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseUpWinDelegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseUpWinDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -573,10 +573,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseDoubleClick2Delegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseDoubleClick2Delegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -614,10 +614,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseDoubleClickWinDelegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseDoubleClickWinDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -656,10 +656,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseMoveDelegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseMoveDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -697,10 +697,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseMove2Delegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseMove2Delegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -738,10 +738,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseMoveWinDelegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseMoveWinDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -779,10 +779,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_MouseWheelDelegate != null && aIXpdfViewerEvents_SinkHelper.m_MouseWheelDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -820,10 +820,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_touchZoomDelegate != null && aIXpdfViewerEvents_SinkHelper.m_touchZoomDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -861,10 +861,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_linkClickDelegate != null && aIXpdfViewerEvents_SinkHelper.m_linkClickDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -902,10 +902,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_selectDoneDelegate != null && aIXpdfViewerEvents_SinkHelper.m_selectDoneDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -943,10 +943,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_regionSelectedDelegate != null && aIXpdfViewerEvents_SinkHelper.m_regionSelectedDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -984,10 +984,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_regionDoubleClickDelegate != null && aIXpdfViewerEvents_SinkHelper.m_regionDoubleClickDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -1025,10 +1025,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_regionChangedDelegate != null && aIXpdfViewerEvents_SinkHelper.m_regionChangedDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -1066,10 +1066,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_printStatusDelegate != null && aIXpdfViewerEvents_SinkHelper.m_printStatusDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -1107,10 +1107,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_printGDIOverlayDelegate != null && aIXpdfViewerEvents_SinkHelper.m_printGDIOverlayDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -1148,10 +1148,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_redrawDelegate != null && aIXpdfViewerEvents_SinkHelper.m_redrawDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -1189,10 +1189,10 @@ namespace XpdfViewer {
       lock (this) {
         if (m_aEventSinkHelpers != null) {
           int aCnt = m_aEventSinkHelpers.Count;
-          for (int aCookie = 0; aCookie < aCnt; aCookie++) {
-            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[aCookie];
+          for (int i = 0; i < aCnt; i++) {
+            IXpdfViewerEvents_SinkHelper aIXpdfViewerEvents_SinkHelper = (IXpdfViewerEvents_SinkHelper) m_aEventSinkHelpers[i];
             if (aIXpdfViewerEvents_SinkHelper.m_errorMsgDelegate != null && aIXpdfViewerEvents_SinkHelper.m_errorMsgDelegate.Equals(Delegate)) {
-              m_aEventSinkHelpers.RemoveAt(aCookie);
+              m_aEventSinkHelpers.RemoveAt(i);
               m_ConnectionPoint.Unadvise(aIXpdfViewerEvents_SinkHelper.m_dwCookie);
               if (aCnt == 1) {
                 Marshal.ReleaseComObject(m_ConnectionPoint);
