@@ -3,17 +3,17 @@ namespace XpdfViewer
 
 
 	/// <summary>
-	/// Source interface the viewer control raises its events through. InterfaceType 2 makes it a
-	/// pure dispinterface, so the control calls each member through IDispatch::Invoke by DispId,
+	/// Source interface the viewer control raises its events through. InterfaceIsIDispatch makes
+	/// it a pure dispinterface, so the control calls each member through IDispatch::Invoke by DispId,
 	/// never through a vtable slot. The member order here therefore carries no meaning, but every
 	/// DispId and parameter list must match the type library exactly. A wrong DispId routes an
 	/// event to the wrong handler or drops it, and a wrong parameter type fails argument coercion
 	/// at call time.
 	/// </summary>
-	[global::System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4096)))]
+	[global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [global::System.Runtime.InteropServices.GuidAttribute("1C7759A0-2254-11D7-BD2E-08004608C318")]
     [global::System.Runtime.InteropServices.ComImport()]
-    [global::System.Runtime.InteropServices.InterfaceTypeAttribute(((short)(2)))]
+    [global::System.Runtime.InteropServices.InterfaceTypeAttribute(global::System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
 	public interface IXpdfViewerEvents
 	{
 		
