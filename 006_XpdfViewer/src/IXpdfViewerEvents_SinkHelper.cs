@@ -59,31 +59,31 @@ namespace XpdfViewer
             if (this.m_pageChangeDelegate != null) { this.m_pageChangeDelegate(); return; }
         }
 
-        public void midPageChange(int a)
+        public void midPageChange(int page)
         {
-            if (this.m_midPageChangeDelegate != null) { this.m_midPageChangeDelegate(a); return; }
+            if (this.m_midPageChangeDelegate != null) { this.m_midPageChangeDelegate(page); return; }
         }
 
-        public void KeyDown(short a, short b)
+        public void KeyDown(short keycode, short shift)
         {
-            if (this.m_KeyDownDelegate != null) { this.m_KeyDownDelegate(a, b); return; }
+            if (this.m_KeyDownDelegate != null) { this.m_KeyDownDelegate(keycode, shift); return; }
         }
 
-        public void KeyUp(short a, short b)
+        public void KeyUp(short keycode, short shift)
         {
-            if (this.m_KeyUpDelegate != null) { this.m_KeyUpDelegate(a, b); return; }
+            if (this.m_KeyUpDelegate != null) { this.m_KeyUpDelegate(keycode, shift); return; }
         }
 
-        public void KeyPress(short a)
+        public void KeyPress(short keyascii)
         {
-            if (this.m_KeyPressDelegate != null) { this.m_KeyPressDelegate(a); return; }
+            if (this.m_KeyPressDelegate != null) { this.m_KeyPressDelegate(keyascii); return; }
         }
 
-        public void MouseDown(short a, short b, double c, double d)
+        public void MouseDown(short button, short shift, double x, double y)
         {
             // Arguments go to the delegate unchanged and in the same order; this method does no
             // conversion or range check. The same holds for every other event method here.
-            if (this.m_MouseDownDelegate != null) { this.m_MouseDownDelegate(a, b, c, d); return; }
+            if (this.m_MouseDownDelegate != null) { this.m_MouseDownDelegate(button, shift, x, y); return; }
         }
 
         /// <summary>
@@ -91,71 +91,71 @@ namespace XpdfViewer
         /// in place of doubles. Each variant has its own field, so a handler on one variant does
         /// not receive calls made through another.
         /// </summary>
-        public void MouseDown2(short a, short b, int c, double d, double e)
+        public void MouseDown2(short button, short shift, int page, double x, double y)
         {
-            if (this.m_MouseDown2Delegate != null) { this.m_MouseDown2Delegate(a, b, c, d, e); return; }
+            if (this.m_MouseDown2Delegate != null) { this.m_MouseDown2Delegate(button, shift, page, x, y); return; }
         }
 
-        public void MouseDownWin(short a, short b, int c, int d)
+        public void MouseDownWin(short button, short shift, int winX, int winY)
         {
-            if (this.m_MouseDownWinDelegate != null) { this.m_MouseDownWinDelegate(a, b, c, d); return; }
+            if (this.m_MouseDownWinDelegate != null) { this.m_MouseDownWinDelegate(button, shift, winX, winY); return; }
         }
 
-        public void MouseUp(short a, short b, double c, double d)
+        public void MouseUp(short button, short shift, double x, double y)
         {
-            if (this.m_MouseUpDelegate != null) { this.m_MouseUpDelegate(a, b, c, d); return; }
+            if (this.m_MouseUpDelegate != null) { this.m_MouseUpDelegate(button, shift, x, y); return; }
         }
 
-        public void MouseUp2(short a, short b, int c, double d, double e)
+        public void MouseUp2(short button, short shift, int page, double x, double y)
         {
-            if (this.m_MouseUp2Delegate != null) { this.m_MouseUp2Delegate(a, b, c, d, e); return; }
+            if (this.m_MouseUp2Delegate != null) { this.m_MouseUp2Delegate(button, shift, page, x, y); return; }
         }
 
-        public void MouseUpWin(short a, short b, int c, int d)
+        public void MouseUpWin(short button, short shift, int winX, int winY)
         {
-            if (this.m_MouseUpWinDelegate != null) { this.m_MouseUpWinDelegate(a, b, c, d); return; }
+            if (this.m_MouseUpWinDelegate != null) { this.m_MouseUpWinDelegate(button, shift, winX, winY); return; }
         }
 
-        public void MouseDoubleClick2(short a, short b, int c, double d, double e)
+        public void MouseDoubleClick2(short button, short shift, int page, double x, double y)
         {
-            if (this.m_MouseDoubleClick2Delegate != null) { this.m_MouseDoubleClick2Delegate(a, b, c, d, e); return; }
+            if (this.m_MouseDoubleClick2Delegate != null) { this.m_MouseDoubleClick2Delegate(button, shift, page, x, y); return; }
         }
 
-        public void MouseDoubleClickWin(short a, short b, int c, int d)
+        public void MouseDoubleClickWin(short button, short shift, int winX, int winY)
         {
-            if (this.m_MouseDoubleClickWinDelegate != null) { this.m_MouseDoubleClickWinDelegate(a, b, c, d); return; }
+            if (this.m_MouseDoubleClickWinDelegate != null) { this.m_MouseDoubleClickWinDelegate(button, shift, winX, winY); return; }
         }
 
-        public void MouseMove(short a, short b, double c, double d)
+        public void MouseMove(short button, short shift, double x, double y)
         {
-            if (this.m_MouseMoveDelegate != null) { this.m_MouseMoveDelegate(a, b, c, d); return; }
+            if (this.m_MouseMoveDelegate != null) { this.m_MouseMoveDelegate(button, shift, x, y); return; }
         }
 
-        public void MouseMove2(short a, short b, int c, double d, double e)
+        public void MouseMove2(short button, short shift, int page, double x, double y)
         {
-            if (this.m_MouseMove2Delegate != null) { this.m_MouseMove2Delegate(a, b, c, d, e); return; }
+            if (this.m_MouseMove2Delegate != null) { this.m_MouseMove2Delegate(button, shift, page, x, y); return; }
         }
 
-        public void MouseMoveWin(short a, short b, int c, int d)
+        public void MouseMoveWin(short button, short shift, int winX, int winY)
         {
-            if (this.m_MouseMoveWinDelegate != null) { this.m_MouseMoveWinDelegate(a, b, c, d); return; }
+            if (this.m_MouseMoveWinDelegate != null) { this.m_MouseMoveWinDelegate(button, shift, winX, winY); return; }
         }
 
-        public void MouseWheel(int a)
+        public void MouseWheel(int distance)
         {
-            if (this.m_MouseWheelDelegate != null) { this.m_MouseWheelDelegate(a); return; }
+            if (this.m_MouseWheelDelegate != null) { this.m_MouseWheelDelegate(distance); return; }
         }
 
-        public void touchZoom(int a, int b, int c, int d)
+        public void touchZoom(int status, int winX, int winY, int distance)
         {
-            if (this.m_touchZoomDelegate != null) { this.m_touchZoomDelegate(a, b, c, d); return; }
+            if (this.m_touchZoomDelegate != null) { this.m_touchZoomDelegate(status, winX, winY, distance); return; }
         }
 
-        public void linkClick(string a, string b, int c)
+        public void linkClick(string linkType, string dest, int page)
         {
             // The strings come from the viewer and are handed on as they are, including null or
             // empty values.
-            if (this.m_linkClickDelegate != null) { this.m_linkClickDelegate(a, b, c); return; }
+            if (this.m_linkClickDelegate != null) { this.m_linkClickDelegate(linkType, dest, page); return; }
         }
 
         public void selectDone()
@@ -163,59 +163,59 @@ namespace XpdfViewer
             if (this.m_selectDoneDelegate != null) { this.m_selectDoneDelegate(); return; }
         }
 
-        public void regionSelected(int a)
+        public void regionSelected(int regionHandle)
         {
-            if (this.m_regionSelectedDelegate != null) { this.m_regionSelectedDelegate(a); return; }
+            if (this.m_regionSelectedDelegate != null) { this.m_regionSelectedDelegate(regionHandle); return; }
         }
 
-        public void regionDoubleClick(int a, short b)
+        public void regionDoubleClick(int regionHandle, short button)
         {
-            if (this.m_regionDoubleClickDelegate != null) { this.m_regionDoubleClickDelegate(a, b); return; }
+            if (this.m_regionDoubleClickDelegate != null) { this.m_regionDoubleClickDelegate(regionHandle, button); return; }
         }
 
-        public void regionChanged(int a)
+        public void regionChanged(int regionHandle)
         {
-            if (this.m_regionChangedDelegate != null) { this.m_regionChangedDelegate(a); return; }
+            if (this.m_regionChangedDelegate != null) { this.m_regionChangedDelegate(regionHandle); return; }
         }
 
         /// <summary>
         /// These parameters are split over several lines, but the list must keep the event
         /// interface's order and types. Changing either breaks the match with the viewer's calls.
         /// </summary>
-        public void printStatus(int a
-                                , int b
-                                , int c
+        public void printStatus(int nextPage
+                                , int firstPage
+                                , int lastPage
                                 )
         {
-            if (this.m_printStatusDelegate != null) { this.m_printStatusDelegate(a, b, c); return; }
+            if (this.m_printStatusDelegate != null) { this.m_printStatusDelegate(nextPage, firstPage, lastPage); return; }
         }
 
-        public void printGDIOverlay(int a
-                                , int b
-                                , int c
-                                , int d
-                                , int e
-                                , int f
+        public void printGDIOverlay(int dc
+                                , int pageNum
+                                , int pageWidth
+                                , int pageHeight
+                                , int hDPI
+                                , int vDPI
                                 )
         {
             // All six ints go through in the order the viewer sends them; nothing here checks
             // them.
-            if (this.m_printGDIOverlayDelegate != null) { this.m_printGDIOverlayDelegate(a, b, c, d, e, f); return; }
+            if (this.m_printGDIOverlayDelegate != null) { this.m_printGDIOverlayDelegate(dc, pageNum, pageWidth, pageHeight, hDPI, vDPI); return; }
         }
 
-        public void redraw(int a, int b, int c, int d, int e)
+        public void redraw(int dc, int left, int top, int right, int bottom)
         {
-            if (this.m_redrawDelegate != null) { this.m_redrawDelegate(a, b, c, d, e); return; }
+            if (this.m_redrawDelegate != null) { this.m_redrawDelegate(dc, left, top, right, bottom); return; }
         }
 
-        public void errorMsg(int a
-                                , int b
-                                , string c
+        public void errorMsg(int category
+                                , int pos
+                                , string msg
                                 )
         {
             // Error reports are dropped when no handler is stored, so errors go unnoticed unless a
             // handler is attached.
-            if (this.m_errorMsgDelegate != null) { this.m_errorMsgDelegate(a, b, c); return; }
+            if (this.m_errorMsgDelegate != null) { this.m_errorMsgDelegate(category, pos, msg); return; }
         }
         /// <summary>
         /// The delegate fields are public so the code that manages event subscriptions can combine
