@@ -473,7 +473,7 @@ namespace AxXpdfViewer
         }
         // Passed through as an untyped object with no conversion, unlike mouseCursor. Whatever the
         // caller supplies must already be a form the control accepts.
-        ocx.mouseCursor2 = (object)value;
+        ocx.mouseCursor2 = value;
       }
     }
 
@@ -509,7 +509,7 @@ namespace AxXpdfViewer
               AxHost.ActiveXInvokeKind.PropertySet);
         }
         // Passed through untouched, like mouseCursor2. Only mouseLinkCursor converts from Image.
-        ocx.mouseLinkCursor2 = (object)value;
+        ocx.mouseLinkCursor2 = value;
       }
     }
 
@@ -1710,12 +1710,11 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getLayer",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getLayer(idx);
-      return pRetValue;
+      return ocx.getLayer(idx);
     }
 
     /// <summary>
-    /// The layer name is returned as given by the control; the cast only fixes the managed type.
+    /// The layer name is returned as given by the control.
     /// </summary>
     public virtual string getLayerName(int layerHandle)
     {
@@ -1724,8 +1723,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getLayerName",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getLayerName(layerHandle);
-      return pRetValue;
+      return ocx.getLayerName(layerHandle);
     }
 
     public virtual bool getLayerVisibility(int layerHandle)
@@ -1735,8 +1733,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getLayerVisibility",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.getLayerVisibility(layerHandle);
-      return pRetValue;
+      return ocx.getLayerVisibility(layerHandle);
     }
 
     public virtual void setLayerVisibility(int layerHandle, bool visibility)
@@ -1756,8 +1753,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getLayerViewState",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getLayerViewState(layerHandle);
-      return pRetValue;
+      return ocx.getLayerViewState(layerHandle);
     }
 
     public virtual int getLayerPrintState(int layerHandle)
@@ -1767,8 +1763,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getLayerPrintState",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getLayerPrintState(layerHandle);
-      return pRetValue;
+      return ocx.getLayerPrintState(layerHandle);
     }
 
     /// <summary>
@@ -1783,8 +1778,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getLayerOrderRoot",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getLayerOrderRoot();
-      return pRetValue;
+      return ocx.getLayerOrderRoot();
     }
 
     public virtual bool getLayerOrderIsName(int orderHandle)
@@ -1794,8 +1788,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getLayerOrderIsName",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.getLayerOrderIsName(orderHandle);
-      return pRetValue;
+      return ocx.getLayerOrderIsName(orderHandle);
     }
 
     public virtual string getLayerOrderName(int orderHandle)
@@ -1805,8 +1798,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getLayerOrderName",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getLayerOrderName(orderHandle);
-      return pRetValue;
+      return ocx.getLayerOrderName(orderHandle);
     }
 
     public virtual int getLayerOrderLayer(int orderHandle)
@@ -1816,8 +1808,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getLayerOrderLayer",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getLayerOrderLayer(orderHandle);
-      return pRetValue;
+      return ocx.getLayerOrderLayer(orderHandle);
     }
 
     public virtual int getLayerOrderNumChildren(int orderHandle)
@@ -1827,8 +1818,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getLayerOrderNumChildren",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getLayerOrderNumChildren(orderHandle);
-      return pRetValue;
+      return ocx.getLayerOrderNumChildren(orderHandle);
     }
 
     public virtual int getLayerOrderChild(int orderHandle, int idx)
@@ -1838,8 +1828,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getLayerOrderChild",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getLayerOrderChild(orderHandle, idx);
-      return pRetValue;
+      return ocx.getLayerOrderChild(orderHandle, idx);
     }
 
     public virtual int getNumEmbeddedFiles()
@@ -1849,8 +1838,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getNumEmbeddedFiles",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getNumEmbeddedFiles();
-      return pRetValue;
+      return ocx.getNumEmbeddedFiles();
     }
 
     public virtual string getEmbeddedFileName(int idx)
@@ -1860,8 +1848,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getEmbeddedFileName",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getEmbeddedFileName(idx);
-      return pRetValue;
+      return ocx.getEmbeddedFileName(idx);
     }
 
     public virtual void saveEmbeddedFile(int idx, string fileName)
@@ -1901,8 +1888,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("extractText",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.extractText(x0, y0, x1, y1);
-      return pRetValue;
+      return ocx.extractText(x0, y0, x1, y1);
     }
 
     /// <summary>
@@ -1916,8 +1902,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("extractTextFromPage",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.extractTextFromPage(page, x0, y0, x1, y1);
-      return pRetValue;
+      return ocx.extractTextFromPage(page, x0, y0, x1, y1);
     }
 
     public virtual string getSelectedText()
@@ -1927,8 +1912,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getSelectedText",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getSelectedText();
-      return pRetValue;
+      return ocx.getSelectedText();
     }
 
     public virtual void copySelection()
@@ -1972,8 +1956,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("find2",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.find2(text, flags);
-      return pRetValue;
+      return ocx.find2(text, flags);
     }
 
     public virtual bool hasPageLabels()
@@ -1983,8 +1966,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("hasPageLabels",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.hasPageLabels();
-      return pRetValue;
+      return ocx.hasPageLabels();
     }
 
     public virtual string getPageLabelFromPageNum(int pageNum)
@@ -1994,8 +1976,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPageLabelFromPageNum",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getPageLabelFromPageNum(pageNum);
-      return pRetValue;
+      return ocx.getPageLabelFromPageNum(pageNum);
     }
 
     public virtual int getPageNumFromPageLabel(string pageLabel)
@@ -2005,8 +1986,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPageNumFromPageLabel",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getPageNumFromPageLabel(pageLabel);
-      return pRetValue;
+      return ocx.getPageNumFromPageLabel(pageLabel);
     }
 
     /// <summary>
@@ -2020,8 +2000,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getOutlineNumChildren",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getOutlineNumChildren(outlineHandle);
-      return pRetValue;
+      return ocx.getOutlineNumChildren(outlineHandle);
     }
 
     public virtual int getOutlineChild(int outlineHandle, int idx)
@@ -2031,8 +2010,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getOutlineChild",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getOutlineChild(outlineHandle, idx);
-      return pRetValue;
+      return ocx.getOutlineChild(outlineHandle, idx);
     }
 
     public virtual string getOutlineTitle(int outlineHandle)
@@ -2042,8 +2020,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getOutlineTitle",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getOutlineTitle(outlineHandle);
-      return pRetValue;
+      return ocx.getOutlineTitle(outlineHandle);
     }
 
     public virtual bool getOutlineStartsOpen(int outlineHandle)
@@ -2053,8 +2030,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getOutlineStartsOpen",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.getOutlineStartsOpen(outlineHandle);
-      return pRetValue;
+      return ocx.getOutlineStartsOpen(outlineHandle);
     }
 
     public virtual int getOutlineTargetPage(int outlineHandle)
@@ -2064,8 +2040,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getOutlineTargetPage",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getOutlineTargetPage(outlineHandle);
-      return pRetValue;
+      return ocx.getOutlineTargetPage(outlineHandle);
     }
 
     public virtual void gotoOutlineTarget(int outlineHandle)
@@ -2085,8 +2060,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getNumLayers",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getNumLayers();
-      return pRetValue;
+      return ocx.getNumLayers();
     }
 
     /// <summary>
@@ -2121,8 +2095,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("printWithDialog",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.printWithDialog();
-      return pRetValue;
+      return ocx.printWithDialog();
     }
 
     public virtual bool printSilently()
@@ -2132,8 +2105,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("printSilently",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.printSilently();
-      return pRetValue;
+      return ocx.printSilently();
     }
 
     public virtual bool print2(bool showDialog, int firstPage, int lastPage, double llx, double lly, double urx, double ury, double xScale, double yScale, double xOffset, double yOffset, int rotate)
@@ -2143,8 +2115,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("print2",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.print2(showDialog, firstPage, lastPage, llx, lly, urx, ury, xScale, yScale, xOffset, yOffset, rotate);
-      return pRetValue;
+      return ocx.print2(showDialog, firstPage, lastPage, llx, lly, urx, ury, xScale, yScale, xOffset, yOffset, rotate);
     }
 
     /// <summary>
@@ -2157,8 +2128,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("print3",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.print3(showDialog, firstPage, lastPage, llx, lly, urx, ury, xScale, yScale, xOffset, yOffset, rotate, nCopies, printer);
-      return pRetValue;
+      return ocx.print3(showDialog, firstPage, lastPage, llx, lly, urx, ury, xScale, yScale, xOffset, yOffset, rotate, nCopies, printer);
     }
 
     /// <summary>
@@ -2208,8 +2178,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getNumPrinters",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getNumPrinters();
-      return pRetValue;
+      return ocx.getNumPrinters();
     }
 
     public virtual string getPrinterName(int printerIdx)
@@ -2219,8 +2188,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPrinterName",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getPrinterName(printerIdx);
-      return pRetValue;
+      return ocx.getPrinterName(printerIdx);
     }
 
     public virtual int getNumPrinterBins(string printerName)
@@ -2230,8 +2198,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getNumPrinterBins",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getNumPrinterBins(printerName);
-      return pRetValue;
+      return ocx.getNumPrinterBins(printerName);
     }
 
     public virtual int getPrinterBinID(string printerName, int binIdx)
@@ -2241,8 +2208,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPrinterBinID",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getPrinterBinID(printerName, binIdx);
-      return pRetValue;
+      return ocx.getPrinterBinID(printerName, binIdx);
     }
 
     public virtual string getPrinterBinName(string printerName, int binIdx)
@@ -2252,8 +2218,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPrinterBinName",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getPrinterBinName(printerName, binIdx);
-      return pRetValue;
+      return ocx.getPrinterBinName(printerName, binIdx);
     }
 
     public virtual int getNumPrinterPapers(string printerName)
@@ -2263,8 +2228,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getNumPrinterPapers",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getNumPrinterPapers(printerName);
-      return pRetValue;
+      return ocx.getNumPrinterPapers(printerName);
     }
 
     public virtual int getPrinterPaperID(string printerName, int paperIdx)
@@ -2274,8 +2238,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPrinterPaperID",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getPrinterPaperID(printerName, paperIdx);
-      return pRetValue;
+      return ocx.getPrinterPaperID(printerName, paperIdx);
     }
 
     public virtual string getPrinterPaperName(string printerName, int paperIdx)
@@ -2285,8 +2248,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPrinterPaperName",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getPrinterPaperName(printerName, paperIdx);
-      return pRetValue;
+      return ocx.getPrinterPaperName(printerName, paperIdx);
     }
 
     /// <summary>
@@ -2300,8 +2262,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("convertPageToPicture",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      object pRetValue = (object)ocx.convertPageToPicture(page, dpi);
-      return pRetValue;
+      return ocx.convertPageToPicture(page, dpi);
     }
 
     /// <summary>
@@ -2315,8 +2276,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("convertPageToPicture2",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      object pRetValue = (object)ocx.convertPageToPicture2(page, dpi, color);
-      return pRetValue;
+      return ocx.convertPageToPicture2(page, dpi, color);
     }
 
     public virtual object convertRegionToPicture(int page, double x0, double y0, double x1, double y1, double dpi)
@@ -2326,8 +2286,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("convertRegionToPicture",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      object pRetValue = (object)ocx.convertRegionToPicture(page, x0, y0, x1, y1, dpi);
-      return pRetValue;
+      return ocx.convertRegionToPicture(page, x0, y0, x1, y1, dpi);
     }
 
     public virtual object convertRegionToPicture2(int page, double x0, double y0, double x1, double y1, double dpi, int color)
@@ -2337,8 +2296,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("convertRegionToPicture2",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      object pRetValue = (object)ocx.convertRegionToPicture2(page, x0, y0, x1, y1, dpi, color);
-      return pRetValue;
+      return ocx.convertRegionToPicture2(page, x0, y0, x1, y1, dpi, color);
     }
 
     public virtual void convertPageToBMP(int page, double dpi, string fileName)
@@ -2392,8 +2350,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("addRegion",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.addRegion(pageNum, x0, y0, x1, y1, color, selectColor, selectable, label);
-      return pRetValue;
+      return ocx.addRegion(pageNum, x0, y0, x1, y1, color, selectColor, selectable, label);
     }
 
     public virtual void setRegionLabel(int regionHandle, string label)
@@ -2443,8 +2400,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getRegion",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getRegion(idx);
-      return pRetValue;
+      return ocx.getRegion(idx);
     }
 
     /// <summary>
@@ -2457,8 +2413,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getSelectedRegion",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.getSelectedRegion(out regionHandle);
-      return pRetValue;
+      return ocx.getSelectedRegion(out regionHandle);
     }
 
     public virtual void setSelectedRegion(int regionHandle)
@@ -2608,8 +2563,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getInfoString",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getInfoString(field);
-      return pRetValue;
+      return ocx.getInfoString(field);
     }
 
     public virtual double getPageBoxXMin(int page, string box)
@@ -2619,8 +2573,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPageBoxXMin",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      double pRetValue = (double)(double)ocx.getPageBoxXMin(page, box);
-      return pRetValue;
+      return ocx.getPageBoxXMin(page, box);
     }
 
     public virtual double getPageBoxYMin(int page, string box)
@@ -2630,8 +2583,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPageBoxYMin",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      double pRetValue = (double)(double)ocx.getPageBoxYMin(page, box);
-      return pRetValue;
+      return ocx.getPageBoxYMin(page, box);
     }
 
     public virtual double getPageBoxXMax(int page, string box)
@@ -2641,8 +2593,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPageBoxXMax",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      double pRetValue = (double)(double)ocx.getPageBoxXMax(page, box);
-      return pRetValue;
+      return ocx.getPageBoxXMax(page, box);
     }
 
     public virtual double getPageBoxYMax(int page, string box)
@@ -2652,8 +2603,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPageBoxYMax",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      double pRetValue = (double)(double)ocx.getPageBoxYMax(page, box);
-      return pRetValue;
+      return ocx.getPageBoxYMax(page, box);
     }
 
     public virtual double getPageWidth(int page)
@@ -2663,8 +2613,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPageWidth",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      double pRetValue = (double)(double)ocx.getPageWidth(page);
-      return pRetValue;
+      return ocx.getPageWidth(page);
     }
 
     public virtual double getPageHeight(int page)
@@ -2674,8 +2623,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPageHeight",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      double pRetValue = (double)(double)ocx.getPageHeight(page);
-      return pRetValue;
+      return ocx.getPageHeight(page);
     }
 
     public virtual void getPageBounds(int page, out double xMin, out double yMin, out double xMax, out double yMax)
@@ -2695,8 +2643,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPageRotation",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getPageRotation(page);
-      return pRetValue;
+      return ocx.getPageRotation(page);
     }
 
     public virtual double getPageUserUnit(int page)
@@ -2706,8 +2653,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getPageUserUnit",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      double pRetValue = (double)(double)ocx.getPageUserUnit(page);
-      return pRetValue;
+      return ocx.getPageUserUnit(page);
     }
 
     public virtual string getFormType2()
@@ -2717,8 +2663,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getFormType2",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getFormType2();
-      return pRetValue;
+      return ocx.getFormType2();
     }
 
     /// <summary>
@@ -2731,8 +2676,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getCurrentSelection",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.getCurrentSelection(out x0, out y0, out x1, out y1);
-      return pRetValue;
+      return ocx.getCurrentSelection(out x0, out y0, out x1, out y1);
     }
 
     /// <summary>
@@ -2745,8 +2689,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getCurrentSelection2",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.getCurrentSelection2(out page, out x0, out y0, out x1, out y1);
-      return pRetValue;
+      return ocx.getCurrentSelection2(out page, out x0, out y0, out x1, out y1);
     }
 
     public virtual bool isCurrentSelection()
@@ -2756,8 +2699,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("isCurrentSelection",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.isCurrentSelection();
-      return pRetValue;
+      return ocx.isCurrentSelection();
     }
 
     public virtual int getCurrentSelectionPage()
@@ -2767,8 +2709,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getCurrentSelectionPage",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.getCurrentSelectionPage();
-      return pRetValue;
+      return ocx.getCurrentSelectionPage();
     }
 
     public virtual double getCurrentSelectionX0()
@@ -2778,8 +2719,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getCurrentSelectionX0",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      double pRetValue = (double)(double)ocx.getCurrentSelectionX0();
-      return pRetValue;
+      return ocx.getCurrentSelectionX0();
     }
 
     public virtual double getCurrentSelectionY0()
@@ -2789,8 +2729,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getCurrentSelectionY0",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      double pRetValue = (double)(double)ocx.getCurrentSelectionY0();
-      return pRetValue;
+      return ocx.getCurrentSelectionY0();
     }
 
     public virtual double getCurrentSelectionX1()
@@ -2800,8 +2739,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getCurrentSelectionX1",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      double pRetValue = (double)(double)ocx.getCurrentSelectionX1();
-      return pRetValue;
+      return ocx.getCurrentSelectionX1();
     }
 
     public virtual double getCurrentSelectionY1()
@@ -2811,8 +2749,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getCurrentSelectionY1",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      double pRetValue = (double)(double)ocx.getCurrentSelectionY1();
-      return pRetValue;
+      return ocx.getCurrentSelectionY1();
     }
 
     public virtual void setCurrentSelection(double x0, double y0, double x1, double y1)
@@ -2952,8 +2889,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("onLink2",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      bool pRetValue = (bool)ocx.onLink2(page, x, y);
-      return pRetValue;
+      return ocx.onLink2(page, x, y);
     }
 
     public virtual void gotoLinkAt2(int page, double x, double y)
@@ -2973,8 +2909,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("onAnnot",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      int pRetValue = (int)ocx.onAnnot(page, x, y);
-      return pRetValue;
+      return ocx.onAnnot(page, x, y);
     }
 
     public virtual string getAnnotType(int annotHandle)
@@ -2984,8 +2919,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getAnnotType",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getAnnotType(annotHandle);
-      return pRetValue;
+      return ocx.getAnnotType(annotHandle);
     }
 
     public virtual string getAnnotContent(int annotHandle)
@@ -2995,8 +2929,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getAnnotContent",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getAnnotContent(annotHandle);
-      return pRetValue;
+      return ocx.getAnnotContent(annotHandle);
     }
 
     public virtual void convertWindowToPDFCoords(int winX, int winY, out double pdfX, out double pdfY)
@@ -3126,8 +3059,7 @@ namespace AxXpdfViewer
         throw new AxHost.InvalidActiveXStateException("getFileName",
            AxHost.ActiveXInvokeKind.MethodInvoke);
       }
-      string pRetValue = (string)ocx.getFileName();
-      return pRetValue;
+      return ocx.getFileName();
     }
 
     public virtual void gotoFirstPage()
@@ -3219,8 +3151,7 @@ namespace AxXpdfViewer
       }
       // The getter returns an int, while set_matteColor takes a uint. Keep that in mind when
       // comparing a stored colour with the value read back here.
-      int pRetValue = (int)ocx.matteColor;
-      return pRetValue;
+      return (int)ocx.matteColor;
     }
 
 
