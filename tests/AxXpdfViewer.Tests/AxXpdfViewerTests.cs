@@ -35,12 +35,12 @@ public class AxXpdfViewerTests : IDisposable
         viewer.linkClick += (s, e) => Log(s, Invariant($"linkClick {e.linkType} {e.dest} {e.page}"));
         viewer.regionChangedEvent += (s, e) => Log(s, Invariant($"regionChanged {e.regionHandle}"));
 
-        var control = new AxXpdfViewerEventMulticaster(viewer);
-        control.pageChange();
-        control.midPageChange(7);
-        control.MouseDown2(1, 4, 3, 72.5, 144.25);
-        control.linkClick("goto", "chapter2", 12);
-        control.regionChanged(42);
+        var multicaster = new AxXpdfViewerEventMulticaster(viewer);
+        multicaster.pageChange();
+        multicaster.midPageChange(7);
+        multicaster.MouseDown2(1, 4, 3, 72.5, 144.25);
+        multicaster.linkClick("goto", "chapter2", 12);
+        multicaster.regionChanged(42);
 
         Assert.Equal(new[] { "pageChange", "midPageChange 7", "MouseDown2 1 4 3 72.5 144.25",
             "linkClick goto chapter2 12", "regionChanged 42" }, seen);
