@@ -10,14 +10,8 @@ Friend NotInheritable Class ConstantDecoder
     Friend Shared Function GetIntValue(ByVal index As Integer) As Integer
         Throw New InvalidOperationException("The constant " & index & " is hidden.")
     End Function
-    Friend Shared Function bxo(ByVal index As Integer) As Integer
-        Return GetIntValue(index)
-    End Function
     Friend Shared Function GetFloatValue(ByVal index As Integer) As Single
         Throw New InvalidOperationException("The constant " & index & " is hidden.")
-    End Function
-    Friend Shared Function bxq(ByVal index As Integer) As Single
-        Return GetFloatValue(index)
     End Function
     Friend Shared Function GetDoubleValue(ByVal index As Integer) As Double
         Throw New InvalidOperationException("The constant " & index & " is hidden.")

@@ -4,10 +4,6 @@ Module StringDecoder
         Throw New InvalidOperationException("The string " & index & " is hidden.")
     End Function
 
-    Friend Function byc(ByVal unused As String, ByVal index As Integer) As String
-        Return Decrypt(unused, index)
-    End Function
-
     Friend Function DecodeText(ByVal mode As String, ByVal key As String, ByVal text As String) As String
         Dim result As String = ""
         Dim offset As Integer

@@ -41,19 +41,19 @@ Partial Public Class frmInfo
             If InstanceHolder178.eln(Me, inLoginName, inMessageText) Then
                 txtLoginName.Text = inLoginName
             Else
-                MessageBox.Show(f, inMessageText, StringDecoder.byc("", 59857), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                MessageBox.Show(f, inMessageText, StringDecoder.Decrypt("", 59857), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
                 Return
             End If
 
             If inPassword = "" Then
-                MessageBox.Show(f, StringDecoder.byc("", 61661), StringDecoder.byc("", 60231), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                MessageBox.Show(f, StringDecoder.Decrypt("", 61661), StringDecoder.Decrypt("", 60231), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
                 Return
             End If
 
             _attemptCount += 1
 
-            If _attemptCount > ConstantDecoder.bxo(140) Then
-                MessageBox.Show(f, StringDecoder.byc("", 62462), StringDecoder.byc("", 62143), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(37), MessageBoxIcon))
+            If _attemptCount > ConstantDecoder.GetIntValue(140) Then
+                MessageBox.Show(f, StringDecoder.Decrypt("", 62462), StringDecoder.Decrypt("", 62143), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(37), MessageBoxIcon))
                 FormCloser.cvl(Me)
                 Return
             End If
@@ -61,19 +61,19 @@ Partial Public Class frmInfo
             ProgressVisibilitySetter.dlh(Me, InstanceHolder151.ejl())
             ControlEnabler.don(cmdCancel, True)
             StatusIconSetter.ctl(txtResultMsg, InstanceHolder183.elx())
-            txtResultMsg.Text = StringDecoder.byc("", 60849)
-            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+            txtResultMsg.Text = StringDecoder.Decrypt("", 60849)
+            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
 
-            If InstanceHolder185.emb(Me, StringDecoder.byc("", 62280), inMessageText) Then
-                txtResultMsg.Text &= StringDecoder.byc("", 57472)
+            If InstanceHolder185.emb(Me, StringDecoder.Decrypt("", 62280), inMessageText) Then
+                txtResultMsg.Text &= StringDecoder.Decrypt("", 57472)
             Else
-                txtResultMsg.Text &= StringDecoder.byc("", 62318) & inMessageText & StringDecoder.byc("", 63123)
+                txtResultMsg.Text &= StringDecoder.Decrypt("", 62318) & inMessageText & StringDecoder.Decrypt("", 63123)
                 StatusIconSetter.ctl(txtResultMsg, InstanceHolder186.emd())
             End If
 
-            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
-            txtResultMsg.Text &= StringDecoder.byc("", 60101)
-            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+            txtResultMsg.Text &= StringDecoder.Decrypt("", 60101)
+            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
 
             EndArray = _boxIndexes.GetUpperBound(0)
             errorCount = 0
@@ -82,7 +82,7 @@ Partial Public Class frmInfo
 
                 If _boxIndexes(counter) > 0 Then
 
-                    txtResultMsg.Text &= StringDecoder.byc("", 59976) & _boxIndexes(counter) & StringDecoder.byc("", 59389)
+                    txtResultMsg.Text &= StringDecoder.Decrypt("", 59976) & _boxIndexes(counter) & StringDecoder.Decrypt("", 59389)
 
                     _currentNumber = _boxIndexes(counter)
 
@@ -91,131 +91,131 @@ Partial Public Class frmInfo
                     result = ""
                     result = InstanceHolder187.emf(Me, _serviceKey, inLoginName, inToNumber, inPassword, False)
 
-                    If StringEqualityChecker.cnf(result, StringDecoder.byc("", 59354)) Then
+                    If StringEqualityChecker.cnf(result, StringDecoder.Decrypt("", 59354)) Then
 
                         Trigger = True
 
-                        If StringStartsChecker.cpz(result, StringDecoder.byc("", 61320)) Then
+                        If StringStartsChecker.cpz(result, StringDecoder.Decrypt("", 61320)) Then
 
-                            txtResultMsg.Text &= StringDecoder.byc("", 58549) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
-                            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
-                            MessageBox.Show(f, StringDecoder.byc("", 57522) & _boxIndexes(counter) & StringDecoder.byc("", 62865), StringDecoder.byc("", 58128), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                            txtResultMsg.Text &= StringDecoder.Decrypt("", 58549) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
+                            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+                            MessageBox.Show(f, StringDecoder.Decrypt("", 57522) & _boxIndexes(counter) & StringDecoder.Decrypt("", 62865), StringDecoder.Decrypt("", 58128), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
                             StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
-                            txtResultMsg.Text &= StringDecoder.byc("", 62125) & _boxIndexes(counter) & StringDecoder.byc("", 58942) & result & StringDecoder.byc("", 63502)
+                            txtResultMsg.Text &= StringDecoder.Decrypt("", 62125) & _boxIndexes(counter) & StringDecoder.Decrypt("", 58942) & result & StringDecoder.Decrypt("", 63502)
 
                             If Failresult = "" Then
-                                Failresult = StringDecoder.byc("", 59942)
+                                Failresult = StringDecoder.Decrypt("", 59942)
                             End If
 
                             For remaining As Integer = counter To EndArray
-                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 62819)
+                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.Decrypt("", 59690) & _boxIndexes(remaining) & StringDecoder.Decrypt("", 62819)
                             Next remaining
 
                             Exit For
 
                         End If
 
-                        If StringStartsChecker.cpz(result, StringDecoder.byc("", 63279)) Then
+                        If StringStartsChecker.cpz(result, StringDecoder.Decrypt("", 63279)) Then
 
-                            txtResultMsg.Text &= StringDecoder.byc("", 58549) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
-                            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
-                            MessageBox.Show(f, StringDecoder.byc("", 58118) & result & StringDecoder.byc("", 57519) & _boxIndexes(counter) & StringDecoder.byc("", 62865), StringDecoder.byc("", 58128), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                            txtResultMsg.Text &= StringDecoder.Decrypt("", 58549) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
+                            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+                            MessageBox.Show(f, StringDecoder.Decrypt("", 58118) & result & StringDecoder.Decrypt("", 57519) & _boxIndexes(counter) & StringDecoder.Decrypt("", 62865), StringDecoder.Decrypt("", 58128), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
                             StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
-                            txtResultMsg.Text &= StringDecoder.byc("", 62125) & _boxIndexes(counter) & StringDecoder.byc("", 58942) & result & StringDecoder.byc("", 63502)
+                            txtResultMsg.Text &= StringDecoder.Decrypt("", 62125) & _boxIndexes(counter) & StringDecoder.Decrypt("", 58942) & result & StringDecoder.Decrypt("", 63502)
 
                             If Failresult = "" Then
-                                Failresult = StringDecoder.byc("", 59942)
+                                Failresult = StringDecoder.Decrypt("", 59942)
                             End If
 
                             For remaining As Integer = counter To EndArray
-                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 58267)
+                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.Decrypt("", 59690) & _boxIndexes(remaining) & StringDecoder.Decrypt("", 58267)
                             Next remaining
 
                             Exit For
 
                         End If
 
-                        If StringStartsChecker.cpz(result, StringDecoder.byc("", 63405)) Then
+                        If StringStartsChecker.cpz(result, StringDecoder.Decrypt("", 63405)) Then
 
-                            txtResultMsg.Text &= StringDecoder.byc("", 60343) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
-                            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
-                            MessageBox.Show(f, StringDecoder.byc("", 58443) & result & StringDecoder.byc("", 57519) & _boxIndexes(counter) & StringDecoder.byc("", 58347), StringDecoder.byc("", 63295), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                            txtResultMsg.Text &= StringDecoder.Decrypt("", 60343) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
+                            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+                            MessageBox.Show(f, StringDecoder.Decrypt("", 58443) & result & StringDecoder.Decrypt("", 57519) & _boxIndexes(counter) & StringDecoder.Decrypt("", 58347), StringDecoder.Decrypt("", 63295), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
                             StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
-                            txtResultMsg.Text &= StringDecoder.byc("", 62125) & _boxIndexes(counter) & StringDecoder.byc("", 58942) & result & StringDecoder.byc("", 63502)
+                            txtResultMsg.Text &= StringDecoder.Decrypt("", 62125) & _boxIndexes(counter) & StringDecoder.Decrypt("", 58942) & result & StringDecoder.Decrypt("", 63502)
 
                             If Failresult = "" Then
-                                Failresult = StringDecoder.byc("", 59942)
+                                Failresult = StringDecoder.Decrypt("", 59942)
                             End If
 
                             For remaining As Integer = counter To EndArray
-                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 57757)
+                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.Decrypt("", 59690) & _boxIndexes(remaining) & StringDecoder.Decrypt("", 57757)
                             Next remaining
 
                             Exit For
 
                         End If
 
-                        txtResultMsg.Text &= StringDecoder.byc("", 62084) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
-                        InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+                        txtResultMsg.Text &= StringDecoder.Decrypt("", 62084) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
+                        InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
                         errorCount += 1
-                        txtResultMsg.Text &= StringDecoder.byc("", 63156) & _boxIndexes(counter) & StringDecoder.byc("", 62339) & result & StringDecoder.byc("", 57954)
+                        txtResultMsg.Text &= StringDecoder.Decrypt("", 63156) & _boxIndexes(counter) & StringDecoder.Decrypt("", 62339) & result & StringDecoder.Decrypt("", 57954)
 
                         If Failresult = "" Then
-                            Failresult = StringDecoder.byc("", 59942)
+                            Failresult = StringDecoder.Decrypt("", 59942)
                         End If
 
-                        Failresult = Failresult & StringDecoder.byc("", 59690) & _boxIndexes(counter) & StringDecoder.byc("", 61325) & result & StringDecoder.byc("", 63123)
+                        Failresult = Failresult & StringDecoder.Decrypt("", 59690) & _boxIndexes(counter) & StringDecoder.Decrypt("", 61325) & result & StringDecoder.Decrypt("", 63123)
 
                     Else
 
-                        If StringEqualityChecker.cnf(result, StringDecoder.byc("", 63331)) Then
+                        If StringEqualityChecker.cnf(result, StringDecoder.Decrypt("", 63331)) Then
 
-                            txtResultMsg.Text &= StringDecoder.byc("", 62387) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
-                            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
-                            txtLabelFile.Text = StringPadder.cmv(result, ConstantDecoder.bxo(75))
+                            txtResultMsg.Text &= StringDecoder.Decrypt("", 62387) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
+                            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+                            txtLabelFile.Text = StringPadder.cmv(result, ConstantDecoder.GetIntValue(75))
 
                             printResult = ""
 
                             If LabelPrinter.emj(Me, PathBuilder.cjn(StringConverter.cjl(txtLabelFile.Text)), _boxIndexes(counter), _proBoxes(counter), printResult) Then
 
-                                txtResultMsg.Text &= StringDecoder.byc("", 60618) & _boxIndexes(counter) & StringDecoder.byc("", 63502)
+                                txtResultMsg.Text &= StringDecoder.Decrypt("", 60618) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63502)
 
                                 If Sendresult = "" Then
-                                    Sendresult = StringDecoder.byc("", 61233)
+                                    Sendresult = StringDecoder.Decrypt("", 61233)
                                 End If
 
-                                Sendresult &= StringDecoder.byc("", 59690) & _boxIndexes(counter) & StringDecoder.byc("", 62294)
+                                Sendresult &= StringDecoder.Decrypt("", 59690) & _boxIndexes(counter) & StringDecoder.Decrypt("", 62294)
                                 _boxIndexes(counter) = -1
 
                             Else
 
                                 errorCount += 1
                                 Trigger = True
-                                txtResultMsg.Text &= StringDecoder.byc("", 59177) & _boxIndexes(counter) & StringDecoder.byc("", 62339) & printResult & StringDecoder.byc("", 63502)
+                                txtResultMsg.Text &= StringDecoder.Decrypt("", 59177) & _boxIndexes(counter) & StringDecoder.Decrypt("", 62339) & printResult & StringDecoder.Decrypt("", 63502)
 
                                 If Failresult = "" Then
-                                    Failresult = StringDecoder.byc("", 59942)
+                                    Failresult = StringDecoder.Decrypt("", 59942)
                                 End If
 
-                                Failresult = Failresult & StringDecoder.byc("", 59690) & _boxIndexes(counter) & StringDecoder.byc("", 61325) & printResult & StringDecoder.byc("", 63123)
+                                Failresult = Failresult & StringDecoder.Decrypt("", 59690) & _boxIndexes(counter) & StringDecoder.Decrypt("", 61325) & printResult & StringDecoder.Decrypt("", 63123)
 
                             End If
 
                         Else
 
-                            txtResultMsg.Text &= StringDecoder.byc("", 59143) & _boxIndexes(counter) & StringDecoder.byc("", 63419)
-                            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
-                            MessageBox.Show(f, StringDecoder.byc("", 58572) & _boxIndexes(counter) & StringDecoder.byc("", 62865), StringDecoder.byc("", 60997), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+                            txtResultMsg.Text &= StringDecoder.Decrypt("", 59143) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
+                            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+                            MessageBox.Show(f, StringDecoder.Decrypt("", 58572) & _boxIndexes(counter) & StringDecoder.Decrypt("", 62865), StringDecoder.Decrypt("", 60997), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
                             StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
                             Trigger = True
-                            txtResultMsg.Text &= StringDecoder.byc("", 62125) & _boxIndexes(counter) & StringDecoder.byc("", 61027) & result & StringDecoder.byc("", 61121)
+                            txtResultMsg.Text &= StringDecoder.Decrypt("", 62125) & _boxIndexes(counter) & StringDecoder.Decrypt("", 61027) & result & StringDecoder.Decrypt("", 61121)
 
                             If Failresult = "" Then
-                                Failresult = StringDecoder.byc("", 59942)
+                                Failresult = StringDecoder.Decrypt("", 59942)
                             End If
 
                             For remaining As Integer = counter To EndArray
-                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.byc("", 59690) & _boxIndexes(remaining) & StringDecoder.byc("", 58432)
+                                If _boxIndexes(remaining) > 0 Then Failresult &= StringDecoder.Decrypt("", 59690) & _boxIndexes(remaining) & StringDecoder.Decrypt("", 58432)
                             Next remaining
 
                             Exit For
@@ -232,12 +232,12 @@ Partial Public Class frmInfo
                         StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
                     End If
 
-                    InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+                    InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
                     ControlScrollSetter.cvr(txtResultMsg, Len(txtResultMsg.Text))
                     ControlSelectionSetter.cvt(txtResultMsg, 0)
                     ControlRedrawer.cvv(txtResultMsg)
                     ControlRefresher.cvx(txtResultMsg)
-                    InstanceHolder184.elz(Me, ConstantDecoder.bxq(0))
+                    InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(0))
 
                 End If
 
@@ -247,23 +247,23 @@ Partial Public Class frmInfo
             ControlEnabler.don(cmdCancel, False)
 
             If Trigger Then
-                txtResultMsg.Text &= StringDecoder.byc("", 60829)
-                Failresult = Failresult & StringDecoder.byc("", 62589)
+                txtResultMsg.Text &= StringDecoder.Decrypt("", 60829)
+                Failresult = Failresult & StringDecoder.Decrypt("", 62589)
             Else
-                txtResultMsg.Text &= StringDecoder.byc("", 58635)
-                Sendresult = Sendresult & StringDecoder.byc("", 59087)
+                txtResultMsg.Text &= StringDecoder.Decrypt("", 58635)
+                Sendresult = Sendresult & StringDecoder.Decrypt("", 59087)
 
                 If Failresult = "" Then
-                    Failresult = StringDecoder.byc("", 61525)
+                    Failresult = StringDecoder.Decrypt("", 61525)
                 End If
             End If
 
-            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
             ControlScrollSetter.cvr(txtResultMsg, Len(txtResultMsg.Text))
             ControlSelectionSetter.cvt(txtResultMsg, 0)
             ControlRedrawer.cvv(txtResultMsg)
             ControlRefresher.cvx(txtResultMsg)
-            InstanceHolder184.elz(Me, ConstantDecoder.bxq(14))
+            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
 
         Catch ex As Exception
 
@@ -271,8 +271,8 @@ Partial Public Class frmInfo
             ControlEnabler.don(cmdCancel, False)
             StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
             Trigger = True
-            txtResultMsg.Text &= StringDecoder.byc("", 62640) & ex.Message & StringDecoder.byc("", 60889)
-            MessageBox.Show(f, ex.Message & StringDecoder.byc("", 62717), StringDecoder.byc("", 62738), MessageBoxButtons.OK, CType(ConstantDecoder.bxo(8), MessageBoxIcon))
+            txtResultMsg.Text &= StringDecoder.Decrypt("", 62640) & ex.Message & StringDecoder.Decrypt("", 60889)
+            MessageBox.Show(f, ex.Message & StringDecoder.Decrypt("", 62717), StringDecoder.Decrypt("", 62738), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
 
         End Try
 
@@ -282,13 +282,13 @@ Partial Public Class frmInfo
         For counter As Integer = 0 To _boxIndexes.GetUpperBound(0)
 
             If _boxIndexes(counter) > 0 Then
-                _codePrefix &= IntegerFormatter.cpv(_boxIndexes(counter)) & StringDecoder.byc("", 62248)
+                _codePrefix &= IntegerFormatter.cpv(_boxIndexes(counter)) & StringDecoder.Decrypt("", 62248)
             End If
 
         Next counter
 
         If _codePrefix = "" Then
-            ResultsMsg = StringDecoder.byc("", 63420)
+            ResultsMsg = StringDecoder.Decrypt("", 63420)
             ImageSetter.ctd(Label8, InstanceHolder190.eml())
             StatusIconSetter.ctl(Label8, ErrorIconSource.ctv())
         Else
@@ -297,7 +297,7 @@ Partial Public Class frmInfo
             StatusIconSetter.ctl(Label8, InstanceHolder192.emp())
         End If
 
-        Label8.Text = StringDecoder.byc("", 63296) & ResultsMsg
+        Label8.Text = StringDecoder.Decrypt("", 63296) & ResultsMsg
 
         Dim resultsForm As frmDisplayResults = ResultsFormFactory.edl()
         ResultsTextSetter.edn(resultsForm, Sendresult)
