@@ -3,9 +3,6 @@ Friend NotInheritable Class ControlEnabler
     Friend Shared Sub SetEnabled(ByVal c As Control, ByVal value As Boolean)
         c.Enabled = value
     End Sub
-    Friend Shared Sub don(ByVal c As Control, ByVal value As Boolean)
-        SetEnabled(c, value)
-    End Sub
 End Class
 
 Friend NotInheritable Class LabelTextSetter
@@ -237,110 +234,7 @@ Friend NotInheritable Class InstanceHolder083
     End Function
 End Class
 
-' The text box of a running log: caret to its end, in view, painted.
-Friend NotInheritable Class ControlScrollSetter
-    Friend Shared Sub cvr(ByVal box As TextBox, ByVal position As Integer)
-        box.SelectionStart = position
-    End Sub
-End Class
-
-Friend NotInheritable Class ControlSelectionSetter
-    Friend Shared Sub cvt(ByVal box As TextBox, ByVal length As Integer)
-        box.SelectionLength = length
-    End Sub
-End Class
-
-Friend NotInheritable Class ControlRedrawer
-    Friend Shared Sub cvv(ByVal box As TextBox)
-        box.ScrollToCaret()
-    End Sub
-End Class
-
-Friend NotInheritable Class ControlRefresher
-    Friend Shared Sub cvx(ByVal c As Control)
-        c.Refresh()
-    End Sub
-End Class
-
-' The colours and pictures that show how far a run got.
-Friend NotInheritable Class StatusIconSetter
-    Friend Shared Sub ctl(ByVal c As Control, ByVal value As Color)
-        c.ForeColor = value
-    End Sub
-End Class
-
-Friend NotInheritable Class StateImageProvider
-    Friend Shared Function dkr() As Color
-        Return SystemColors.ControlText
-    End Function
-End Class
-
-Friend NotInheritable Class InstanceHolder183
-    Friend Shared Function elx() As Color
-        Return Color.Green
-    End Function
-End Class
-
-Friend NotInheritable Class InstanceHolder192
-    Friend Shared Function emp() As Color
-        Return Color.Green
-    End Function
-End Class
-
-Friend NotInheritable Class InstanceHolder186
-    Friend Shared Function emd() As Color
-        Return Color.Orange
-    End Function
-End Class
-
-Friend NotInheritable Class ErrorImageSource
-    Friend Shared Function dlj() As Color
-        Return Color.Red
-    End Function
-End Class
-
-Friend NotInheritable Class ErrorIconSource
-    Friend Shared Function ctv() As Color
-        Return Color.Red
-    End Function
-End Class
-
-Friend NotInheritable Class ImageSetter
-    Friend Shared Sub ctd(ByVal c As Label, ByVal value As Image)
-        c.Image = value
-    End Sub
-End Class
-
-Friend NotInheritable Class IconProvider
-    Friend Shared Function ctb() As Image
-        Return SystemIcons.Information.ToBitmap()
-    End Function
-End Class
-
-Friend NotInheritable Class InstanceHolder191
-    Friend Shared Function emn() As Image
-        Return SystemIcons.Information.ToBitmap()
-    End Function
-End Class
-
-Friend NotInheritable Class InstanceHolder190
-    Friend Shared Function eml() As Image
-        Return SystemIcons.Error.ToBitmap()
-    End Function
-End Class
-
-Friend NotInheritable Class ProgressVisibilitySetter
-    Friend Shared Sub dlh(ByVal f As Form, ByVal value As Cursor)
-        f.Cursor = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder151
-    Friend Shared Function ejl() As Cursor
-        Return Cursors.WaitCursor
-    End Function
-End Class
-
+' The cursor set back to its default.
 Friend NotInheritable Class ProgressSource
     Friend Shared Function cmf() As Cursor
         Return Cursors.Default
@@ -353,18 +247,6 @@ End Class
 Friend NotInheritable Class ProgressShower
     Friend Shared Sub Show(ByVal value As Cursor)
         Cursor.Current = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder181
-    Friend Shared Function elt() As Form
-        Return Form.ActiveForm
-    End Function
-End Class
-
-Friend NotInheritable Class WaitFormController
-    Friend Shared Sub edb(ByVal f As Form, ByVal value As Boolean)
-        f.TopMost = value
     End Sub
 End Class
 

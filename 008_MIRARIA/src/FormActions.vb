@@ -68,18 +68,6 @@ Friend NotInheritable Class FormPreparer
     End Sub
 End Class
 
-Friend NotInheritable Class InstanceHolder184
-    Friend Shared Sub elz(ByVal f As Form, ByVal seconds As Single)
-        frmInfo2.WaitSeconds(seconds)
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder185
-    Friend Shared Function emb(ByVal f As Form, ByVal nameOrAddress As String, ByRef errormsg As String) As Boolean
-        Return frmInfo2.TryPing(nameOrAddress, errormsg)
-    End Function
-End Class
-
 Friend NotInheritable Class InstanceHolder178
     Friend Shared Function eln(ByVal f As Form, ByRef loginName As String, ByRef message As String) As Boolean
         loginName = Trim(loginName)
@@ -161,30 +149,9 @@ Friend NotInheritable Class InstanceHolder209
 End Class
 
 ' The results dialog: made, filled and shown over its owner.
-Friend NotInheritable Class ResultsFormFactory
-    Friend Shared Function edl() As frmDisplayResults
-        Return New frmDisplayResults()
-    End Function
-End Class
-
-Friend NotInheritable Class ResultsTextSetter
-    Friend Shared Sub edn(ByVal f As frmDisplayResults, ByVal value As String)
-        f.SuccessText = value
-    End Sub
-End Class
-
-Friend NotInheritable Class ResultsTitleSetter
-    Friend Shared Sub edp(ByVal f As frmDisplayResults, ByVal value As String)
-        f.FailureText = value
-    End Sub
-End Class
-
 Friend NotInheritable Class ResultsOwnerSetter
     Friend Shared Sub SetOwner(ByVal f As Form, ByVal owner As IWin32Window)
         f.ShowDialog(owner)
-    End Sub
-    Friend Shared Sub edr(ByVal f As Form, ByVal owner As IWin32Window)
-        SetOwner(f, owner)
     End Sub
 End Class
 

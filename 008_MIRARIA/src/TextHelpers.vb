@@ -82,12 +82,6 @@ Friend NotInheritable Class StringSlicer
     End Function
 End Class
 
-Friend NotInheritable Class SubstringProvider
-    Friend Shared Function cxb(ByVal s As String, ByVal start As Integer, ByVal length As Integer) As String
-        Return s.Remove(start, length)
-    End Function
-End Class
-
 Friend NotInheritable Class StringPadder
     Friend Shared Function Tail(ByVal s As String, ByVal start As Integer) As String
         Return s.Substring(start)
@@ -301,9 +295,6 @@ Friend NotInheritable Class IntegerFormatter
         Return CStr(value)
     End Function
     Friend Shared Function ToText(ByVal value As Integer) As String
-        Return Format(value)
-    End Function
-    Friend Shared Function cpv(ByVal value As Integer) As String
         Return Format(value)
     End Function
     Friend Shared Function cwf(ByVal value As Integer) As String

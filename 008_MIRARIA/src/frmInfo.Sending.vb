@@ -15,7 +15,7 @@ Partial Public Class frmInfo
 
         Dim Trigger As Boolean = False
 
-        Dim f As System.Windows.Forms.Form = InstanceHolder181.elt()
+        Dim f As System.Windows.Forms.Form = Form.ActiveForm
 
         Dim Sendresult As String = ""
 
@@ -33,10 +33,10 @@ Partial Public Class frmInfo
 
         Try
 
-            WaitFormController.edb(f, False)
-            ImageSetter.ctd(Label8, IconProvider.ctb())
-            StatusIconSetter.ctl(Label8, StateImageProvider.dkr())
-            ControlRefresher.cvx(Label8)
+            f.TopMost = False
+            Label8.Image = SystemIcons.Information.ToBitmap()
+            Label8.ForeColor = SystemColors.ControlText
+            Label8.Refresh()
 
             If InstanceHolder178.eln(Me, inLoginName, inMessageText) Then
                 txtLoginName.Text = inLoginName
@@ -58,22 +58,22 @@ Partial Public Class frmInfo
                 Return
             End If
 
-            ProgressVisibilitySetter.dlh(Me, InstanceHolder151.ejl())
-            ControlEnabler.don(cmdCancel, True)
-            StatusIconSetter.ctl(txtResultMsg, InstanceHolder183.elx())
+            Me.Cursor = Cursors.WaitCursor
+            cmdCancel.Enabled = True
+            txtResultMsg.ForeColor = Color.Green
             txtResultMsg.Text = StringDecoder.Decrypt("", 60849)
-            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+            frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
 
-            If InstanceHolder185.emb(Me, StringDecoder.Decrypt("", 62280), inMessageText) Then
+            If frmInfo2.TryPing(StringDecoder.Decrypt("", 62280), inMessageText) Then
                 txtResultMsg.Text &= StringDecoder.Decrypt("", 57472)
             Else
                 txtResultMsg.Text &= StringDecoder.Decrypt("", 62318) & inMessageText & StringDecoder.Decrypt("", 63123)
-                StatusIconSetter.ctl(txtResultMsg, InstanceHolder186.emd())
+                txtResultMsg.ForeColor = Color.Orange
             End If
 
-            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+            frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
             txtResultMsg.Text &= StringDecoder.Decrypt("", 60101)
-            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+            frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
 
             EndArray = _boxIndexes.GetUpperBound(0)
             errorCount = 0
@@ -98,9 +98,9 @@ Partial Public Class frmInfo
                         If StringStartsChecker.cpz(result, StringDecoder.Decrypt("", 61320)) Then
 
                             txtResultMsg.Text &= StringDecoder.Decrypt("", 58549) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
-                            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+                            frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
                             MessageBox.Show(f, StringDecoder.Decrypt("", 57522) & _boxIndexes(counter) & StringDecoder.Decrypt("", 62865), StringDecoder.Decrypt("", 58128), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
-                            StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+                            txtResultMsg.ForeColor = Color.Red
                             txtResultMsg.Text &= StringDecoder.Decrypt("", 62125) & _boxIndexes(counter) & StringDecoder.Decrypt("", 58942) & result & StringDecoder.Decrypt("", 63502)
 
                             If Failresult = "" Then
@@ -118,9 +118,9 @@ Partial Public Class frmInfo
                         If StringStartsChecker.cpz(result, StringDecoder.Decrypt("", 63279)) Then
 
                             txtResultMsg.Text &= StringDecoder.Decrypt("", 58549) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
-                            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+                            frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
                             MessageBox.Show(f, StringDecoder.Decrypt("", 58118) & result & StringDecoder.Decrypt("", 57519) & _boxIndexes(counter) & StringDecoder.Decrypt("", 62865), StringDecoder.Decrypt("", 58128), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
-                            StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+                            txtResultMsg.ForeColor = Color.Red
                             txtResultMsg.Text &= StringDecoder.Decrypt("", 62125) & _boxIndexes(counter) & StringDecoder.Decrypt("", 58942) & result & StringDecoder.Decrypt("", 63502)
 
                             If Failresult = "" Then
@@ -138,9 +138,9 @@ Partial Public Class frmInfo
                         If StringStartsChecker.cpz(result, StringDecoder.Decrypt("", 63405)) Then
 
                             txtResultMsg.Text &= StringDecoder.Decrypt("", 60343) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
-                            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+                            frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
                             MessageBox.Show(f, StringDecoder.Decrypt("", 58443) & result & StringDecoder.Decrypt("", 57519) & _boxIndexes(counter) & StringDecoder.Decrypt("", 58347), StringDecoder.Decrypt("", 63295), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
-                            StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+                            txtResultMsg.ForeColor = Color.Red
                             txtResultMsg.Text &= StringDecoder.Decrypt("", 62125) & _boxIndexes(counter) & StringDecoder.Decrypt("", 58942) & result & StringDecoder.Decrypt("", 63502)
 
                             If Failresult = "" Then
@@ -156,7 +156,7 @@ Partial Public Class frmInfo
                         End If
 
                         txtResultMsg.Text &= StringDecoder.Decrypt("", 62084) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
-                        InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+                        frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
                         errorCount += 1
                         txtResultMsg.Text &= StringDecoder.Decrypt("", 63156) & _boxIndexes(counter) & StringDecoder.Decrypt("", 62339) & result & StringDecoder.Decrypt("", 57954)
 
@@ -171,7 +171,7 @@ Partial Public Class frmInfo
                         If StringEqualityChecker.cnf(result, StringDecoder.Decrypt("", 63331)) Then
 
                             txtResultMsg.Text &= StringDecoder.Decrypt("", 62387) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
-                            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+                            frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
                             txtLabelFile.Text = StringPadder.cmv(result, ConstantDecoder.GetIntValue(75))
 
                             printResult = ""
@@ -204,9 +204,9 @@ Partial Public Class frmInfo
                         Else
 
                             txtResultMsg.Text &= StringDecoder.Decrypt("", 59143) & _boxIndexes(counter) & StringDecoder.Decrypt("", 63419)
-                            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+                            frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
                             MessageBox.Show(f, StringDecoder.Decrypt("", 58572) & _boxIndexes(counter) & StringDecoder.Decrypt("", 62865), StringDecoder.Decrypt("", 60997), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
-                            StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+                            txtResultMsg.ForeColor = Color.Red
                             Trigger = True
                             txtResultMsg.Text &= StringDecoder.Decrypt("", 62125) & _boxIndexes(counter) & StringDecoder.Decrypt("", 61027) & result & StringDecoder.Decrypt("", 61121)
 
@@ -225,26 +225,26 @@ Partial Public Class frmInfo
                     End If
 
                     If errorCount = 0 Then
-                        StatusIconSetter.ctl(txtResultMsg, InstanceHolder183.elx())
+                        txtResultMsg.ForeColor = Color.Green
                     ElseIf errorCount < counter + 1 Then
-                        StatusIconSetter.ctl(txtResultMsg, InstanceHolder186.emd())
+                        txtResultMsg.ForeColor = Color.Orange
                     Else
-                        StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+                        txtResultMsg.ForeColor = Color.Red
                     End If
 
-                    InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
-                    ControlScrollSetter.cvr(txtResultMsg, Len(txtResultMsg.Text))
-                    ControlSelectionSetter.cvt(txtResultMsg, 0)
-                    ControlRedrawer.cvv(txtResultMsg)
-                    ControlRefresher.cvx(txtResultMsg)
-                    InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(0))
+                    frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
+                    txtResultMsg.SelectionStart = Len(txtResultMsg.Text)
+                    txtResultMsg.SelectionLength = 0
+                    txtResultMsg.ScrollToCaret()
+                    txtResultMsg.Refresh()
+                    frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(0))
 
                 End If
 
             Next counter
 
-            ProgressVisibilitySetter.dlh(Me, ProgressSource.cmf())
-            ControlEnabler.don(cmdCancel, False)
+            Me.Cursor = Cursors.Default
+            cmdCancel.Enabled = False
 
             If Trigger Then
                 txtResultMsg.Text &= StringDecoder.Decrypt("", 60829)
@@ -258,18 +258,18 @@ Partial Public Class frmInfo
                 End If
             End If
 
-            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
-            ControlScrollSetter.cvr(txtResultMsg, Len(txtResultMsg.Text))
-            ControlSelectionSetter.cvt(txtResultMsg, 0)
-            ControlRedrawer.cvv(txtResultMsg)
-            ControlRefresher.cvx(txtResultMsg)
-            InstanceHolder184.elz(Me, ConstantDecoder.GetFloatValue(14))
+            frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
+            txtResultMsg.SelectionStart = Len(txtResultMsg.Text)
+            txtResultMsg.SelectionLength = 0
+            txtResultMsg.ScrollToCaret()
+            txtResultMsg.Refresh()
+            frmInfo2.WaitSeconds(ConstantDecoder.GetFloatValue(14))
 
         Catch ex As Exception
 
-            ProgressVisibilitySetter.dlh(Me, ProgressSource.cmf())
-            ControlEnabler.don(cmdCancel, False)
-            StatusIconSetter.ctl(txtResultMsg, ErrorImageSource.dlj())
+            Me.Cursor = Cursors.Default
+            cmdCancel.Enabled = False
+            txtResultMsg.ForeColor = Color.Red
             Trigger = True
             txtResultMsg.Text &= StringDecoder.Decrypt("", 62640) & ex.Message & StringDecoder.Decrypt("", 60889)
             MessageBox.Show(f, ex.Message & StringDecoder.Decrypt("", 62717), StringDecoder.Decrypt("", 62738), MessageBoxButtons.OK, CType(ConstantDecoder.GetIntValue(8), MessageBoxIcon))
@@ -282,32 +282,32 @@ Partial Public Class frmInfo
         For counter As Integer = 0 To _boxIndexes.GetUpperBound(0)
 
             If _boxIndexes(counter) > 0 Then
-                _codePrefix &= IntegerFormatter.cpv(_boxIndexes(counter)) & StringDecoder.Decrypt("", 62248)
+                _codePrefix &= _boxIndexes(counter) & StringDecoder.Decrypt("", 62248)
             End If
 
         Next counter
 
         If _codePrefix = "" Then
             ResultsMsg = StringDecoder.Decrypt("", 63420)
-            ImageSetter.ctd(Label8, InstanceHolder190.eml())
-            StatusIconSetter.ctl(Label8, ErrorIconSource.ctv())
+            Label8.Image = SystemIcons.Error.ToBitmap()
+            Label8.ForeColor = Color.Red
         Else
-            ResultsMsg = SubstringProvider.cxb(_codePrefix, Len(_codePrefix) - 2, 2)
-            ImageSetter.ctd(Label8, InstanceHolder191.emn())
-            StatusIconSetter.ctl(Label8, InstanceHolder192.emp())
+            ResultsMsg = _codePrefix.Remove(Len(_codePrefix) - 2, 2)
+            Label8.Image = SystemIcons.Information.ToBitmap()
+            Label8.ForeColor = Color.Green
         End If
 
         Label8.Text = StringDecoder.Decrypt("", 63296) & ResultsMsg
 
-        Dim resultsForm As frmDisplayResults = ResultsFormFactory.edl()
-        ResultsTextSetter.edn(resultsForm, Sendresult)
-        ResultsTitleSetter.edp(resultsForm, Failresult)
-        ResultsOwnerSetter.edr(resultsForm, Me)
+        Dim resultsForm As New frmDisplayResults()
+        resultsForm.SuccessText = Sendresult
+        resultsForm.FailureText = Failresult
+        resultsForm.ShowDialog(Me)
 
         f = Nothing
 
         If _codePrefix = "" Then
-            FormCloser.cvl(Me)
+            Me.Close()
         End If
 
     End Sub
