@@ -35,18 +35,6 @@ Friend NotInheritable Class FormCaptionSetter
     End Sub
 End Class
 
-Friend NotInheritable Class FormStringSetter
-    Friend Shared Sub Apply(ByVal f As Form, ByVal value As String)
-        f.Text = value
-    End Sub
-End Class
-
-Friend NotInheritable Class ControlStringSetter
-    Friend Shared Sub Apply(ByVal c As Control, ByVal value As String)
-        c.Text = value
-    End Sub
-End Class
-
 Friend NotInheritable Class ItemTextSetter
     Friend Shared Sub SetText(ByVal c As Control, ByVal value As String)
         c.Text = value
@@ -96,9 +84,6 @@ Friend NotInheritable Class CheckStateApplier
     Friend Shared Sub SetState(ByVal box As TextBox, ByVal value As Boolean)
         Apply(box, value)
     End Sub
-    Friend Shared Sub ApplyCheckState(ByVal box As TextBox, ByVal value As Boolean)
-        Apply(box, value)
-    End Sub
 End Class
 
 Friend NotInheritable Class ColorApplier
@@ -108,17 +93,11 @@ Friend NotInheritable Class ColorApplier
     Friend Shared Sub SetColor(ByVal c As Control, ByVal oleColor As Integer)
         Apply(c, oleColor)
     End Sub
-    Friend Shared Sub ApplyColor(ByVal c As Control, ByVal oleColor As Integer)
-        Apply(c, oleColor)
-    End Sub
 End Class
 
 Friend NotInheritable Class InstanceHolder087
     Friend Shared Sub Apply(ByVal c As Control, ByVal value As Integer)
         c.Left = value
-    End Sub
-    Friend Shared Sub SetValue(ByVal c As Control, ByVal value As Integer)
-        Apply(c, value)
     End Sub
 End Class
 
@@ -126,17 +105,11 @@ Friend NotInheritable Class InstanceHolder088
     Friend Shared Sub Apply(ByVal c As Control, ByVal value As Integer)
         c.Top = value
     End Sub
-    Friend Shared Sub SetValue(ByVal c As Control, ByVal value As Integer)
-        Apply(c, value)
-    End Sub
 End Class
 
 Friend NotInheritable Class InstanceHolder089
     Friend Shared Sub Apply(ByVal c As Control, ByVal value As Integer)
         c.Width = value
-    End Sub
-    Friend Shared Sub SetValue(ByVal c As Control, ByVal value As Integer)
-        Apply(c, value)
     End Sub
 End Class
 
@@ -144,26 +117,17 @@ Friend NotInheritable Class InstanceHolder090
     Friend Shared Sub Apply(ByVal c As Control, ByVal value As Integer)
         c.Height = value
     End Sub
-    Friend Shared Sub SetValue(ByVal c As Control, ByVal value As Integer)
-        Apply(c, value)
-    End Sub
 End Class
 
 Friend NotInheritable Class InstanceHolder091
     Friend Shared Sub Apply(ByVal box As CheckBox, ByVal value As Boolean)
         box.Checked = value
     End Sub
-    Friend Shared Sub SetValue(ByVal box As CheckBox, ByVal value As Boolean)
-        Apply(box, value)
-    End Sub
 End Class
 
 Friend NotInheritable Class InstanceHolder092
     Friend Shared Function Evaluate(ByVal box As CheckBox) As Boolean
         Return box.Checked
-    End Function
-    Friend Shared Function GetValue(ByVal box As CheckBox) As Boolean
-        Return Evaluate(box)
     End Function
 End Class
 
@@ -265,12 +229,6 @@ Friend NotInheritable Class FormRefresher
     End Sub
 End Class
 
-Friend NotInheritable Class FormAction
-    Friend Shared Sub Apply(ByVal f As Form)
-        f.Refresh()
-    End Sub
-End Class
-
 Friend NotInheritable Class InstanceHolder015
     Friend Shared Function IsActive(ByVal f As Form) As Boolean
         Return Form.ActiveForm Is f
@@ -278,21 +236,6 @@ Friend NotInheritable Class InstanceHolder015
     Friend Shared Function dyz(ByVal f As Form) As Boolean
         Return IsActive(f)
     End Function
-End Class
-
-Friend NotInheritable Class InstanceHolder177
-    Friend Shared Function GetValue(ByVal f As Form) As Boolean
-        Return Form.ActiveForm Is f
-    End Function
-End Class
-
-Friend NotInheritable Class InstanceHolder017
-    Friend Shared Sub Run(ByVal commandLine As String)
-        Shell(commandLine, AppWinStyle.NormalFocus)
-    End Sub
-    Friend Shared Sub dzd(ByVal commandLine As String)
-        Run(commandLine)
-    End Sub
 End Class
 
 ' Screen and device figures for DisplayInterop.

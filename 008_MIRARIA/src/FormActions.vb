@@ -1,53 +1,8 @@
 ' The single calls behind the forms' and the licence class's own steps.
-Friend NotInheritable Class InstanceHolder174
-    Friend Shared Sub Apply(ByVal f As frmInfo)
-        f.ApplyLayout()
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder175
-    Friend Shared Sub Apply(ByVal f As frmInfo)
-        f.ResetControls()
-    End Sub
-    Friend Shared Sub Run(ByVal f As frmInfo)
-        Apply(f)
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder196
-    Friend Shared Sub Run(ByVal f As frmInfo)
-        f.InitializeLabels()
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder195
-    Friend Shared Sub Run(ByVal f As Form)
-        f.Close()
-    End Sub
-End Class
-
 Friend NotInheritable Class InstanceHolder081
     Friend Shared Sub Execute(ByVal f As Form)
         f.Close()
     End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder197
-    Friend Shared Sub Run(ByVal f As frmInfo)
-        f.OpenDetails()
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder210
-    Friend Shared Sub Run(ByVal f As Form)
-        f.Hide()
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder211
-    Friend Shared Function GetValue(ByVal f As Form) As Form
-        Return f.Owner
-    End Function
 End Class
 
 Friend NotInheritable Class InstanceHolder086
@@ -73,86 +28,6 @@ Friend NotInheritable Class InstanceHolder178
         loginName = Trim(loginName)
         Return loginName <> ""
     End Function
-End Class
-
-' frmInfo hands its state over to the details form it opens.
-Friend NotInheritable Class InstanceHolder198
-    Friend Shared Function Create() As frmInfo2
-        Return New frmInfo2()
-    End Function
-End Class
-
-Friend NotInheritable Class InstanceHolder199
-    Friend Shared Sub Apply(ByVal f As frmInfo2, ByVal value As String)
-        f._sourceText = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder200
-    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As String)
-        f._searchText = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder201
-    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As Integer?)
-        f.m_intCurrentSort = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder202
-    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As Boolean)
-        f._isAlternate = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder203
-    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As String)
-        f._senderName = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder204
-    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As Integer())
-        f._selectedIds = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder205
-    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As clsSMS_Pro())
-        f._smsProfiles = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder206
-    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As Integer)
-        f._pageIndex = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder207
-    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As String)
-        f._labelTemplate = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder208
-    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As String)
-        f._fileName = value
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder209
-    Friend Shared Sub SetValue(ByVal f As frmInfo2, ByVal value As String)
-        f._filePath = value
-    End Sub
-End Class
-
-' The results dialog: made, filled and shown over its owner.
-Friend NotInheritable Class ResultsOwnerSetter
-    Friend Shared Sub SetOwner(ByVal f As Form, ByVal owner As IWin32Window)
-        f.ShowDialog(owner)
-    End Sub
 End Class
 
 ' The registry keys of a licence: which hives may be read and written, and moving a key between them.

@@ -107,9 +107,6 @@ Friend NotInheritable Class TextCodecB
     Friend Shared Function Apply(ByVal s As String, ByVal length As Integer) As String
         Return Strings.Left(s, length)
     End Function
-    Friend Shared Function cjh(ByVal s As String, ByVal length As Integer) As String
-        Return Apply(s, length)
-    End Function
 End Class
 
 Friend NotInheritable Class TextCodecA
@@ -151,15 +148,6 @@ End Class
 Friend NotInheritable Class FolderPathTrimmer
     Friend Shared Function TrimPath(ByVal s As String) As String
         Return Trim(s)
-    End Function
-End Class
-
-Friend NotInheritable Class InstanceHolder016
-    Friend Shared Function Apply(ByVal s As String) As String
-        Return Trim(s)
-    End Function
-    Friend Shared Function dzb(ByVal s As String) As String
-        Return Apply(s)
     End Function
 End Class
 
@@ -374,12 +362,6 @@ End Class
 Friend NotInheritable Class FlagReader
     Friend Shared Function Read(ByVal flag As Boolean?) As Boolean
         Return flag.Value
-    End Function
-End Class
-
-Friend NotInheritable Class InstanceHolder047
-    Friend Shared Function HasValue(ByVal value As Integer?) As Boolean
-        Return value.HasValue
     End Function
 End Class
 

@@ -67,95 +67,95 @@ Partial Public Class frmInfo
     End Function
 
     Private Sub HandleCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        InstanceHolder195.Run(Me)
+        Me.Close()
     End Sub
 
     Private Sub HandleCloseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        InstanceHolder195.Run(Me)
+        Me.Close()
     End Sub
 
     Private Sub RefreshLayout()
-        ControlEnabler.SetEnabled(InstanceHolder156.GetControl(Me), False)
+        SendButton.Enabled = False
     End Sub
 
     Private Sub HandleShown(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _isEnabled Then
-            InstanceHolder196.Run(Me)
+            InitializeLabels()
         End If
     End Sub
 
     Private Sub HandleHidden(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _isEnabled Then
-            InstanceHolder175.Run(Me)
+            ResetControls()
         End If
     End Sub
 
-    Friend Sub InitializeLabels()
-        InstanceHolder087.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(93))
-        InstanceHolder088.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(94))
-        InstanceHolder089.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(149))
-        InstanceHolder090.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(12))
-        CheckStateApplier.ApplyCheckState(InstanceHolder147.GetControl(Me), False)
-        ColorApplier.ApplyColor(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(65))
-        InstanceHolder091.SetValue(InstanceHolder148.GetControl(Me), False)
-        InstanceHolder091.SetValue(InstanceHolder144.GetControl(Me), True)
-        InstanceHolder091.SetValue(InstanceHolder148.GetControl(Me), False)
+    Private Sub InitializeLabels()
+        FieldBox.Left = ConstantDecoder.GetIntValue(93)
+        FieldBox.Top = ConstantDecoder.GetIntValue(94)
+        FieldBox.Width = ConstantDecoder.GetIntValue(149)
+        FieldBox.Height = ConstantDecoder.GetIntValue(12)
+        FieldBox.ReadOnly = False
+        FieldBox.ForeColor = ColorTranslator.FromOle(ConstantDecoder.GetIntValue(65))
+        OptionCheck.Checked = False
+        ChoiceCheck.Checked = True
+        OptionCheck.Checked = False
     End Sub
 
-    Friend Sub ResetControls()
-        InstanceHolder087.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(93))
-        InstanceHolder088.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(227))
-        InstanceHolder089.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(40))
-        InstanceHolder090.SetValue(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(12))
-        ColorApplier.ApplyColor(InstanceHolder147.GetControl(Me), ConstantDecoder.GetIntValue(33))
-        CheckStateApplier.ApplyCheckState(InstanceHolder147.GetControl(Me), True)
-        InstanceHolder091.SetValue(InstanceHolder144.GetControl(Me), False)
-        InstanceHolder091.SetValue(InstanceHolder148.GetControl(Me), True)
+    Private Sub ResetControls()
+        FieldBox.Left = ConstantDecoder.GetIntValue(93)
+        FieldBox.Top = ConstantDecoder.GetIntValue(227)
+        FieldBox.Width = ConstantDecoder.GetIntValue(40)
+        FieldBox.Height = ConstantDecoder.GetIntValue(12)
+        FieldBox.ForeColor = ColorTranslator.FromOle(ConstantDecoder.GetIntValue(33))
+        FieldBox.ReadOnly = True
+        ChoiceCheck.Checked = False
+        OptionCheck.Checked = True
     End Sub
 
     Private Sub HandleSaveClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        InstanceHolder175.Run(Me)
-        ControlEnabler.SetEnabled(InstanceHolder147.GetControl(Me), InstanceHolder092.GetValue(InstanceHolder132.GetControl(Me)))
+        ResetControls()
+        FieldBox.Enabled = SelectorCheck.Checked
     End Sub
 
     Private Sub HandleHelpLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        InstanceHolder197.Run(Me)
+        OpenDetails()
     End Sub
 
-    Friend Sub OpenDetails()
+    Private Sub OpenDetails()
         Dim objForm As frmInfo2
         Try
-            objForm = InstanceHolder198.Create()
+            objForm = New frmInfo2()
             If _pageSource IsNot Nothing AndAlso _pageSource <> "" Then
-                InstanceHolder199.Apply(objForm, _pageSource)
+                objForm._sourceText = _pageSource
             End If
             If _targetPath IsNot Nothing Then
-                If InstanceHolder047.HasValue(_optionalNumber) Then
-                    InstanceHolder200.SetValue(objForm, _targetPath)
-                    InstanceHolder201.SetValue(objForm, _optionalNumber)
+                If _optionalNumber.HasValue Then
+                    objForm._searchText = _targetPath
+                    objForm.m_intCurrentSort = _optionalNumber
                 End If
             End If
-            InstanceHolder202.SetValue(objForm, _isEnabled)
-            InstanceHolder203.SetValue(objForm, _statusText)
+            objForm._isAlternate = _isEnabled
+            objForm._senderName = _statusText
             If _isEnabled Then
-                InstanceHolder204.SetValue(objForm, _boxIndexes)
-                InstanceHolder205.SetValue(objForm, _proBoxes)
+                objForm._selectedIds = _boxIndexes
+                objForm._smsProfiles = _proBoxes
             Else
-                InstanceHolder206.SetValue(objForm, _currentNumber)
-                InstanceHolder207.SetValue(objForm, _boxCode)
+                objForm._pageIndex = _currentNumber
+                objForm._labelTemplate = _boxCode
                 objForm.objBL = objBL
             End If
             objForm.sWebServiceAddressForTest = ""
-            InstanceHolder208.SetValue(objForm, _serviceKey)
+            objForm._fileName = _serviceKey
             objForm.sGarbColl = sGarbColl
             objForm.sWhat = sWhat
             objForm.sBoxCodeForXUnlock = sBoxCodeForXUnlock
             objForm.sBoxCodeIsWhere = sBoxCodeIsWhere
             objForm.sPhoneFaxButtons = sPhoneFaxButtons
             objForm.sPhoneFax = sPhoneFax
-            InstanceHolder209.SetValue(objForm, "")
-            InstanceHolder210.Run(Me)
-            ResultsOwnerSetter.SetOwner(objForm, InstanceHolder211.GetValue(Me))
+            objForm._filePath = ""
+            Me.Hide()
+            objForm.ShowDialog(Me.Owner)
         Catch ex As Exception
             MessageBox.Show(Me, ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try

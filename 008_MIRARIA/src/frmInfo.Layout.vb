@@ -14,7 +14,7 @@ Partial Public Class frmInfo
             If ScaleFactor >= DataTables.GetFloatValue(6) Then
                 Me.Size = New Size(CInt(DataTables.GetFloatValue(15) * ScaleFactor), CInt(DataTables.GetFloatValue(16) * ScaleFactor))
 
-                myF = MyFont(lblCaption1.Font.Name, CSng(DataTables.GetDoubleValue(7) / nowRatio * ScaleFactor), CType(DataTables.GetIntValue(2), FontStyle), CType(DataTables.GetIntValue(4), GraphicsUnit))
+                myF = New Font(lblCaption1.Font.Name, CSng(DataTables.GetDoubleValue(7) / nowRatio * ScaleFactor), CType(DataTables.GetIntValue(2), FontStyle), CType(DataTables.GetIntValue(4), GraphicsUnit))
                 lblCaption1.Font = myF
                 lblCaption2.Font = myF
                 lblCaption3.Font = myF
@@ -24,15 +24,15 @@ Partial Public Class frmInfo
                 lblCaption7.Font = myF
                 lblCaption8.Font = myF
 
-                myF = MyFont(lblHeading.Font.Name, CSng(DataTables.GetDoubleValue(8) / nowRatio * ScaleFactor), CType(DataTables.GetIntValue(2), FontStyle), CType(DataTables.GetIntValue(4), GraphicsUnit))
+                myF = New Font(lblHeading.Font.Name, CSng(DataTables.GetDoubleValue(8) / nowRatio * ScaleFactor), CType(DataTables.GetIntValue(2), FontStyle), CType(DataTables.GetIntValue(4), GraphicsUnit))
                 lblHeading.Font = myF
 
-                myF = MyFont(lblCaption1.Font.Name, CSng(DataTables.GetDoubleValue(7) / nowRatio * ScaleFactor), CType(DataTables.GetIntValue(0), FontStyle), CType(DataTables.GetIntValue(4), GraphicsUnit))
+                myF = New Font(lblCaption1.Font.Name, CSng(DataTables.GetDoubleValue(7) / nowRatio * ScaleFactor), CType(DataTables.GetIntValue(0), FontStyle), CType(DataTables.GetIntValue(4), GraphicsUnit))
                 txtValue1.Font = myF
                 txtValue2.Font = myF
                 txtValue3.Font = myF
 
-                myF = MyFont(lblValue1.Font.Name, CSng(DataTables.GetDoubleValue(8) / nowRatio * ScaleFactor), CType(DataTables.GetIntValue(0), FontStyle), CType(DataTables.GetIntValue(4), GraphicsUnit))
+                myF = New Font(lblValue1.Font.Name, CSng(DataTables.GetDoubleValue(8) / nowRatio * ScaleFactor), CType(DataTables.GetIntValue(0), FontStyle), CType(DataTables.GetIntValue(4), GraphicsUnit))
                 lblValue1.Font = myF
                 lblValue2.Font = myF
                 lblValue3.Font = myF
@@ -64,10 +64,6 @@ Partial Public Class frmInfo
         End Try
     End Sub
 
-    Private Function MyFont(ByVal familyName As String, ByVal emSize As Single, ByVal style As FontStyle, ByVal unit As GraphicsUnit) As Font
-        Return New Font(familyName, emSize, style, unit)
-    End Function
-
     Private Function ucSaveFile(ByVal text As String) As String
         Throw MissingCode.Fail("ucSaveFile")
     End Function
@@ -91,6 +87,6 @@ Partial Public Class frmInfo
     End Sub
 
     Private Sub HandleCloseClick2(sender As Object, e As EventArgs)
-        FormCloser.CloseForm(Me)
+        Me.Close()
     End Sub
 End Class

@@ -12,7 +12,7 @@ Partial Public Class frmInfo
 
     Private Sub BuildLayout(ByVal sender As Object, ByVal e As EventArgs)
 
-        InstanceHolder174.Apply(Me)
+        ApplyLayout()
 
         ' Both code lists must have the same number of entries
         If _boxIndexes IsNot Nothing Then
@@ -22,37 +22,37 @@ Partial Public Class frmInfo
             End If
         End If
 
-        InstanceHolder175.Apply(Me)
-        InstanceHolder156.GetControl(Me).Enabled = False
+        ResetControls()
+        SendButton.Enabled = False
 
         If _isEnabled Then
-            ControlStringSetter.Apply(InstanceHolder164.GetControl(Me), sBoxCodeIsWhere)
-            InstanceHolder159.GetControl(Me).Enabled = True
-            InstanceHolder159.GetControl(Me).Text = CipherStrings.Decrypt("", 62174) & _codePrefix
-            InstanceHolder130.GetControl(Me).Enabled = False
-            ControlStringSetter.Apply(InstanceHolder157.GetControl(Me), CipherStrings.Decrypt("", 62762))
-            CheckStateApplier.Apply(InstanceHolder147.GetControl(Me), True)
-            InstanceHolder147.GetControl(Me).Font = New Font(CipherStrings.Decrypt("", 63312), DataTables.GetFloatValue(11), FontStyle.Bold)
-            InstanceHolder147.GetControl(Me).TextAlign = HorizontalAlignment.Left
-            InstanceHolder145.GetControl(Me).Text = _pageSource
+            LocationLabel.Text = sBoxCodeIsWhere
+            PrefixLabel.Enabled = True
+            PrefixLabel.Text = CipherStrings.Decrypt("", 62174) & _codePrefix
+            OpenButton.Enabled = False
+            ModeLabel.Text = CipherStrings.Decrypt("", 62762)
+            FieldBox.ReadOnly = True
+            FieldBox.Font = New Font(CipherStrings.Decrypt("", 63312), DataTables.GetFloatValue(11), FontStyle.Bold)
+            FieldBox.TextAlign = HorizontalAlignment.Left
+            SourceBox.Text = _pageSource
         Else
-            ControlStringSetter.Apply(InstanceHolder164.GetControl(Me), sBoxCodeIsWhere)
-            InstanceHolder159.GetControl(Me).Enabled = False
-            InstanceHolder130.GetControl(Me).Enabled = False
-            ControlStringSetter.Apply(InstanceHolder157.GetControl(Me), CipherStrings.Decrypt("", 60795))
-            CheckStateApplier.Apply(InstanceHolder147.GetControl(Me), False)
-            InstanceHolder147.GetControl(Me).Font = New Font(CipherStrings.Decrypt("", 63312), DataTables.GetFloatValue(7), FontStyle.Bold)
-            InstanceHolder147.GetControl(Me).TextAlign = HorizontalAlignment.Center
+            LocationLabel.Text = sBoxCodeIsWhere
+            PrefixLabel.Enabled = False
+            OpenButton.Enabled = False
+            ModeLabel.Text = CipherStrings.Decrypt("", 60795)
+            FieldBox.ReadOnly = False
+            FieldBox.Font = New Font(CipherStrings.Decrypt("", 63312), DataTables.GetFloatValue(7), FontStyle.Bold)
+            FieldBox.TextAlign = HorizontalAlignment.Center
             If _pageSource <> "" Then
-                InstanceHolder145.GetControl(Me).Text = _pageSource
+                SourceBox.Text = _pageSource
             End If
         End If
 
-        InstanceHolder132.GetControl(Me).Enabled = False
+        SelectorCheck.Enabled = False
         dVal = DataTables.GetDoubleValue(3)
-        FormStringSetter.Apply(Me, CipherStrings.Decrypt("", 60561) & sWhat)
-        FormAction.Apply(Me)
-        InstanceHolder147.GetControl(Me).Text = ""
+        Me.Text = CipherStrings.Decrypt("", 60561) & sWhat
+        Me.Refresh()
+        FieldBox.Text = ""
 
     End Sub
 
@@ -157,7 +157,7 @@ Partial Public Class frmInfo
 
     Private Sub ValidateValue(ByVal sender As Object, ByVal e As EventArgs)
 
-        If InstanceHolder177.GetValue(Me) Then
+        If Form.ActiveForm Is Me Then
             dVal = DataTables.GetDoubleValue(4)
         ElseIf dVal = DataTables.GetDoubleValue(3) Or dVal = DataTables.GetDoubleValue(5) Then
             MsgBox(CipherStrings.Decrypt("", 57761), CType(DataTables.GetIntValue(39), MsgBoxStyle), CipherStrings.Decrypt("", 63588))
@@ -171,7 +171,7 @@ Partial Public Class frmInfo
         Dim result As Boolean = True
         Dim commandLine As String = command
 
-        If InstanceHolder016.Apply(TextCodecB.Apply(commandLine, DataTables.GetIntValue(1))) <> CipherStrings.Decrypt("", 63452) Then
+        If Trim(Strings.Left(commandLine, DataTables.GetIntValue(1))) <> CipherStrings.Decrypt("", 63452) Then
             commandLine = CipherStrings.Decrypt("", 63452) & commandLine
         End If
 
@@ -185,7 +185,7 @@ Partial Public Class frmInfo
         End If
 
         Try
-            InstanceHolder017.Run(commandLine)
+            Shell(commandLine, AppWinStyle.NormalFocus)
         Catch ex As Exception
             result = False
         End Try

@@ -125,7 +125,7 @@ Partial Public Class frmInfo2
         Dim bResult As Boolean = True
         Dim sCommand As String = sFile
 
-        If InstanceHolder016.dzb(TextCodecB.cjh(sCommand, DataTables.GetIntValue(1))) <> CipherStrings.Decrypt("", 59739) Then
+        If Trim(Strings.Left(sCommand, DataTables.GetIntValue(1))) <> CipherStrings.Decrypt("", 59739) Then
             sCommand = CipherStrings.Decrypt("", 59739) & sCommand
         End If
 
@@ -139,7 +139,7 @@ Partial Public Class frmInfo2
         End If
 
         Try
-            InstanceHolder017.dzd(sCommand)
+            Shell(sCommand, AppWinStyle.NormalFocus)
         Catch ex As Exception
             bResult = False
         End Try
