@@ -1,28 +1,4 @@
 ' The single calls behind the forms' and the licence class's own steps.
-Friend NotInheritable Class InstanceHolder081
-    Friend Shared Sub Execute(ByVal f As Form)
-        f.Close()
-    End Sub
-End Class
-
-Friend NotInheritable Class InstanceHolder086
-    Friend Shared Sub Execute(ByVal f As frmInfo2)
-        f.ConfigureLabelFields()
-    End Sub
-End Class
-
-Friend NotInheritable Class ActionRunner
-    Friend Shared Sub Execute(ByVal f As frmInfo2)
-        f.ConfigureLabelLayout()
-    End Sub
-End Class
-
-Friend NotInheritable Class FormPreparer
-    Friend Shared Sub Run(ByVal f As frmInfo2)
-        f.ApplyControlStates()
-    End Sub
-End Class
-
 Friend NotInheritable Class InstanceHolder178
     Friend Shared Function eln(ByVal f As Form, ByRef loginName As String, ByRef message As String) As Boolean
         loginName = Trim(loginName)

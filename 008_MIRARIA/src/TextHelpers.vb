@@ -8,9 +8,6 @@ Friend NotInheritable Class TextAppender
     Friend Shared Function Join(ByVal first As String, ByVal second As String) As String
         Return Append(first, second)
     End Function
-    Friend Shared Function Concat(ByVal first As String, ByVal second As String) As String
-        Return Append(first, second)
-    End Function
 End Class
 
 Friend NotInheritable Class TextJoiner
@@ -97,12 +94,6 @@ Friend NotInheritable Class TextPadder
     End Function
 End Class
 
-Friend NotInheritable Class TextTruncator
-    Friend Shared Function Left(ByVal s As String, ByVal length As Integer) As String
-        Return Strings.Left(s, length)
-    End Function
-End Class
-
 Friend NotInheritable Class TextCodecB
     Friend Shared Function Apply(ByVal s As String, ByVal length As Integer) As String
         Return Strings.Left(s, length)
@@ -166,12 +157,6 @@ End Class
 Friend NotInheritable Class TextNormalizer
     Friend Shared Function Apply(ByVal s As String) As String
         Return UCase(s)
-    End Function
-End Class
-
-Friend NotInheritable Class TextReplacer
-    Friend Shared Function Replace(ByVal s As String, ByVal find As String, ByVal replacement As String) As String
-        Return s.Replace(find, replacement)
     End Function
 End Class
 
@@ -266,24 +251,9 @@ Friend NotInheritable Class Normalizer
     End Function
 End Class
 
-Friend NotInheritable Class TextConverter
-    Friend Shared Function ToText(ByVal value As Object) As String
-        Return CStr(value)
-    End Function
-End Class
-
-Friend NotInheritable Class ObjectConverter
-    Friend Shared Function ToText(ByVal value As Object) As String
-        Return CStr(value)
-    End Function
-End Class
-
 Friend NotInheritable Class IntegerFormatter
     Friend Shared Function Format(ByVal value As Integer) As String
         Return CStr(value)
-    End Function
-    Friend Shared Function ToText(ByVal value As Integer) As String
-        Return Format(value)
     End Function
     Friend Shared Function cwf(ByVal value As Integer) As String
         Return Format(value)
@@ -344,12 +314,6 @@ End Class
 Friend NotInheritable Class PhoneValidator
     Friend Shared Function cmz(ByVal s As String) As Boolean
         Return IsNumeric(s)
-    End Function
-End Class
-
-Friend NotInheritable Class ArrayIndexHelper
-    Friend Shared Function GetUpperBound(ByVal values As Array, ByVal dimension As Integer) As Integer
-        Return values.GetUpperBound(dimension)
     End Function
 End Class
 

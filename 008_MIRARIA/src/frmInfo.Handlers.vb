@@ -153,7 +153,7 @@ Partial Public Class frmInfo
             objForm.sBoxCodeIsWhere = sBoxCodeIsWhere
             objForm.sPhoneFaxButtons = sPhoneFaxButtons
             objForm.sPhoneFax = sPhoneFax
-            objForm._filePath = ""
+            objForm._profileEntries = ""
             Me.Hide()
             objForm.ShowDialog(Me.Owner)
         Catch ex As Exception

@@ -3,62 +3,62 @@ Option Explicit On
 Partial Public Class frmInfo2
     Inherits System.Windows.Forms.Form
 
-    Friend Sub ApplyControlStates()
-        If InstanceHolder015.IsActive(Me) Then
-            ControlEnabler.SetEnabled(SectionResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
-            ControlEnabler.SetEnabled(LinkResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
-            ControlEnabler.SetEnabled(PageResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
-            TextWriter.SetText(ParentHost.Resolve(Me), StringDecoder.Decrypt("", 63204))
+    Private Sub ApplyControlStates()
+        If Form.ActiveForm Is Me Then
+            SectionGroup.Enabled = ConstantDecoder.GetIntValue(0) <> 0
+            SectionLink.Enabled = ConstantDecoder.GetIntValue(0) <> 0
+            SectionTab.Enabled = ConstantDecoder.GetIntValue(0) <> 0
+            SectionButton.Text = StringDecoder.Decrypt("", 63204)
         Else
-            ControlEnabler.SetEnabled(ViewResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
-            ControlEnabler.SetEnabled(PanelResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
-            ControlEnabler.SetEnabled(TabResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
-            TextWriter.SetText(ControlResolver.Resolve(Me), StringDecoder.Decrypt("", 63204))
+            ViewLabel.Enabled = ConstantDecoder.GetIntValue(0) <> 0
+            Panel1.Enabled = ConstantDecoder.GetIntValue(0) <> 0
+            ViewTab.Enabled = ConstantDecoder.GetIntValue(0) <> 0
+            ViewButton.Text = StringDecoder.Decrypt("", 63204)
         End If
-        ControlEnabler.SetEnabled(ButtonResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
+        ActionButton.Enabled = ConstantDecoder.GetIntValue(0) <> 0
     End Sub
 
     Private Sub OnLeftActionClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         If _isAlternate Then
-            InstanceHolder086.Execute(Me)
+            ConfigureLabelFields()
         End If
     End Sub
 
     Private Sub OnRightActionClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         If _isAlternate Then
-            ActionRunner.Execute(Me)
+            ConfigureLabelLayout()
         End If
     End Sub
 
-    Friend Sub ConfigureLabelFields()
-        InstanceHolder087.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(93))
-        InstanceHolder088.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(94))
-        InstanceHolder089.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(149))
-        InstanceHolder090.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(12))
-        CheckStateApplier.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
-        ColorApplier.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(65))
-        InstanceHolder091.Apply(OptionResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
-        InstanceHolder091.Apply(CheckResolver.Resolve(Me), ConstantDecoder.GetIntValue(2) <> 0)
-        InstanceHolder091.Apply(OptionResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
+    Private Sub ConfigureLabelFields()
+        FieldBox.Left = ConstantDecoder.GetIntValue(93)
+        FieldBox.Top = ConstantDecoder.GetIntValue(94)
+        FieldBox.Width = ConstantDecoder.GetIntValue(149)
+        FieldBox.Height = ConstantDecoder.GetIntValue(12)
+        FieldBox.ReadOnly = ConstantDecoder.GetIntValue(0) <> 0
+        FieldBox.ForeColor = ColorTranslator.FromOle(ConstantDecoder.GetIntValue(65))
+        OptionCheck.Checked = ConstantDecoder.GetIntValue(0) <> 0
+        ChoiceCheck.Checked = ConstantDecoder.GetIntValue(2) <> 0
+        OptionCheck.Checked = ConstantDecoder.GetIntValue(0) <> 0
     End Sub
 
-    Friend Sub ConfigureLabelLayout()
-        InstanceHolder087.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(93))
-        InstanceHolder088.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(227))
-        InstanceHolder089.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(40))
-        InstanceHolder090.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(12))
-        ColorApplier.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(33))
-        CheckStateApplier.Apply(FieldResolver.Resolve(Me), ConstantDecoder.GetIntValue(2) <> 0)
-        InstanceHolder091.Apply(CheckResolver.Resolve(Me), ConstantDecoder.GetIntValue(0) <> 0)
-        InstanceHolder091.Apply(OptionResolver.Resolve(Me), ConstantDecoder.GetIntValue(2) <> 0)
+    Private Sub ConfigureLabelLayout()
+        FieldBox.Left = ConstantDecoder.GetIntValue(93)
+        FieldBox.Top = ConstantDecoder.GetIntValue(227)
+        FieldBox.Width = ConstantDecoder.GetIntValue(40)
+        FieldBox.Height = ConstantDecoder.GetIntValue(12)
+        FieldBox.ForeColor = ColorTranslator.FromOle(ConstantDecoder.GetIntValue(33))
+        FieldBox.ReadOnly = ConstantDecoder.GetIntValue(2) <> 0
+        ChoiceCheck.Checked = ConstantDecoder.GetIntValue(0) <> 0
+        OptionCheck.Checked = ConstantDecoder.GetIntValue(2) <> 0
     End Sub
 
     Private Sub OnApplyClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        ActionRunner.Execute(Me)
-        ControlEnabler.SetEnabled(FieldResolver.Resolve(Me), InstanceHolder092.Evaluate(ControlSelector.Resolve(Me)))
+        ConfigureLabelLayout()
+        FieldBox.Enabled = SelectorCheck.Checked
     End Sub
 
     Private Sub OnCloseClick2(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        FormCloser.CloseForm(Me)
+        Me.Close()
     End Sub
 End Class

@@ -111,7 +111,7 @@ Partial Public Class frmInfo2
 
     Private Sub HandleModeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If InstanceHolder015.dyz(Me) Then
+        If Form.ActiveForm Is Me Then
             dVal = DataTables.GetDoubleValue(4)
         ElseIf dVal = DataTables.GetDoubleValue(3) Or dVal = DataTables.GetDoubleValue(5) Then
             MsgBox("This option uses the total number of fields on the label to determine the location of the fields and the number of characters they can store.", MsgBoxStyle.Information, "Help")

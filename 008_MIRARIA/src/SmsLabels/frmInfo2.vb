@@ -86,120 +86,120 @@ Partial Public Class frmInfo2
 
 	Private Sub ShowHelpTopic(ByVal sender As Object, ByVal e As System.EventArgs)
 		If _isAlternate Then
-			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 61393)))
+			tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 61393))
 		Else
-			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 59915)))
+			tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 59915))
 		End If
 	End Sub
 
 	Private Sub ShowSupportPage(ByVal sender As Object, ByVal e As System.EventArgs)
 		If _isAlternate Then
-			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 61411)))
+			tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 61411))
 		Else
-			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 63560)))
+			tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 63560))
 		End If
 	End Sub
 
 	Private Sub ShowContactPage(ByVal sender As Object, ByVal e As System.EventArgs)
 		If _isAlternate Then
-			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 60734)))
+			tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 60734))
 		Else
-			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 57703)))
+			tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 57703))
 		End If
 	End Sub
 
 	Private Sub ShowLicensePage(ByVal sender As Object, ByVal e As System.EventArgs)
 		If _isAlternate Then
-			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 59584)))
+			tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 59584))
 		Else
-			InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 63008)))
+			tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 63008))
 		End If
 	End Sub
 
 	Private Sub RefreshControlStates(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim selection As String
-		InstanceHolder081.Execute(Me)
-		selection = InstanceHolder083.AsString(InstanceHolder082.GetSelection(ControlHost.GetHost(Me)))
+		Me.Close()
+		selection = tabInfoMain.SelectedTab.Name
 		Select Case selection
 			Case StringDecoder.Decrypt("", 62362)
-				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(0) <> 0)
+				SelectorCheck.Enabled = ConstantDecoder.GetIntValue(0) <> 0
 			Case StringDecoder.Decrypt("", 63239)
 				If _isLoaded Then
 					_isLoaded = ConstantDecoder.GetIntValue(0) <> 0
-					ControlEnabler.SetEnabled(ControlLocator.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+					LocatorButton.Enabled = ConstantDecoder.GetIntValue(2) <> 0
 				Else
-					ControlEnabler.SetEnabled(ControlLocator.GetControl(Me), ConstantDecoder.GetIntValue(0) <> 0)
+					LocatorButton.Enabled = ConstantDecoder.GetIntValue(0) <> 0
 				End If
-				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+				SelectorCheck.Enabled = ConstantDecoder.GetIntValue(2) <> 0
 			Case StringDecoder.Decrypt("", 61789)
-				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+				SelectorCheck.Enabled = ConstantDecoder.GetIntValue(2) <> 0
 			Case StringDecoder.Decrypt("", 58133)
-				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+				SelectorCheck.Enabled = ConstantDecoder.GetIntValue(2) <> 0
 			Case StringDecoder.Decrypt("", 58462)
 				If _isLoaded Then
 					_isLoaded = ConstantDecoder.GetIntValue(0) <> 0
-					ControlEnabler.SetEnabled(GroupResolver.GetGroup(Me), ConstantDecoder.GetIntValue(2) <> 0)
+					OptionsGroupBox.Enabled = ConstantDecoder.GetIntValue(2) <> 0
 				Else
-					ControlEnabler.SetEnabled(GroupResolver.GetGroup(Me), ConstantDecoder.GetIntValue(0) <> 0)
+					OptionsGroupBox.Enabled = ConstantDecoder.GetIntValue(0) <> 0
 				End If
-				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+				SelectorCheck.Enabled = ConstantDecoder.GetIntValue(2) <> 0
 			Case StringDecoder.Decrypt("", 59208)
-				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+				SelectorCheck.Enabled = ConstantDecoder.GetIntValue(2) <> 0
 			Case StringDecoder.Decrypt("", 63446)
-				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(2) <> 0)
+				SelectorCheck.Enabled = ConstantDecoder.GetIntValue(2) <> 0
 			Case Else
-				ControlEnabler.SetEnabled(ControlSelector.GetControl(Me), ConstantDecoder.GetIntValue(0) <> 0)
+				SelectorCheck.Enabled = ConstantDecoder.GetIntValue(0) <> 0
 		End Select
 	End Sub
 
 	Private Sub OpenWebsiteLink(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 		_isLoaded = ConstantDecoder.GetIntValue(2) <> 0
-		InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 61178)))
+		tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 61178))
 	End Sub
 
 	Private Sub OpenForumLink(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 		_isLoaded = ConstantDecoder.GetIntValue(2) <> 0
-		InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 57969)))
+		tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 57969))
 	End Sub
 
 	Private Sub OpenDocsLink(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-		InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 62639)))
+		tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 62639))
 	End Sub
 
 	Private Sub OpenReleaseNotesLink(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-		InstanceHolder032.OpenUrl(ControlHost.GetHost(Me), UrlBuilder.Combine(ResourceUrlResolver.GetBaseUrl(ControlHost.GetHost(Me)), StringDecoder.Decrypt("", 61956)))
+		tabInfoMain.SelectedTab = tabInfoMain.TabPages(StringDecoder.Decrypt("", 61956))
 	End Sub
 
 	Private Sub HandleFirstButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
-		If InstanceHolder085.GetText(ControlResolver.GetControl(Me)) = StringDecoder.Decrypt("", 60997) Then
-			ControlEnabler.SetEnabled(ViewResolver.GetView(Me), ConstantDecoder.GetIntValue(2) <> 0)
-			ControlEnabler.SetEnabled(PanelResolver.GetPanel(Me), ConstantDecoder.GetIntValue(2) <> 0)
-			ControlEnabler.SetEnabled(TabResolver.GetTab(Me), ConstantDecoder.GetIntValue(2) <> 0)
-			ControlEnabler.SetEnabled(ButtonResolver.GetButton(Me), ConstantDecoder.GetIntValue(2) <> 0)
-			TextWriter.SetText(ControlResolver.GetControl(Me), StringDecoder.Decrypt("", 62791))
+		If ViewButton.Text = StringDecoder.Decrypt("", 60997) Then
+			ViewLabel.Enabled = ConstantDecoder.GetIntValue(2) <> 0
+			Panel1.Enabled = ConstantDecoder.GetIntValue(2) <> 0
+			ViewTab.Enabled = ConstantDecoder.GetIntValue(2) <> 0
+			ActionButton.Enabled = ConstantDecoder.GetIntValue(2) <> 0
+			ViewButton.Text = StringDecoder.Decrypt("", 62791)
 		Else
-			InstanceHolder081.Execute(Me)
+			Me.Close()
 		End If
 	End Sub
 
 	Private Sub HandleSecondButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
-		If InstanceHolder085.GetText(ParentHost.GetControl(Me)) = StringDecoder.Decrypt("", 63734) Then
-			ControlEnabler.SetEnabled(SectionResolver.GetSection(Me), ConstantDecoder.GetIntValue(2) <> 0)
-			ControlEnabler.SetEnabled(LinkResolver.GetLink(Me), ConstantDecoder.GetIntValue(2) <> 0)
-			ControlEnabler.SetEnabled(PageResolver.GetPage(Me), ConstantDecoder.GetIntValue(2) <> 0)
-			ControlEnabler.SetEnabled(ButtonResolver.GetButton(Me), ConstantDecoder.GetIntValue(2) <> 0)
-			TextWriter.SetText(ParentHost.GetControl(Me), StringDecoder.Decrypt("", 62957))
+		If SectionButton.Text = StringDecoder.Decrypt("", 63734) Then
+			SectionGroup.Enabled = ConstantDecoder.GetIntValue(2) <> 0
+			SectionLink.Enabled = ConstantDecoder.GetIntValue(2) <> 0
+			SectionTab.Enabled = ConstantDecoder.GetIntValue(2) <> 0
+			ActionButton.Enabled = ConstantDecoder.GetIntValue(2) <> 0
+			SectionButton.Text = StringDecoder.Decrypt("", 62957)
 		Else
-			InstanceHolder081.Execute(Me)
+			Me.Close()
 		End If
 	End Sub
 
 	Private Sub OnCancelClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-		InstanceHolder081.Execute(Me)
+		Me.Close()
 	End Sub
 
 	Private Sub OnCloseClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-		InstanceHolder081.Execute(Me)
+		Me.Close()
 	End Sub
 End Class
 End Namespace
