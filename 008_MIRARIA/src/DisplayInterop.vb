@@ -36,7 +36,7 @@ Friend Module DisplayInterop
     Friend Function GetControlScale(ByVal c As Windows.Forms.Control) As Single
         Dim d As Single
         Try
-            d = InstanceHolder241.custDPIX(InstanceHolder240.GetDPIObj(c))
+            d = c.CreateGraphics().DpiX
 
         Catch ex As Exception
             d = DataTables.GetFloatValue(31)
@@ -51,13 +51,13 @@ Friend Module DisplayInterop
         Dim ratio As Long
         Try
 
-            Dim dev As String = FolderPathTrimmer.TrimPath(InstanceHolder217.GetDeviceName(InstanceHolder216.GetScreen(c)))
-            Dim h As IntPtr = InstanceHolder242.CreateDC(dev, dev, Nothing, IntPtr.Zero)
-            Dim DReshorzres As Long = InstanceHolder243.GetDeviceCaps(h, DataTables.GetIntValue(19))
-            Dim DResvertres As Long = InstanceHolder243.GetDeviceCaps(h, DataTables.GetIntValue(28))
+            Dim dev As String = Trim(Screen.FromControl(c).DeviceName)
+            Dim h As IntPtr = CreateDC(dev, dev, Nothing, IntPtr.Zero)
+            Dim DReshorzres As Long = GetDeviceCaps(h, DataTables.GetIntValue(19))
+            Dim DResvertres As Long = GetDeviceCaps(h, DataTables.GetIntValue(28))
             DeleteDC(h)
 
-            ratio = InstanceHolder244.Combine(DReshorzres, DResvertres)
+            ratio = Math.Max(DReshorzres, DResvertres)
 
             If ratio / DataTables.GetDoubleValue(9) > DataTables.GetDoubleValue(10) Then
                 f = CSng(ratio / DataTables.GetDoubleValue(9))

@@ -136,12 +136,6 @@ Friend NotInheritable Class PathUtilities
     End Function
 End Class
 
-Friend NotInheritable Class FolderPathTrimmer
-    Friend Shared Function TrimPath(ByVal s As String) As String
-        Return Trim(s)
-    End Function
-End Class
-
 Friend NotInheritable Class PathBuilder
     Friend Shared Function Build(ByVal s As String) As String
         Return UCase(s)
