@@ -11,64 +11,64 @@ Module StringDecoder
         Dim keyPosition As Integer
         Dim code As Integer
 
-        If StrLength.ckz(text) <= DataTables.GetIntValue(2) Then
+        If Len(text) <= DataTables.GetIntValue(2) Then
             Return ""
         End If
-        If key Is Nothing OrElse StrLength.ckz(key) < DataTables.GetIntValue(2) Then
+        If key Is Nothing OrElse Len(key) < DataTables.GetIntValue(2) Then
             Return ""
         End If
 
-        If ConfigReader.cjx(mode, CipherStrings.Decrypt("", 57921), DataTables.GetIntValue(0) <> 0) = 0 Then
-            ResetHelper.con()
-            offset = CInt(Int64Helper.chf(RandomSource.cop() * DataTables.GetFloatValue(4) Mod DataTables.GetFloatValue(5) + DataTables.GetFloatValue(6)))
+        If StringUtility.Compare(mode, CipherStrings.Decrypt("", 57921), DataTables.GetIntValue(0) <> 0) = 0 Then
+            Randomize()
+            offset = CInt(Int(Rnd() * DataTables.GetFloatValue(4) Mod DataTables.GetFloatValue(5) + DataTables.GetFloatValue(6)))
             If offset > DataTables.GetIntValue(21) Then
                 offset = DataTables.GetIntValue(2)
             End If
-            result = CodeToChar.cvz(offset)
-            Dim hexLength As Integer = StrLength.ckz(result)
+            result = Hex(offset)
+            Dim hexLength As Integer = Len(result)
             If hexLength = DataTables.GetIntValue(2) Then
-                result = TextJoiner.cip(CipherStrings.Decrypt("", 61156), result)
+                result = CipherStrings.Decrypt("", 61156) & result
             ElseIf hexLength > DataTables.GetIntValue(3) Then
                 result = CipherStrings.Decrypt("", 57483)
             End If
 
-            Dim lastIndex As Integer = StrLength.ckz(text) - DataTables.GetIntValue(2)
+            Dim lastIndex As Integer = Len(text) - DataTables.GetIntValue(2)
             For position = DataTables.GetIntValue(0) To lastIndex Step DataTables.GetIntValue(2)
-                code = CharToCode.cqd(StringSlicer.ckp(text, position, DataTables.GetIntValue(2)))
+                code = Asc(text.Substring(position, DataTables.GetIntValue(2)))
                 If code > DataTables.GetIntValue(55) Then
-                    code = CharCodeConverter.cwb(StringSlicer.ckp(text, position, DataTables.GetIntValue(2)))
+                    code = AscW(text.Substring(position, DataTables.GetIntValue(2)))
                     If code < DataTables.GetIntValue(0) Or code > DataTables.GetIntValue(21) Then
                         code = DataTables.GetIntValue(42)
-                        MessageDisplay.cjd(CipherStrings.Decrypt("", 61122), CType(DataTables.GetIntValue(39), MsgBoxStyle), CipherStrings.Decrypt("", 60008))
+                        MsgBox(CipherStrings.Decrypt("", 61122), CType(DataTables.GetIntValue(39), MsgBoxStyle), CipherStrings.Decrypt("", 60008))
                     End If
                 End If
 
                 Dim shifted As Integer = (code + offset) Mod DataTables.GetIntValue(21)
-                keyPosition = position Mod StrLength.ckz(key)
-                code = CharToCode.cqd(StringSlicer.ckp(key, keyPosition, DataTables.GetIntValue(2)))
+                keyPosition = position Mod Len(key)
+                code = Asc(key.Substring(keyPosition, DataTables.GetIntValue(2)))
                 code = code Mod DataTables.GetIntValue(12)
                 Dim encoded As Integer = shifted Xor code
-                Dim hexText As String = CodeToChar.cvz(encoded)
-                If StrLength.ckz(hexText) = DataTables.GetIntValue(2) Then
-                    hexText = TextJoiner.cip(CipherStrings.Decrypt("", 61156), hexText)
-                ElseIf StrLength.ckz(hexText) > DataTables.GetIntValue(3) Then
+                Dim hexText As String = Hex(encoded)
+                If Len(hexText) = DataTables.GetIntValue(2) Then
+                    hexText = CipherStrings.Decrypt("", 61156) & hexText
+                ElseIf Len(hexText) > DataTables.GetIntValue(3) Then
                     hexText = CipherStrings.Decrypt("", 57483)
                 End If
-                result = TextJoiner.cip(result, hexText)
+                result = result & hexText
                 offset = encoded
             Next
-        ElseIf ConfigReader.cjx(mode, CipherStrings.Decrypt("", 62524), DataTables.GetIntValue(0) <> 0) = 0 Then
-            text = PathUtilities.cjl(text)
-            offset = CInt(Int64Helper.chf(StringToNumber.cwd(TextJoiner.cip(CipherStrings.Decrypt("", 59052), PathUtilities.cjl(StringSlicer.ckp(text, DataTables.GetIntValue(0), DataTables.GetIntValue(3)))))))
+        ElseIf StringUtility.Compare(mode, CipherStrings.Decrypt("", 62524), DataTables.GetIntValue(0) <> 0) = 0 Then
+            text = Trim(text)
+            offset = CInt(Int(Val(CipherStrings.Decrypt("", 59052) & Trim(text.Substring(DataTables.GetIntValue(0), DataTables.GetIntValue(3))))))
             keyPosition = -1
-            Dim lastPosition As Integer = StrLength.ckz(text) - DataTables.GetIntValue(3)
+            Dim lastPosition As Integer = Len(text) - DataTables.GetIntValue(3)
             For position = DataTables.GetIntValue(3) To lastPosition Step DataTables.GetIntValue(3)
-                Dim encodedValue As Integer = CInt(Int64Helper.chf(StringToNumber.cwd(TextJoiner.cip(CipherStrings.Decrypt("", 59052), PathUtilities.cjl(StringSlicer.ckp(text, position, DataTables.GetIntValue(3)))))))
+                Dim encodedValue As Integer = CInt(Int(Val(CipherStrings.Decrypt("", 59052) & Trim(text.Substring(position, DataTables.GetIntValue(3))))))
                 keyPosition = keyPosition + DataTables.GetIntValue(2)
-                If keyPosition > StrLength.ckz(key) - DataTables.GetIntValue(2) Then
+                If keyPosition > Len(key) - DataTables.GetIntValue(2) Then
                     keyPosition = DataTables.GetIntValue(0)
                 End If
-                code = CharToCode.cqd(StringSlicer.ckp(key, keyPosition, DataTables.GetIntValue(2)))
+                code = Asc(key.Substring(keyPosition, DataTables.GetIntValue(2)))
                 code = code Mod DataTables.GetIntValue(12)
                 Dim decoded As Integer = encodedValue Xor code
                 If decoded <= offset Then
@@ -79,13 +79,13 @@ Module StringDecoder
                 Dim decodedText As String
                 If decoded < DataTables.GetIntValue(0) Or decoded > DataTables.GetIntValue(21) Then
                     decoded = DataTables.GetIntValue(42)
-                    decodedText = ToTextConverter.cot(IntegerMapper.cor(decoded))
+                    decodedText = Chr(decoded)
                 ElseIf decoded < DataTables.GetIntValue(56) Then
-                    decodedText = ToTextConverter.cot(IntegerMapper.cor(decoded))
+                    decodedText = Chr(decoded)
                 Else
-                    decodedText = ToTextConverter.cot(IntegerFormatter.cwf(decoded))
+                    decodedText = CStr(decoded)
                 End If
-                result = TextJoiner.cip(result, decodedText)
+                result = result & decodedText
                 offset = encodedValue
             Next
         End If

@@ -9,8 +9,8 @@ Friend NotInheritable Class StringHasher
         End If
 
         i = DataTables.GetIntValue(0)
-        Do While i < StrLength.GetLength(s)
-            r = (CharCodes.GetCharCode(s, i) Xor r) * CUInt(DataTables.GetIntValue(251))
+        Do While i < Len(s)
+            r = (CUInt(AscW(s.Chars(i))) Xor r) * CUInt(DataTables.GetIntValue(251))
             i += DataTables.GetIntValue(2)
         Loop
         Return r

@@ -10,20 +10,8 @@ Friend NotInheritable Class TextAppender
     End Function
 End Class
 
-Friend NotInheritable Class TextJoiner
-    Friend Shared Function cip(ByVal first As String, ByVal second As String) As String
-        Return String.Concat(first, second)
-    End Function
-End Class
-
 Friend NotInheritable Class StringCombiner
     Friend Shared Function Combine(ByVal first As String, ByVal second As String, ByVal third As String) As String
-        Return String.Concat(first, second, third)
-    End Function
-End Class
-
-Friend NotInheritable Class ValueComposer
-    Friend Shared Function Compose(ByVal first As String, ByVal second As String, ByVal third As String) As String
         Return String.Concat(first, second, third)
     End Function
 End Class
@@ -46,21 +34,9 @@ Friend NotInheritable Class gw
     End Function
 End Class
 
-Friend NotInheritable Class StrLength
-    Friend Shared Function ckz(ByVal s As String) As Integer
-        Return Len(s)
-    End Function
-    Friend Shared Function GetLength(ByVal s As String) As Integer
-        Return ckz(s)
-    End Function
-End Class
-
 Friend NotInheritable Class TextMeasure
     Friend Shared Function Measure(ByVal s As String) As Integer
         Return Len(s)
-    End Function
-    Friend Shared Function Length(ByVal s As String) As Integer
-        Return Measure(s)
     End Function
 End Class
 
@@ -73,9 +49,6 @@ End Class
 Friend NotInheritable Class StringSlicer
     Friend Shared Function Slice(ByVal s As String, ByVal start As Integer, ByVal length As Integer) As String
         Return s.Substring(start, length)
-    End Function
-    Friend Shared Function ckp(ByVal s As String, ByVal start As Integer, ByVal length As Integer) As String
-        Return Slice(s, start, length)
     End Function
 End Class
 
@@ -122,17 +95,8 @@ Friend NotInheritable Class StringConverter
     Friend Shared Function Apply(ByVal s As String) As String
         Return Trim(s)
     End Function
-    Friend Shared Function Convert(ByVal s As String) As String
-        Return Apply(s)
-    End Function
     Friend Shared Function cjl(ByVal s As String) As String
         Return Apply(s)
-    End Function
-End Class
-
-Friend NotInheritable Class PathUtilities
-    Friend Shared Function cjl(ByVal s As String) As String
-        Return Trim(s)
     End Function
 End Class
 
@@ -145,12 +109,6 @@ Friend NotInheritable Class PathBuilder
     End Function
     Friend Shared Function cjn(ByVal s As String) As String
         Return Build(s)
-    End Function
-End Class
-
-Friend NotInheritable Class TextNormalizer
-    Friend Shared Function Apply(ByVal s As String) As String
-        Return UCase(s)
     End Function
 End Class
 
@@ -182,81 +140,9 @@ Friend NotInheritable Class StringUtility
     End Function
 End Class
 
-Friend NotInheritable Class ConfigReader
-    Friend Shared Function cjx(ByVal left As String, ByVal right As String, ByVal textCompare As Boolean) As Integer
-        Return Operators.CompareString(left, right, textCompare)
-    End Function
-End Class
-
-Friend NotInheritable Class CharReader
-    Friend Shared Function CharAt(ByVal s As String, ByVal index As Integer) As Char
-        Return s.Chars(index)
-    End Function
-End Class
-
-Friend NotInheritable Class CharCodes
-    Friend Shared Function GetCharCode(ByVal s As String, ByVal index As Integer) As UInteger
-        Return CUInt(AscW(s.Chars(index)))
-    End Function
-End Class
-
-Friend NotInheritable Class CharToCode
-    Friend Shared Function Convert(ByVal s As String) As Integer
-        Return Asc(s)
-    End Function
-    Friend Shared Function cqd(ByVal s As String) As Integer
-        Return Convert(s)
-    End Function
-End Class
-
-Friend NotInheritable Class CharCodeConverter
-    Friend Shared Function cwb(ByVal s As String) As Integer
-        Return AscW(s)
-    End Function
-End Class
-
-Friend NotInheritable Class IntegerMapper
-    Friend Shared Function Map(ByVal code As Integer) As Char
-        Return Chr(code)
-    End Function
-    Friend Shared Function cor(ByVal code As Integer) As Char
-        Return Map(code)
-    End Function
-End Class
-
-Friend NotInheritable Class CodeToChar
-    Friend Shared Function cvz(ByVal value As Integer) As String
-        Return Hex(value)
-    End Function
-End Class
-
-Friend NotInheritable Class ToTextConverter
-    Friend Shared Function Convert(ByVal value As Object) As String
-        Return CStr(value)
-    End Function
-    Friend Shared Function cot(ByVal value As Object) As String
-        Return Convert(value)
-    End Function
-End Class
-
 Friend NotInheritable Class Normalizer
     Friend Shared Function ToText(ByVal value As Object) As String
         Return CStr(value)
-    End Function
-End Class
-
-Friend NotInheritable Class IntegerFormatter
-    Friend Shared Function Format(ByVal value As Integer) As String
-        Return CStr(value)
-    End Function
-    Friend Shared Function cwf(ByVal value As Integer) As String
-        Return Format(value)
-    End Function
-End Class
-
-Friend NotInheritable Class ValueFormatter
-    Friend Shared Function Format(ByVal value As Object, ByVal style As String) As String
-        Return Strings.Format(value, style)
     End Function
 End Class
 
@@ -273,36 +159,6 @@ Friend NotInheritable Class TextComposer
     Friend Shared Function Choose(ByVal condition As Boolean, ByVal whenTrue As Object, ByVal whenFalse As Object) As Object
         Return IIf(condition, whenTrue, whenFalse)
     End Function
-End Class
-
-Friend NotInheritable Class StringToNumber
-    Friend Shared Function cwd(ByVal s As String) As Double
-        Return Val(s)
-    End Function
-End Class
-
-Friend NotInheritable Class Int64Helper
-    Friend Shared Function chf(ByVal value As Double) As Long
-        Return CLng(Int(value))
-    End Function
-End Class
-
-Friend NotInheritable Class NumberDivider
-    Friend Shared Function Divide(ByVal dividend As Integer, ByVal divisor As Integer, ByRef remainder As Integer) As Integer
-        Return Math.DivRem(dividend, divisor, remainder)
-    End Function
-End Class
-
-Friend NotInheritable Class RandomSource
-    Friend Shared Function cop() As Single
-        Return Rnd()
-    End Function
-End Class
-
-Friend NotInheritable Class ResetHelper
-    Friend Shared Sub con()
-        Randomize()
-    End Sub
 End Class
 
 Friend NotInheritable Class PhoneValidator
@@ -339,19 +195,5 @@ Friend NotInheritable Class MessageDisplay
     Friend Shared Function ShowMessage(ByVal prompt As String, ByVal style As MsgBoxStyle, ByVal title As String) As MsgBoxResult
         Return Show(prompt, style, title)
     End Function
-    Friend Shared Function cjd(ByVal prompt As String, ByVal style As MsgBoxStyle, ByVal title As String) As MsgBoxResult
-        Return Show(prompt, style, title)
-    End Function
 End Class
 
-Friend NotInheritable Class ExceptionLogger
-    Friend Shared Sub Log(ByVal ex As Exception)
-        Trace.WriteLine(ex.ToString())
-    End Sub
-End Class
-
-Friend NotInheritable Class ErrorReporter
-    Friend Shared Sub Report()
-        Err.Clear()
-    End Sub
-End Class

@@ -13,7 +13,7 @@ Public Class clsUtil
 
             If StringUtility.Compare(condition, StringDecoder.Decrypt("", 62455), ConstantDecoder.GetIntValue(0) <> 0) = 0 Then
 
-                ComposeSafely = ValueComposer.Compose(first, second, third)
+                ComposeSafely = first & second & third
 
             Else
 
@@ -23,9 +23,9 @@ Public Class clsUtil
 
         Catch ex As Exception
 
-            ExceptionLogger.Log(ex)
+            Trace.WriteLine(ex.ToString())
             ComposeSafely = ""
-            ErrorReporter.Report()
+            Err.Clear()
 
         End Try
 
@@ -139,7 +139,7 @@ L21:
         gateA = 0
         GoTo L1
 L22:
-        result = TextAppender.Append(IntegerFormatter.Format(number), StringDecoder.Decrypt("", 62365))
+        result = number & StringDecoder.Decrypt("", 62365)
         GoTo L24
 L23:
         gateC = gateH
@@ -183,16 +183,16 @@ L30:
 L31:
         Select Case lastDigit - ConstantDecoder.GetIntValue(2)
             Case 0
-                result = TextAppender.Append(IntegerFormatter.Format(number), StringDecoder.Decrypt("", 58305))
+                result = number & StringDecoder.Decrypt("", 58305)
                 GoTo L33
             Case 1
-                result = TextAppender.Append(IntegerFormatter.Format(number), StringDecoder.Decrypt("", 63340))
+                result = number & StringDecoder.Decrypt("", 63340)
                 GoTo L33
             Case 2
-                result = TextAppender.Append(IntegerFormatter.Format(number), StringDecoder.Decrypt("", 58873))
+                result = number & StringDecoder.Decrypt("", 58873)
                 GoTo L33
             Case Else
-                result = TextAppender.Append(IntegerFormatter.Format(number), StringDecoder.Decrypt("", 62365))
+                result = number & StringDecoder.Decrypt("", 62365)
                 GoTo L33
         End Select
 L32:
@@ -338,14 +338,14 @@ L22:
         gateC = 0
         GoTo L7
 L23:
-        lastIndex = TextMeasure.Length(text) - ConstantDecoder.GetIntValue(2)
+        lastIndex = Len(text) - ConstantDecoder.GetIntValue(2)
         gateC = 2
         GoTo L7
 L24:
         GoTo L33
 L25:
-        character = ToTextConverter.Convert(CharReader.CharAt(text, index))
-        If StringStartsChecker.Check(allowed, PathBuilder.Build(character)) Then
+        character = text.Chars(index)
+        If allowed.StartsWith(UCase(character)) Then
             GoTo L27
         End If
         GoTo L28
@@ -368,7 +368,7 @@ L29:
         If skip <> 0 Then
             GoTo L31
         End If
-        collected = TextAppender.Append(collected, character)
+        collected = collected & character
         GoTo L31
 L30:
         gateG = mixed
@@ -420,7 +420,7 @@ L37:
         Dim shiftedA As Integer = 0
         Dim shiftedB As Integer = 0
         Dim shiftedC As Integer = 0
-        Dim normalized As String = TextNormalizer.Apply(StringConverter.Convert(code))
+        Dim normalized As String = UCase(Trim(code))
 
         GoTo L19
 L0:
@@ -502,7 +502,7 @@ L19:
         gateD = -60
         GoTo L1
 L20:
-        If TextMeasure.Length(normalized) = ConstantDecoder.GetIntValue(2) Then
+        If Len(normalized) = ConstantDecoder.GetIntValue(2) Then
             GoTo L23
         End If
         gateC = 6
@@ -514,7 +514,7 @@ L21:
 L22:
         GoTo L37
 L23:
-        charCode = CharToCode.Convert(normalized)
+        charCode = Asc(normalized)
         If charCode < ConstantDecoder.GetIntValue(42) Or charCode > ConstantDecoder.GetIntValue(43) Then
             GoTo L25
         End If
@@ -539,7 +539,7 @@ L27:
             result = StringDecoder.Decrypt("", 61702)
             GoTo L37
         End If
-        quotient = NumberDivider.Divide(offset, ConstantDecoder.GetIntValue(14), remainderOut)
+        quotient = Math.DivRem(offset, ConstantDecoder.GetIntValue(14), remainderOut)
         GoTo L29
 L28:
         Select Case shiftedB
@@ -582,7 +582,7 @@ L35:
             result = StringDecoder.Decrypt("", 61702)
             GoTo L37
         End If
-        result = TextAppender.Append(ToTextConverter.Convert(IntegerMapper.Map(charCode)), ValueFormatter.Format(remainderOut, StringDecoder.Decrypt("", 61384)))
+        result = Chr(charCode) & Format(remainderOut, StringDecoder.Decrypt("", 61384))
         GoTo L37
 L36:
         gateG = mixed
