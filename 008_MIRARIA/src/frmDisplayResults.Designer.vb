@@ -25,14 +25,14 @@ Partial Class frmDisplayResults
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.CloseButton = New System.Windows.Forms.Button()
-        Me.FailurePanel = New System.Windows.Forms.Panel()
-        Me.FailureSplitter = New System.Windows.Forms.Splitter()
-        Me.SuccessPanel = New System.Windows.Forms.Panel()
-        Me.SuccessTextBox = New System.Windows.Forms.TextBox()
-        Me.SuccessSplitter = New System.Windows.Forms.Splitter()
+        Me.ButtonPanel = New System.Windows.Forms.Panel()
+        Me.ButtonSplitter = New System.Windows.Forms.Splitter()
+        Me.ResultsPanel = New System.Windows.Forms.Panel()
         Me.FailureTextBox = New System.Windows.Forms.TextBox()
-        Me.FailurePanel.SuspendLayout()
-        Me.SuccessPanel.SuspendLayout()
+        Me.ResultsSplitter = New System.Windows.Forms.Splitter()
+        Me.SuccessTextBox = New System.Windows.Forms.TextBox()
+        Me.ButtonPanel.SuspendLayout()
+        Me.ResultsPanel.SuspendLayout()
         Me.SuspendLayout()
         '
         'CloseButton
@@ -44,72 +44,72 @@ Partial Class frmDisplayResults
         Me.CloseButton.TabIndex = 0
         Me.CloseButton.Text = ""
         '
-        'FailurePanel
+        'ButtonPanel
         '
-        Me.FailurePanel.Controls.Add(Me.CloseButton)
-        Me.FailurePanel.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.FailurePanel.Location = New System.Drawing.Point(0, 323)
-        Me.FailurePanel.Name = "FailurePanel"
-        Me.FailurePanel.Size = New System.Drawing.Size(592, 40)
-        Me.FailurePanel.TabIndex = 3
+        Me.ButtonPanel.Controls.Add(Me.CloseButton)
+        Me.ButtonPanel.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.ButtonPanel.Location = New System.Drawing.Point(0, 323)
+        Me.ButtonPanel.Name = "ButtonPanel"
+        Me.ButtonPanel.Size = New System.Drawing.Size(592, 40)
+        Me.ButtonPanel.TabIndex = 3
         '
-        'FailureSplitter
+        'ButtonSplitter
         '
-        Me.FailureSplitter.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.FailureSplitter.Location = New System.Drawing.Point(0, 320)
-        Me.FailureSplitter.MinExtra = 1
-        Me.FailureSplitter.Name = "FailureSplitter"
-        Me.FailureSplitter.Size = New System.Drawing.Size(592, 3)
-        Me.FailureSplitter.TabIndex = 4
-        Me.FailureSplitter.TabStop = False
+        Me.ButtonSplitter.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.ButtonSplitter.Location = New System.Drawing.Point(0, 320)
+        Me.ButtonSplitter.MinExtra = 1
+        Me.ButtonSplitter.Name = "ButtonSplitter"
+        Me.ButtonSplitter.Size = New System.Drawing.Size(592, 3)
+        Me.ButtonSplitter.TabIndex = 4
+        Me.ButtonSplitter.TabStop = False
         '
-        'SuccessPanel
+        'ResultsPanel
         '
-        Me.SuccessPanel.Controls.Add(Me.SuccessTextBox)
-        Me.SuccessPanel.Controls.Add(Me.SuccessSplitter)
-        Me.SuccessPanel.Controls.Add(Me.FailureTextBox)
-        Me.SuccessPanel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SuccessPanel.Location = New System.Drawing.Point(0, 0)
-        Me.SuccessPanel.Name = "SuccessPanel"
-        Me.SuccessPanel.Size = New System.Drawing.Size(592, 320)
-        Me.SuccessPanel.TabIndex = 5
-        '
-        'SuccessTextBox
-        '
-        Me.SuccessTextBox.BackColor = System.Drawing.SystemColors.Window
-        Me.SuccessTextBox.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SuccessTextBox.Font = New System.Drawing.Font("", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SuccessTextBox.ForeColor = System.Drawing.Color.Red
-        Me.SuccessTextBox.Location = New System.Drawing.Point(291, 0)
-        Me.SuccessTextBox.Multiline = True
-        Me.SuccessTextBox.Name = "SuccessTextBox"
-        Me.SuccessTextBox.ReadOnly = True
-        Me.SuccessTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.SuccessTextBox.Size = New System.Drawing.Size(301, 320)
-        Me.SuccessTextBox.TabIndex = 2
-        '
-        'SuccessSplitter
-        '
-        Me.SuccessSplitter.BackColor = System.Drawing.SystemColors.Window
-        Me.SuccessSplitter.Location = New System.Drawing.Point(288, 0)
-        Me.SuccessSplitter.Name = "SuccessSplitter"
-        Me.SuccessSplitter.Size = New System.Drawing.Size(3, 320)
-        Me.SuccessSplitter.TabIndex = 1
-        Me.SuccessSplitter.TabStop = False
+        Me.ResultsPanel.Controls.Add(Me.FailureTextBox)
+        Me.ResultsPanel.Controls.Add(Me.ResultsSplitter)
+        Me.ResultsPanel.Controls.Add(Me.SuccessTextBox)
+        Me.ResultsPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ResultsPanel.Location = New System.Drawing.Point(0, 0)
+        Me.ResultsPanel.Name = "ResultsPanel"
+        Me.ResultsPanel.Size = New System.Drawing.Size(592, 320)
+        Me.ResultsPanel.TabIndex = 5
         '
         'FailureTextBox
         '
         Me.FailureTextBox.BackColor = System.Drawing.SystemColors.Window
-        Me.FailureTextBox.Dock = System.Windows.Forms.DockStyle.Left
+        Me.FailureTextBox.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FailureTextBox.Font = New System.Drawing.Font("", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.FailureTextBox.ForeColor = System.Drawing.Color.Green
-        Me.FailureTextBox.Location = New System.Drawing.Point(0, 0)
+        Me.FailureTextBox.ForeColor = System.Drawing.Color.Red
+        Me.FailureTextBox.Location = New System.Drawing.Point(291, 0)
         Me.FailureTextBox.Multiline = True
         Me.FailureTextBox.Name = "FailureTextBox"
         Me.FailureTextBox.ReadOnly = True
         Me.FailureTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.FailureTextBox.Size = New System.Drawing.Size(288, 320)
-        Me.FailureTextBox.TabIndex = 0
+        Me.FailureTextBox.Size = New System.Drawing.Size(301, 320)
+        Me.FailureTextBox.TabIndex = 2
+        '
+        'ResultsSplitter
+        '
+        Me.ResultsSplitter.BackColor = System.Drawing.SystemColors.Window
+        Me.ResultsSplitter.Location = New System.Drawing.Point(288, 0)
+        Me.ResultsSplitter.Name = "ResultsSplitter"
+        Me.ResultsSplitter.Size = New System.Drawing.Size(3, 320)
+        Me.ResultsSplitter.TabIndex = 1
+        Me.ResultsSplitter.TabStop = False
+        '
+        'SuccessTextBox
+        '
+        Me.SuccessTextBox.BackColor = System.Drawing.SystemColors.Window
+        Me.SuccessTextBox.Dock = System.Windows.Forms.DockStyle.Left
+        Me.SuccessTextBox.Font = New System.Drawing.Font("", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SuccessTextBox.ForeColor = System.Drawing.Color.Green
+        Me.SuccessTextBox.Location = New System.Drawing.Point(0, 0)
+        Me.SuccessTextBox.Multiline = True
+        Me.SuccessTextBox.Name = "SuccessTextBox"
+        Me.SuccessTextBox.ReadOnly = True
+        Me.SuccessTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.SuccessTextBox.Size = New System.Drawing.Size(288, 320)
+        Me.SuccessTextBox.TabIndex = 0
         '
         'frmDisplayResults
         '
@@ -117,9 +117,9 @@ Partial Class frmDisplayResults
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(592, 363)
-        Me.Controls.Add(Me.SuccessPanel)
-        Me.Controls.Add(Me.FailureSplitter)
-        Me.Controls.Add(Me.FailurePanel)
+        Me.Controls.Add(Me.ResultsPanel)
+        Me.Controls.Add(Me.ButtonSplitter)
+        Me.Controls.Add(Me.ButtonPanel)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -129,17 +129,17 @@ Partial Class frmDisplayResults
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = ""
         Me.TopMost = True
-        Me.FailurePanel.ResumeLayout(False)
-        Me.SuccessPanel.ResumeLayout(False)
-        Me.SuccessPanel.PerformLayout()
+        Me.ButtonPanel.ResumeLayout(False)
+        Me.ResultsPanel.ResumeLayout(False)
+        Me.ResultsPanel.PerformLayout()
         Me.ResumeLayout(False)
     End Sub
 
     Friend WithEvents CloseButton As System.Windows.Forms.Button
-    Friend WithEvents FailurePanel As System.Windows.Forms.Panel
-    Friend WithEvents FailureSplitter As System.Windows.Forms.Splitter
-    Friend WithEvents SuccessPanel As System.Windows.Forms.Panel
-    Friend WithEvents SuccessTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents SuccessSplitter As System.Windows.Forms.Splitter
+    Friend WithEvents ButtonPanel As System.Windows.Forms.Panel
+    Friend WithEvents ButtonSplitter As System.Windows.Forms.Splitter
+    Friend WithEvents ResultsPanel As System.Windows.Forms.Panel
     Friend WithEvents FailureTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ResultsSplitter As System.Windows.Forms.Splitter
+    Friend WithEvents SuccessTextBox As System.Windows.Forms.TextBox
 End Class

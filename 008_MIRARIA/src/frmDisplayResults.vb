@@ -31,16 +31,16 @@ Public Class frmDisplayResults
 
     Private Sub DisplayResults_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Sets the text contained in the textboxes
-        FailureTextBox.Text = _successText
-        SuccessTextBox.Text = _failureText
-        FailureTextBox.SelectionStart = Len(FailureTextBox.Text)
-        FailureTextBox.SelectionLength = 0
-        FailureTextBox.ScrollToCaret()
-        FailureTextBox.Refresh()
+        SuccessTextBox.Text = _successText
+        FailureTextBox.Text = _failureText
         SuccessTextBox.SelectionStart = Len(SuccessTextBox.Text)
         SuccessTextBox.SelectionLength = 0
         SuccessTextBox.ScrollToCaret()
         SuccessTextBox.Refresh()
+        FailureTextBox.SelectionStart = Len(FailureTextBox.Text)
+        FailureTextBox.SelectionLength = 0
+        FailureTextBox.ScrollToCaret()
+        FailureTextBox.Refresh()
     End Sub
 #End Region
 
