@@ -1,5 +1,4 @@
-' The single calls behind the library's control and form helpers.
-' The cursor set back to its default.
+' The single calls behind the licence steps' cursor and form helpers.
 Friend NotInheritable Class ProgressSource
     Friend Shared Function cmf() As Cursor
         Return Cursors.Default
